@@ -1,0 +1,474 @@
+Imports MySql.Data.MySqlClient
+Imports System.Data.OleDb
+
+Partial Public Class arajanlat
+    Inherits System.Windows.Forms.Form
+
+#Region "comboboxok"
+    ''' <summary>
+    ''' This handler runs only when neither update nor feltolt is set, so saving can clear, refill
+    ''' and reselect the lists without triggering a reload.
+    ''' </summary>
+    Private Sub ProjektC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
+
+        If update = False Then
+            letolt = True
+            If feltolt = False Then 'feltöltés lekérdezés közben ne legyen automata SelectedIndexChanged rész
+                ' ProjektC and ProjektidC are filled from the same query ordered by id, each with
+                ' a blank first entry, so equal indexes point at the same project row. ProjektidC
+                ' supplies the id for every query below.
+                ProjektidC.SelectedIndex = ProjektC.SelectedIndex
+
+                ' Index 0 is the blank entry. Selecting it empties the working film list and
+                ' resets every field to its empty or zero default.
+                If ProjektC.SelectedIndex <> 0 Then
+                    'ugyfel data lekerdezés
+                    Dim ugyfelreader As MySqlDataReader
+                    Dim ugyfelcommand As MySqlCommand
+                    Dim ugyfel As Integer
+                    Try
+                        LocalhostMysql.Close()
+                        LocalhostMysql.Open()
+
+                        ugyfelcommand = New MySqlCommand()
+                        With ugyfelcommand
+                            .Connection = LocalhostMysql
+                            .CommandText = "Select * from mentes where id = @id limit 1;"
+                            .Parameters.AddWithValue("@id", ProjektidC.SelectedItem.ToString)
+                            ugyfelreader = .ExecuteReader
+                        End With
+
+                        Do While ugyfelreader.Read
+                            ugyfel = ugyfelreader("ugyfel").ToString
+                            EpuletT.Text = ugyfelreader("epulet").ToString
+                            EpuletCimT.Text = ugyfelreader("cim").ToString
+                            LeirasT.Text = ugyfelreader("leiras").ToString
+                            ProjektceljaT.Text = ugyfelreader("projektcelja").ToString
+                            MegjegyzesT.Text = ugyfelreader("megjegyzes").ToString
+                            OsszesfeluletT.Text = ugyfelreader("osszes_felulet").ToString
+                            AfaT.Text = ugyfelreader("afa").ToString
+                            EltavolitasT.Text = ugyfelreader("folia_eltavolitasa").ToString
+                            RagasztasT.Text = ugyfelreader("folia_ragasztasa").ToString
+                            ElzarasT.Text = ugyfelreader("elzaras").ToString
+                            EjszakaT.Text = ugyfelreader("ejszakai_munkavegzes").ToString
+                            FeluletT.Text = ugyfelreader("felulet_tisztitas").ToString
+                            AlpinT.Text = ugyfelreader("alpintechnika").ToString
+                            HetvegeT.Text = ugyfelreader("hetvegi_munkavegzes").ToString
+                            EgyebT.Text = ugyfelreader("egyeb_koltsegek").ToString
+                            EszkozT.Text = ugyfelreader("eszkozok").ToString
+                            AllvanyT.Text = ugyfelreader("allvanyozas").ToString
+                            KiszallasT.Text = ugyfelreader("kiszallasi_dij").ToString
+                            ElzaroanyagT.Text = ugyfelreader("elzaro_anyag").ToString
+                        Loop
+                    Catch ex As Exception
+                        MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    Finally
+                        LocalhostMysql.Close()
+                    End Try
+
+                    ' The customer is restored by list position, because saving stores
+                    ' UgyfelidC.SelectedIndex rather than a customer key. The customer lists must
+                    ' keep the same order between save and load. If the read above failed, ugyfel
+                    ' stays 0 and the blank customer is selected.
+                    UgyfelC.SelectedIndex = ugyfel
+
+                    ' folia_kivalasztott_t is the working list of chosen films. It is emptied and
+                    ' rebuilt from foliak_arak_mentes each time a project is selected.
+                    sqlu = "delete from folia_kivalasztott_t;"
+                    MysqlUtasit(sqlu)
+                    'adatlekérdezés a projekthez mentett fóliákról
+                    Dim szamlalo As Integer = 0
+                    Dim foliaid() As Integer
+                    Dim foliaarid() As Integer
+                    Try
+                        LocalhostMysql.Close()
+                        LocalhostMysql.Open()
+
+                        Dim foliacommand As New MySqlCommand()
+                        Dim foliaid_reader As MySqlDataReader
+                        With foliacommand
+                            .Connection = LocalhostMysql
+                            .CommandText = "Select * from foliak_arak_mentes where foliak_mentes_id = @id order by id;"
+                            .Parameters.AddWithValue("@id", ProjektidC.SelectedItem.ToString)
+                            foliaid_reader = .ExecuteReader
+                        End With
+
+                        Do While foliaid_reader.Read
+                            szamlalo = szamlalo + 1
+                            ' The arrays are 1-based: each row grows them by one and slot 0 stays
+                            ' unused, matching the For i = 1 loop below. With no saved films they
+                            ' are never allocated and that loop does not run.
+                            ReDim Preserve foliaarid(szamlalo)
+                            ReDim Preserve foliaid(szamlalo)
+                            foliaarid(szamlalo) = foliaid_reader("id")
+                            foliaid(szamlalo) = foliaid_reader("folia_id")
+                        Loop
+
+                        LocalhostMysql.Close()
+
+                    Catch ex As Exception
+                        MsgBox("2HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    Finally
+                        LocalhostMysql.Close()
+                    End Try
+                    'folia_kivalasztott_t feltöltés a fóliákkal
+                    For i = 1 To szamlalo
+                        sqlu = "insert into folia_kivalasztott_t(foliaid) values('" & foliaid(i).ToString & "');"
+                        MysqlUtasit(sqlu)
+                    Next
+                    ' letolt stays True for the whole reload and is cleared just before arosszeg
+                    ' recalculates.
+                    letolt = False
+                    arosszeg()
+                Else
+                    sqlu = "delete from folia_kivalasztott_t;"
+                    MysqlUtasit(sqlu)
+                    ProjektC.SelectedIndex = 0
+                    UgyfelC.SelectedIndex = 0
+                    EpuletT.Text = ""
+                    EpuletCimT.Text = ""
+                    LeirasT.Text = ""
+                    ProjektceljaT.Text = ""
+                    MegjegyzesT.Text = ""
+                    OsszesfeluletT.Text = "0"
+                    AfaT.Text = "0"
+                    EltavolitasT.Text = "0"
+                    RagasztasT.Text = "0"
+                    ElzarasT.Text = "0"
+                    EjszakaT.Text = "0"
+                    FeluletT.Text = "0"
+                    AlpinT.Text = "0"
+                    HetvegeT.Text = "0"
+                    EgyebT.Text = "0"
+                    EszkozT.Text = "0"
+                    AllvanyT.Text = "0"
+                    KiszallasT.Text = "0"
+                    ElzaroanyagT.Text = "0"
+                    arosszeg()
+                    feltolt_foliak_ideig()
+                End If
+            End If
+        End If
+    End Sub
+#End Region
+
+    Private Sub MentesG_Click(sender As System.Object, e As System.EventArgs) Handles MentesG.Click
+        ' Saving requires a project name, since the name is what ProjektC lists.
+        If ProjektC.Text <> String.Empty Then
+            Dim utolso As Integer = 0
+            Dim foliaid() As Integer
+            Dim foliaarid() As Integer
+
+            ' This blocks the selection handler while the project lists are cleared, refilled and
+            ' reselected below. Without it, each change would reload a project and rebuild
+            ' folia_kivalasztott_t in the middle of the save.
+            feltolt = True
+
+            'utolsó mentés index lekérdezés
+            Try
+                LocalhostMysql.Close()
+                LocalhostMysql.Open()
+
+                Dim utolsocommand As New MySqlCommand()
+                Dim utolsoreader As MySqlDataReader
+                With utolsocommand
+                    .Connection = LocalhostMysql
+                    .CommandText = "Select * from mentes order by id desc limit 1;"
+                    utolsoreader = .ExecuteReader
+                End With
+
+                ' utolso stays 0 when mentes has no rows or the query fails. Either zero here or
+                ' the blank entry at index 0 sends the save down the insert path.
+                Do While utolsoreader.Read
+                    utolso = utolsoreader("id")
+                Loop
+
+                LocalhostMysql.Close()
+
+            Catch ex As Exception
+                MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+            Finally
+                LocalhostMysql.Close()
+            End Try
+
+            'mentés
+            If ProjektidC.SelectedIndex = 0 Or utolso = 0 Then
+                'mentés tábla rekord hozzáadás
+                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, osszes_felulet,	afa,	folia_eltavolitasa,	folia_ragasztasa, elzaras, ejszakai_munkavegzes, felulet_tisztitas, alpintechnika, hetvegi_munkavegzes, egyeb_koltsegek, eszkozok, allvanyozas, kiszallasi_dij, elzaro_anyag) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & MySqlHelper.EscapeString(OsszesfeluletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EltavolitasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(RagasztasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ElzarasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EjszakaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FeluletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AlpinT.Text.ToString) & "', '" & MySqlHelper.EscapeString(HetvegeT.Text.ToString) & "','" & MySqlHelper.EscapeString(EgyebT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EszkozT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AllvanyT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KiszallasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ElzaroanyagT.Text.ToString) & "');"
+                MysqlUtasit(sqlu)
+                ProjektidC.Items.Clear()
+                ProjektC.Items.Clear()
+
+                ProjektidC.Items.Add("")
+                ProjektC.Items.Add("")
+
+                ComboboxToltC("select * from mentes order by id;", ProjektC, "nev")
+                ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
+
+                ' Because the lists are ordered by id, the newest project is the last entry.
+                ' feltolt keeps this selection from triggering a reload.
+                ProjektC.SelectedIndex = ProjektC.Items.Count - 1
+
+                'mentés id lekérdezés
+                Dim projektidreader As MySqlDataReader
+                Dim projektidcommand As MySqlCommand
+                Dim projektid As Integer
+                Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+
+                    projektidcommand = New MySqlCommand()
+                    With projektidcommand
+                        .Connection = LocalhostMysql
+                        ' The highest id is taken as the id of the row just inserted. This holds
+                        ' only if nothing else inserts into mentes in between.
+                        .CommandText = "Select * from mentes order by id desc limit 1;"
+                        projektidreader = .ExecuteReader
+                    End With
+
+                    Do While projektidreader.Read
+                        projektid = projektidreader("id")
+                    Loop
+
+                    LocalhostMysql.Close()
+
+                Catch ex As Exception
+                    MsgBox("M2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Finally
+                    LocalhostMysql.Close()
+                End Try
+
+                'folia_kivalasztott_t data lekerdezés
+                Dim szamlalo As Integer = 0
+
+                Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+
+                    Dim foliacommand As New MySqlCommand()
+                    Dim foliaid_reader As MySqlDataReader
+                    With foliacommand
+                        .Connection = LocalhostMysql
+                        .CommandText = "Select * from folia_kivalasztott_t order by id;"
+                        foliaid_reader = .ExecuteReader
+                    End With
+
+                    Do While foliaid_reader.Read
+                        szamlalo = szamlalo + 1
+                        ReDim Preserve foliaarid(szamlalo)
+                        ReDim Preserve foliaid(szamlalo)
+                        foliaarid(szamlalo) = foliaid_reader("id")
+                        foliaid(szamlalo) = foliaid_reader("foliaid")
+                    Loop
+
+                    LocalhostMysql.Close()
+
+                Catch ex As Exception
+                    MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Finally
+                    LocalhostMysql.Close()
+                End Try
+
+                For i = 1 To szamlalo
+                    Try
+                        ' The working-table id is written as the saved row's id instead of a new
+                        ' one. tetelADD uses that same id as folia_kivalasztott_id in
+                        ' foliak_arak_t.
+                        sqlu = "insert into foliak_arak_mentes(id, foliak_mentes_id, folia_id) values('" & foliaarid(i).ToString & "', '" & projektid.ToString & "', '" & foliaid(i).ToString & "');"
+                        MysqlUtasit(sqlu)
+                    Catch ex As Exception
+                        MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        ' A failed insert stops the save here. Films written before it remain, and
+                        ' the success message is not shown.
+                        Exit Sub
+                    End Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+                Next
+            Else
+                'mentés tábla update
+                update = True
+                'mentés tábla update
+                sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "', ugyfel = '" & UgyfelidC.SelectedIndex.ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', osszes_felulet = '" & MySqlHelper.EscapeString(OsszesfeluletT.Text.ToString) & "', afa =  '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', folia_eltavolitasa = '" & MySqlHelper.EscapeString(EltavolitasT.Text.ToString) & "', folia_ragasztasa = '" & MySqlHelper.EscapeString(RagasztasT.Text.ToString) & "', elzaras =  '" & MySqlHelper.EscapeString(ElzarasT.Text.ToString) & "', ejszakai_munkavegzes = '" & MySqlHelper.EscapeString(EjszakaT.Text.ToString) & "', felulet_tisztitas =  '" & MySqlHelper.EscapeString(FeluletT.Text.ToString) & "', alpintechnika = '" & MySqlHelper.EscapeString(AlpinT.Text.ToString) & "', hetvegi_munkavegzes = '" & MySqlHelper.EscapeString(HetvegeT.Text.ToString) & "', egyeb_koltsegek = '" & MySqlHelper.EscapeString(EgyebT.Text.ToString) & "', eszkozok = '" & MySqlHelper.EscapeString(EszkozT.Text.ToString) & "', allvanyozas = '" & MySqlHelper.EscapeString(AllvanyT.Text.ToString) & "', kiszallasi_dij = '" & MySqlHelper.EscapeString(KiszallasT.Text.ToString) & "', elzaro_anyag = '" & MySqlHelper.EscapeString(ElzaroanyagT.Text.ToString) & "'  where id = '" & ProjektidC.SelectedItem.ToString & "';"
+                MysqlUtasit(sqlu)
+                'folia_arak_mentés tábla rekordok törlése a projekttől
+                sqlu = "delete from foliak_arak_mentes where foliak_mentes_id =  '" & ProjektidC.SelectedItem.ToString & "';"
+                ' Saved films are replaced wholesale: every row of this project is deleted, then
+                ' the current contents of folia_kivalasztott_t are written back.
+                MysqlUtasit(sqlu)
+                'folia_kivalasztott_t rekordok lekérdezése
+                Dim szamlalo As Integer = 0
+                Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+
+                    Dim foliacommand As New MySqlCommand()
+                    Dim foliaid_reader As MySqlDataReader
+                    With foliacommand
+                        .Connection = LocalhostMysql
+                        .CommandText = "Select * from folia_kivalasztott_t order by id;"
+                        foliaid_reader = .ExecuteReader
+                    End With
+
+                    Do While foliaid_reader.Read
+                        szamlalo = szamlalo + 1
+                        ReDim Preserve foliaarid(szamlalo)
+                        ReDim Preserve foliaid(szamlalo)
+                        foliaarid(szamlalo) = foliaid_reader("id")
+                        foliaid(szamlalo) = foliaid_reader("foliaid")
+                    Loop
+
+                    LocalhostMysql.Close()
+
+                Catch ex As Exception
+                    MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Finally
+                    LocalhostMysql.Close()
+                End Try
+
+                For i = 1 To szamlalo
+                    Try
+                        sqlu = "insert into foliak_arak_mentes(id, foliak_mentes_id, folia_id) values('" & foliaarid(i).ToString & "', '" & ProjektidC.SelectedItem.ToString & "', '" & foliaid(i).ToString & "');"
+                        MysqlUtasit(sqlu)
+                    Catch ex As Exception
+                        MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        Exit Sub
+                    End Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+                Next
+                ' This clears the update flag that kept the selection handler inactive while the
+                ' project row and its films were rewritten.
+                update = False
+            End If
+            feltolt = False
+            MsgBox("Mentés sikeres!", MsgBoxStyle.Information, "Üzenet")
+        Else
+            MsgBox("Projektnév nem lehet üres!", MsgBoxStyle.Information, "Hiba")
+            ProjektC.Focus()
+        End If
+
+    End Sub
+
+#Region "projekt törlés"
+    Private Sub ProjekttorleseB_Click(sender As System.Object, e As System.EventArgs) Handles ProjekttorleseB.Click
+        Dim projektV As Integer = MessageBox.Show("Biztosan törölni akarod a projektet?", "Üzenet", MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+        If projektV = DialogResult.OK Then
+            Try
+                ' Saved films are deleted before the project row they belong to.
+                sqlu = "delete from foliak_arak_mentes where foliak_mentes_id = '" & ProjektidC.SelectedItem.ToString & "';"
+                MysqlUtasit(sqlu)
+                sqlu = "delete from mentes where id = '" & ProjektidC.SelectedItem.ToString & "';"
+                MysqlUtasit(sqlu)
+
+                ProjektC.Items.Clear()
+                ProjektidC.Items.Clear()
+
+                ProjektC.Items.Add("")
+                ProjektidC.Items.Add("")
+
+                ComboboxToltC("select * from mentes order by id;", ProjektC, "nev")
+                ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
+
+                ProjektC.SelectedIndex = 0
+                UgyfelidC.SelectedIndex = 0
+                EpuletT.Text = ""
+                CimT.Text = ""
+                LeirasT.Text = ""
+                ProjektceljaT.Text = ""
+                MegjegyzesT.Text = ""
+                OsszesfeluletT.Text = "0"
+                AfaT.Text = "0"
+                EltavolitasT.Text = "0"
+                RagasztasT.Text = "0"
+                ElzarasT.Text = "0"
+                EjszakaT.Text = "0"
+                FeluletT.Text = "0"
+                AlpinT.Text = "0"
+                HetvegeT.Text = "0"
+                EgyebT.Text = "0"
+                EszkozT.Text = "0"
+                AllvanyT.Text = "0"
+                KiszallasT.Text = "0"
+                ElzaroanyagT.Text = "0"
+
+            Catch ex As Exception
+                MsgBox("HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Exit Sub
+            End Try
+        End If
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' This is raised by the price editor opened from ArakszergeszteseB when it saves a change.
+    ''' </summary>
+    Private Sub frm_szerkeszto_valtozott() Handles frm_arszerk.ValtozasMentese
+        feltolt_foliak()
+    End Sub
+
+    Private Sub ArakszergeszteseB_Click(sender As System.Object, e As System.EventArgs) Handles ArakszergeszteseB.Click
+        ' Cells 0, 1 and 2 of the current row go into arszerkid, arszerknev and arszerkar before
+        ' the editor is created, so they are already set when it opens. With no current row these
+        ' lines throw NullReferenceException.
+        arszerknev = FoliaarakD.CurrentRow.Cells(1).Value.ToString
+        arszerkid = FoliaarakD.CurrentRow.Cells(0).Value.ToString
+        arszerkar = FoliaarakD.CurrentRow.Cells(2).Value.ToString
+        arszerk.WindowState = FormWindowState.Normal
+        ' A new editor is created on every click. Reassigning frm_arszerk moves the
+        ' ValtozasMentese handler to the newest instance.
+        frm_arszerk = New arszerk()
+        frm_arszerk.Owner = Me
+        frm_arszerk.Show()
+    End Sub
+
+#Region "tetelADD"
+    Private Sub tetelADD()
+        Dim maxid As Integer
+        ' The film key comes from cell 0 of the current grid row. The working row is added before
+        ' its prices are written to foliak_arak_t.
+        sqlu = "Insert into folia_kivalasztott_t(foliaid) values('" & FoliaarakD.CurrentRow.Cells(0).Value.ToString & "');"
+        MysqlUtasit(sqlu)
+
+        Try
+            LocalhostMysql.Close()
+            LocalhostMysql.Open()
+
+            Dim sqlfoliacommand As New MySqlCommand()
+            Dim sqlfoliareader As MySqlDataReader
+            With sqlfoliacommand
+                .Connection = LocalhostMysql
+                .CommandText = "Select * from folia_kivalasztott_t order by foliaid;"
+                sqlfoliareader = .ExecuteReader
+            End With
+
+            Do While sqlfoliareader.Read
+                maxid = sqlfoliareader("id")
+            Loop
+
+            LocalhostMysql.Close()
+
+        Catch ex As Exception
+            MsgBox("A1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+        Finally
+            LocalhostMysql.Close()
+        End Try
+
+        ' This is the VAT multiplier in percent: an AfaT of 27 gives 127, so gross = net * 127 /
+        ' 100.
+        Dim vegosszeg As Integer = 100 + CInt(AfaT.Text)
+
+        ' Worked example with AfaT 27, OsszesfeluletT 10, a price cell of 2000 and osszkoltseg
+        ' 5000: ar_netto 20000, ar_brutto 25400, kivitelezes_ara_netto 25000, ar_m2_netto 2500,
+        ' kivitelezes_ara_brutto 31750, ar_m2_brutto 3175. CInt rounds fractional text to a whole
+        ' number and throws on non-numeric text, which nothing here catches. The Integer product
+        ' throws OverflowException if it leaves the Integer range. The "/" divisions yield Double,
+        ' so an area of 0 stores a non-finite value instead of raising an error. The decimal
+        ' separator in the stored text follows the current culture.
+        sqlu = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & maxid.ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value)).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) * vegosszeg / 100).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) * vegosszeg / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text) * vegosszeg / 100).ToString & "' );"
+        MysqlUtasit(sqlu)
+
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,42 @@
+Imports MySql.Data.MySqlClient
+Imports System.Drawing.Printing
+Partial Public Class megrendeles
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Runs only when the second payment option is selected. Both boxes must hold numbers: VB
+    ''' converts the strings for the subtraction, so empty or non-numeric text throws. Net 10000,
+    ''' first 4000 gives 6000.
+    ''' </summary>
+    Private Sub Reszlet1T_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reszlet1T.TextChanged
+        If KifizetesC.SelectedIndex = 1 Then
+            Reszlet2T.Text = NettoT.Text - Reszlet1T.Text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Setting the second instalment above raises this event too, but nothing is recomputed unless
+    ''' the third option is selected. Net 10000, 3000 and 4000 gives 3000.
+    ''' </summary>
+    Private Sub Reszlet2T_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reszlet2T.TextChanged
+        If KifizetesC.SelectedIndex = 2 Then
+            Reszlet3T.Text = NettoT.Text - Reszlet1T.Text - Reszlet2T.Text
+        End If
+    End Sub
+
+    Private Sub ExportalasB_Click(sender As System.Object, e As System.EventArgs) Handles ExportalasB.Click
+        ' These fields are set before Print, so every run starts from the same values.
+        oldalszam = 5
+        count4 = 0
+        count3 = 0
+        pd.DefaultPageSettings.Landscape = False
+        pd.PrinterSettings.Copies = 1
+        pd.PrinterSettings.PrinterName = "CutePDF Writer"
+        ' Print blocks until all pages are sent. If the named printer is not installed, it throws
+        ' InvalidPrinterException.
+        pd.Print()
+    End Sub
+
+
+End Class
