@@ -188,4 +188,11 @@ Partial Public Class arajanlat
             MsgBox("UT1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Reads a key of the private settings file that the settings window and the other forms share.
+    ''' </summary>
+    Private Function GetSetting(ByVal key As String) As String
+        Return a.GetSetting(key)
+    End Function
 End Class

@@ -72,6 +72,7 @@ Public Class Fokepernyo
         Dim AdatbazisTavoli As String = beallito.GetSetting("AdatbazisTavoli")
         Dim FelhasznaloTavoli As String = beallito.GetSetting("FelhasznaloTavoli")
         Dim JelszoTavoli As String = beallito.GetSetting("JelszoTavoli")
+        osztalyok.Tavoli(szerver, AdatbazisTavoli, FelhasznaloTavoli, JelszoTavoli)
     End Sub
 
     'Tanácsadás gomb

@@ -9,6 +9,7 @@ Public Class Foliavago
         tt.Select(0, 0)
         ' Index 0 is a blank entry that means "new project" when saving.
         ProjektC.Items.Add("")
+        ProjektidC.Items.Add("")
         ComboboxToltC("select * from mentes order by id;", ProjektC, "nev")
         ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
         feltolt = False
@@ -73,6 +74,45 @@ Public Class Foliavago
         Debug.WriteLine("Time: " & elapsed_time.TotalSeconds.ToString("0.00") & " seconds")
 
         Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' One rectangle at the origin for each "WxH" line of tt; the algorithm gives them their places.
+    ''' </summary>
+    Private Function LoadData() As Rectangle()
+        Dim rects As New List(Of Rectangle)
+        For Each sor As String In tt.Lines
+            If sor.Contains("x") Then
+                Dim meret() As String = sor.Split("x"c)
+                rects.Add(New Rectangle(0, 0, CInt(meret(0)), CInt(meret(1))))
+            End If
+        Next
+        Return rects.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Stripes one under the other across the roll, each as high as its tallest pane. The panes,
+    ''' tallest first, go side by side from the left into the current stripe while they fit its width;
+    ''' a pane wider than the roll gets a stripe of its own.
+    ''' </summary>
+    Private Sub AlgFillByStripes(ByVal bin_width As Integer, ByVal rects() As Rectangle)
+        Dim sorrend() As Integer = Enumerable.Range(0, rects.Length).OrderByDescending(Function(i) rects(i).Height).ToArray()
+        Dim elhelyezett(rects.Length - 1) As Boolean
+        Dim y As Integer = 0
+        For Each elso As Integer In sorrend
+            If Not elhelyezett(elso) Then
+                ' The tallest pane still free opens the stripe at the left edge and sets its height.
+                Dim x As Integer = 0
+                For Each i As Integer In sorrend
+                    If Not elhelyezett(i) AndAlso (x = 0 OrElse x + rects(i).Width <= bin_width) Then
+                        rects(i).Location = New Point(x, y)
+                        x += rects(i).Width
+                        elhelyezett(i) = True
+                    End If
+                Next
+                y += rects(elso).Height
+            End If
+        Next
     End Sub
     Friend Sub DisplayResults(ByVal bin_wid As Integer, ByVal rects() As Rectangle, _
         Optional ByVal show_graphically _

@@ -183,4 +183,10 @@ Partial Public Class megrendeles
 
     End Sub
 
+    ''' <summary>
+    ''' Reads a key of the private settings file that the settings window and the other forms share.
+    ''' </summary>
+    Private Function GetSetting(ByVal key As String) As String
+        Return a.GetSetting(key)
+    End Function
 End Class

@@ -187,4 +187,14 @@ Partial Public Class tanacsadas
         KivalasztottfoliakD.Columns(10).Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Reads a key of the private settings file that the settings window and the other forms share.
+    ''' </summary>
+    Private Function GetSetting(ByVal key As String) As String
+        Return a.GetSetting(key)
+    End Function
+
+    Private Sub SaveSetting(ByVal key As String, ByVal value As String)
+        a.SaveSetting(key, value)
+    End Sub
 End Class

@@ -1,0 +1,30 @@
+#!/bin/bash
+# The test command: on a clean machine it installs what is needed, starts MariaDB with the schema,
+# the PDF printer stand-in and a display (Xvfb with a window manager), builds and runs the tests.
+set -e
+cd "$(dirname "$0")/.."
+export DEBIAN_FRONTEND=noninteractive
+paketek=""
+for p in mono-complete xvfb openbox mariadb-server cups printer-driver-cups-pdf poppler-utils; do
+  dpkg -s "$p" >/dev/null 2>&1 || paketek="$paketek $p"
+done
+if [ -n "$paketek" ]; then apt-get update; apt-get install -y $paketek; fi
+
+if ! mysqladmin ping >/dev/null 2>&1; then
+  (mysqld_safe >/dev/null 2>&1 &)
+  for i in $(seq 60); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
+fi
+mysql -e "CREATE DATABASE IF NOT EXISTS solvalor; CREATE USER IF NOT EXISTS 'solvalor'@'localhost' IDENTIFIED BY 'solvalor'; GRANT ALL ON solvalor.* TO 'solvalor'@'localhost';"
+if [ -z "$(mysql -N solvalor -e 'SHOW TABLES')" ]; then mysql solvalor < db/schema.sql; fi
+
+bash stubs/pdf-printer.sh
+
+export DISPLAY=${DISPLAY:-:99}
+if [ ! -e "/tmp/.X${DISPLAY#:}-lock" ]; then
+  (Xvfb "$DISPLAY" -screen 0 1600x1000x24 >/dev/null 2>&1 &)
+  sleep 2
+fi
+pgrep -x openbox >/dev/null || (openbox >/dev/null 2>&1 &)
+
+export MONO_IOMAP=all
+dotnet test tests/SolvaLor.Tests
