@@ -350,6 +350,7 @@ Public Class Foliavago
                 ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
                 ' With ordering by id, the last item is the project just inserted.
                 ProjektC.SelectedIndex = ProjektC.Items.Count - 1
+                ProjektidC.SelectedIndex = ProjektC.SelectedIndex
                 Try
                     LocalhostMysql.Close()
                     LocalhostMysql.Open()

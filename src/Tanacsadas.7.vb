@@ -64,6 +64,7 @@ Partial Public Class tanacsadas
                 ' Because the lists are ordered by id, the last item is the row with the highest
                 ' id, which is taken as the one just inserted.
                 ProjektC.SelectedIndex = ProjektC.Items.Count() - 1
+                ProjektidC.SelectedIndex = ProjektC.SelectedIndex
 
                 ' Left at 0 if the read below fails, because an unassigned Integer starts at 0.
                 ' The child rows would then be saved with mentes_id 0.

@@ -208,6 +208,7 @@ Partial Public Class arajanlat
                 ' Because the lists are ordered by id, the newest project is the last entry.
                 ' feltolt keeps this selection from triggering a reload.
                 ProjektC.SelectedIndex = ProjektC.Items.Count - 1
+                ProjektidC.SelectedIndex = ProjektC.SelectedIndex
 
                 'mentés id lekérdezés
                 Dim projektidreader As MySqlDataReader

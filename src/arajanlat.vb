@@ -161,6 +161,7 @@ Partial Public Class arajanlat
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then pd.PrintController = New KepesNyomtatas()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -248,6 +248,7 @@ Partial Public Class megrendeles
 
                 ' The list is ordered by id, so the last item is the row just inserted.
                 ProjektC.SelectedIndex = ProjektC.Items.Count - 1
+                ProjektidC.SelectedIndex = ProjektC.SelectedIndex
 
                 Dim utolsoid As Integer
 

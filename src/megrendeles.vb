@@ -12,6 +12,7 @@ Partial Public Class megrendeles
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then pd.PrintController = New KepesNyomtatas()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -182,5 +182,6 @@ Partial Public Class tanacsadas
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then pd.PrintController = New KepesNyomtatas()
     End Sub
 End Class

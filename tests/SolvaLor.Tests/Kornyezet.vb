@@ -137,6 +137,32 @@ Public Module Kornyezet
     End Sub
 
     ''' <summary>
+    ''' Runs a print and returns the page count of the PDF that the cups-pdf queue writes into ~/PDF.
+    ''' </summary>
+    Public Function Nyomtat(ByVal munka As Action) As Integer
+        Dim mappa As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Directory.CreateDirectory(mappa)
+        Dim elotte = Directory.GetFiles(mappa, "*.pdf")
+        munka()
+        Dim vege As Date = Now.AddSeconds(60)
+        Dim uj As String = Nothing
+        While uj Is Nothing AndAlso Now < vege
+            Thread.Sleep(500)
+            uj = Directory.GetFiles(mappa, "*.pdf").Except(elotte).FirstOrDefault()
+        End While
+        Assert.NotNull(uj)
+        Dim meret As Long = -1
+        While meret <> New FileInfo(uj).Length
+            meret = New FileInfo(uj).Length
+            Thread.Sleep(1000)
+        End While
+        Dim folyamat = Process.Start(New ProcessStartInfo("pdfinfo", """" & uj & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim sorok As String = folyamat.StandardOutput.ReadToEnd()
+        folyamat.WaitForExit()
+        Return CInt(sorok.Split(ControlChars.Lf).First(Function(sor) sor.StartsWith("Pages:")).Substring(6))
+    End Function
+
+    ''' <summary>
     ''' A click on a label or picture, which has no PerformClick.
     ''' </summary>
     Public Sub Kattint(ByVal vezerlo As Control)

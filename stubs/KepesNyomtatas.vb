@@ -1,0 +1,44 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' Stand-in for Mono's printer graphics, which places DrawString text at the wrong position (its
+''' coordinates come out scaled by 100/72, so the text misses its layout rectangle and is clipped
+''' away). Each page is drawn on a bitmap instead, where text is placed right, and the
+''' bitmap is printed. The forms use it only when they run under Mono.
+''' </summary>
+Friend Class KepesNyomtatas
+    Inherits PrintController
+
+    Private ReadOnly nyomtato As New StandardPrintController()
+    Private papir As Graphics
+    Private lap As Bitmap
+    Private rajz As Graphics
+
+    Public Overrides Sub OnStartPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
+        nyomtato.OnStartPrint(document, e)
+    End Sub
+
+    Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+        papir = nyomtato.OnStartPage(document, e)
+        lap = New Bitmap(e.PageBounds.Width * 2, e.PageBounds.Height * 2)
+        ' One pixel of a 100 dpi bitmap is 1/100 inch, the printer's unit, and fonts are sized at
+        ' 100 dpi; the doubled scale draws them at 200 dpi.
+        lap.SetResolution(100, 100)
+        rajz = Graphics.FromImage(lap)
+        rajz.Clear(Color.White)
+        rajz.PageUnit = GraphicsUnit.Pixel
+        rajz.ScaleTransform(2, 2)
+        Return rajz
+    End Function
+
+    Public Overrides Sub OnEndPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs)
+        rajz.Dispose()
+        papir.DrawImage(lap, 0, 0, e.PageBounds.Width, e.PageBounds.Height)
+        lap.Dispose()
+        nyomtato.OnEndPage(document, e)
+    End Sub
+
+    Public Overrides Sub OnEndPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
+        nyomtato.OnEndPrint(document, e)
+    End Sub
+End Class
