@@ -41,6 +41,7 @@ Partial Public Class arajanlat
         FaxL.Text = GetSetting("Fax")
         feltolt_foliak()
         feltolt = False
+        letolt = False
 
         Dim sql As String
         ' Both temporary tables are emptied on every load, so a film selection from an earlier
@@ -68,7 +69,7 @@ Partial Public Class arajanlat
         Dim sql As String
         ' Left joins keep a selected film in the grid even if it has no price row yet; its price
         ' columns then show as null. The header indexes below depend on this column order.
-        sql = "Select foliak_arak.nev, foliak_arak.ar, foliak_arak_t.ar_netto, foliak_arak_t.ar_brutto,foliak_arak_t.kivitelezes_ara_netto,foliak_arak_t.ar_m2_netto,foliak_arak_t.kivitelezes_ara_brutto,foliak_arak_t.ar_m2_brutto " & _
+        sql = "Select foliak_arak.nev, foliak_arak.ar, foliak_arak_t.ar_netto, foliak_arak_t.ar_brutto,foliak_arak_t.kivitelezes_ara_netto,foliak_arak_t.ar_m2_netto,foliak_arak_t.kivitelezes_ara_brutto,foliak_arak_t.ar_m2_brutto, folia_kivalasztott_t.id " & _
         "From folia_kivalasztott_t " & _
         "Left join foliak_arak On foliak_arak.id = folia_kivalasztott_t.foliaid " & _
         "Left join foliak_arak_t On foliak_arak_t.folia_kivalasztott_id = folia_kivalasztott_t.id;"
@@ -81,6 +82,7 @@ Partial Public Class arajanlat
         FoliarakideigD.Columns(5).HeaderText = "Ár / m² nettó (Ft)"
         FoliarakideigD.Columns(6).HeaderText = "Kivitelezés ára bruttó (Ft)"
         FoliarakideigD.Columns(7).HeaderText = "Ár / m² bruttó (Ft)"
+        FoliarakideigD.Columns(8).Visible = False
 
     End Sub
     Private Sub UgyfelC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles UgyfelC.SelectedIndexChanged

@@ -177,9 +177,21 @@ Partial Public Class arajanlat
 
 
     ''' <summary>
-    ''' Recomputes the film prices from the last stored cost sum without rereading the cost fields.
+    ''' Takes the selected film off the quote, then recomputes the prices of the rest from the last
+    ''' stored cost sum without rereading the cost fields.
     ''' </summary>
     Private Sub TorlesG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TorlesG.Click
+        Try
+            LocalhostMysql.Close()
+            LocalhostMysql.Open()
+            Dim torles As New MySqlCommand("delete from folia_kivalasztott_t where id = @id;", LocalhostMysql)
+            torles.Parameters.AddWithValue("@id", FoliarakideigD.CurrentRow.Cells(8).Value)
+            torles.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("T1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+        Finally
+            LocalhostMysql.Close()
+        End Try
         Atnezarak()
     End Sub
 

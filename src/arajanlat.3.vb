@@ -12,8 +12,8 @@ Partial Public Class arajanlat
     Private Sub ProjektC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
 
         If update = False Then
-            letolt = True
             If feltolt = False Then 'feltöltés lekérdezés közben ne legyen automata SelectedIndexChanged rész
+                letolt = True
                 ' ProjektC and ProjektidC are filled from the same query ordered by id, each with
                 ' a blank first entry, so equal indexes point at the same project row. ProjektidC
                 ' supplies the id for every query below.
@@ -144,6 +144,7 @@ Partial Public Class arajanlat
                     AllvanyT.Text = "0"
                     KiszallasT.Text = "0"
                     ElzaroanyagT.Text = "0"
+                    letolt = False
                     arosszeg()
                     feltolt_foliak_ideig()
                 End If
