@@ -131,6 +131,7 @@ Partial Class Foliavago
         '
         'info
         '
+        Me.info.DataPropertyName = "info"
         Me.info.HeaderText = "Column1"
         Me.info.Name = "info"
         Me.info.Width = 82
@@ -165,18 +166,21 @@ Partial Class Foliavago
         '
         'szelesseg
         '
+        Me.szelesseg.DataPropertyName = "szelesseg"
         Me.szelesseg.HeaderText = "Column1"
         Me.szelesseg.Name = "szelesseg"
         Me.szelesseg.Width = 40
         '
         'hosszusag
         '
+        Me.hosszusag.DataPropertyName = "hosszusag"
         Me.hosszusag.HeaderText = "Column1"
         Me.hosszusag.Name = "hosszusag"
         Me.hosszusag.Width = 40
         '
         'darabszam
         '
+        Me.darabszam.DataPropertyName = "darabszam"
         Me.darabszam.HeaderText = "Column1"
         Me.darabszam.Name = "darabszam"
         Me.darabszam.Width = 25

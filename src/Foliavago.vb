@@ -7,11 +7,14 @@ Public Class Foliavago
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tt.Select(0, 0)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then KepesNyomtatas.NyomtathatoTerulet(PrintDialog1.PrinterSettings)
         ' Index 0 is a blank entry that means "new project" when saving.
         ProjektC.Items.Add("")
         ProjektidC.Items.Add("")
         ComboboxToltC("select * from mentes order by id;", ProjektC, "nev")
         ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
+        ProjektC.SelectedIndex = 0
+        ProjektidC.SelectedIndex = 0
         feltolt = False
         letolt = False
     End Sub

@@ -1,10 +1,11 @@
 Imports System.Drawing.Printing
 
 ''' <summary>
-''' Stand-in for Mono's printer graphics, which places DrawString text at the wrong position (its
-''' coordinates come out scaled by 100/72, so the text misses its layout rectangle and is clipped
-''' away). Each page is drawn on a bitmap instead, where text is placed right, and the
-''' bitmap is printed. The forms use it only when they run under Mono.
+''' Stand-in for two members of Mono's printing that fail: its printer graphics places DrawString
+''' text at the wrong position (its coordinates come out scaled by 100/72, so the text misses its
+''' layout rectangle and is clipped away), and PageSettings.PrintableArea stays empty. Each page is
+''' drawn on a bitmap instead, where text is placed right, and the bitmap is printed; the printable
+''' area is given the whole paper. The forms use it only when they run under Mono.
 ''' </summary>
 Friend Class KepesNyomtatas
     Inherits PrintController
@@ -36,6 +37,12 @@ Friend Class KepesNyomtatas
         papir.DrawImage(lap, 0, 0, e.PageBounds.Width, e.PageBounds.Height)
         lap.Dispose()
         nyomtato.OnEndPage(document, e)
+    End Sub
+
+    Public Shared Sub NyomtathatoTerulet(ByVal nyomtato As PrinterSettings)
+        Dim oldal As PageSettings = nyomtato.DefaultPageSettings
+        GetType(PageSettings).GetField("printableArea", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(
+            oldal, New RectangleF(0, 0, oldal.PaperSize.Width, oldal.PaperSize.Height))
     End Sub
 
     Public Overrides Sub OnEndPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
