@@ -10,8 +10,8 @@ Partial Public Class megrendeles
     ''' </summary>
     Private Sub ProjektC_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ProjektC.SelectedIndexChanged
         If update = False Then
-            letolt = True
             If feltolt = False Then
+                letolt = True
                 ProjektidC.SelectedIndex = ProjektC.SelectedIndex
                 If ProjektC.SelectedIndex = 0 Then
                     ProjektC.SelectedIndex = 0
@@ -149,14 +149,12 @@ Partial Public Class megrendeles
 
                     UgyfelC.SelectedIndex = Ugyfelid
 
-
-                    letolt = False
-
                 End If
+                letolt = False
             End If
 
             ' Enables the instalment fields that the payment mode uses: 0 uses none, 1 uses the
-            ' first two and 2 uses all three.
+            ' first two and 2 uses all three. The amounts of the fields in use are kept.
             If KifizetesC.SelectedIndex = 0 Then
                 Reszlet1T.Enabled = False
                 Reszlet1T.Text = ""
@@ -169,23 +167,18 @@ Partial Public Class megrendeles
                 Reszlet3D.Enabled = False
             ElseIf KifizetesC.SelectedIndex = 1 Then
                 Reszlet1T.Enabled = True
-                Reszlet1T.Text = ""
                 Reszlet1D.Enabled = True
                 Reszlet2T.Enabled = True
-                Reszlet2T.Text = ""
                 Reszlet2D.Enabled = True
                 Reszlet3T.Enabled = False
                 Reszlet3T.Text = ""
                 Reszlet3D.Enabled = False
             ElseIf KifizetesC.SelectedIndex = 2 Then
                 Reszlet1T.Enabled = True
-                Reszlet1T.Text = ""
                 Reszlet1D.Enabled = True
                 Reszlet2T.Enabled = True
-                Reszlet2T.Text = ""
                 Reszlet2D.Enabled = True
                 Reszlet3T.Enabled = True
-                Reszlet3T.Text = ""
                 Reszlet3D.Enabled = True
 
             End If
@@ -219,22 +212,36 @@ Partial Public Class megrendeles
                 LocalhostMysql.Close()
             End Try
 
-            ' The new mentes row points at megrendelesid + 1, based on whichever order was loaded
-            ' last. For example, after loading order 40 it points at 41. The megrendeles insert
-            ' sets no megrendelesid, so the two rows match only if the database assigns that same
-            ' value.
-            Dim ujid As Integer = megrendelesid + 1
+            ' A new project's order is written first; its mentes row then links to the
+            ' megrendelesid the database gave that order, which later saves update.
+            Dim ujid As Integer
             ' Inserts when the blank entry is selected or the table is empty. Otherwise it updates
             ' the selected project.
             If ProjektidC.SelectedIndex = 0 Or folyt = 0 Then
-                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & ujid.ToString & "' );"
-                MysqlUtasit(sqlu)
-
                 ' Dates are written with DateTimePicker.Value.ToString, which uses the current
                 ' culture's format, so MySQL must accept that text as a date.
                 sqlu = "insert into megrendeles(`hivatkozas`, `foliaid`, `kezdes`, `befejezes`, `netto`, `afa`, `kifizetes`, `mod`, `reszlet1`, `reszlet1d`, `reszlet2`, `reszlet2d`, `reszlet3`, `reszlet3d`, `megrendelo`, `vallakozo`, `atvetel`, `szavatossag`, `helyszin`, `datum`) values('" & HivatkozasC.SelectedIndex.ToString & "','" & FoliaC.SelectedIndex.ToString & "', '" & KezdesD.Value.ToString & "', '" & BefejezesD.Value.ToString & "', '" & MySqlHelper.EscapeString(NettoT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', '" & KifizetesC.SelectedIndex.ToString & "', '" & ModC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(Reszlet1T.Text.ToString) & "', '" & Reszlet1D.Value.ToString & "','" & MySqlHelper.EscapeString(Reszlet2T.Text.ToString) & "', '" & Reszlet2D.Value.ToString & "','" & MySqlHelper.EscapeString(Reszlet3T.Text.ToString) & "', '" & Reszlet3D.Value.ToString & "','" & MySqlHelper.EscapeString(MegrendeloT.Text.ToString) & "', '" & MySqlHelper.EscapeString(VallalkozoT.Text.ToString) & "', '" & AtvetelC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(SzavatosságT.Text.ToString) & "', '" & MySqlHelper.EscapeString(HelyszinT.Text.ToString) & "','" & DatumD.Value.ToString & "');"
                 MysqlUtasit(sqlu)
 
+                Try
+                    LocalhostMysql.Close()
+                    LocalhostMysql.Open()
+                    With New MySqlCommand
+                        .Connection = LocalhostMysql
+                        .CommandText = "Select * from megrendeles order by megrendelesid desc limit 1;"
+                        Dim dr As MySqlDataReader = .ExecuteReader()
+                        While dr.Read()
+                            megrendelesid = dr("megrendelesid")
+                        End While
+                    End With
+                Catch ex As Exception
+                    MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Finally
+                    LocalhostMysql.Close()
+                End Try
+                ujid = megrendelesid
+                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & ujid.ToString & "' );"
+                MysqlUtasit(sqlu)
 
                 ' Both lists are rebuilt with the blank item first and the same ordered query,
                 ' which keeps their indexes aligned.
@@ -282,6 +289,7 @@ Partial Public Class megrendeles
                 ' selected ProjektidC item.
                 sqlu = "update megrendeles set `hivatkozas` = '" & HivatkozasC.SelectedIndex.ToString & "', `foliaid` = '" & FoliaC.SelectedIndex.ToString & "', `kezdes` = '" & KezdesD.Value.ToString & "', `befejezes`  = '" & BefejezesD.Value.ToString & "', `netto`  = '" & MySqlHelper.EscapeString(NettoT.Text.ToString) & "', `afa`  = '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', `kifizetes` = '" & KifizetesC.SelectedIndex.ToString & "', `mod`  = '" & ModC.SelectedIndex.ToString & "', `reszlet1` = '" & MySqlHelper.EscapeString(Reszlet1T.Text.ToString) & "', `reszlet1d` = '" & Reszlet1D.Value.ToString & "', `reszlet2`  = '" & MySqlHelper.EscapeString(Reszlet2T.Text.ToString) & "', `reszlet2d` = '" & Reszlet2D.Value.ToString & "', `reszlet3` = '" & MySqlHelper.EscapeString(Reszlet3T.Text.ToString) & "', `reszlet3d` = '" & Reszlet3D.Value.ToString & "', `megrendelo` = '" & MySqlHelper.EscapeString(MegrendeloT.Text.ToString) & "', `vallakozo` = '" & MySqlHelper.EscapeString(VallalkozoT.Text.ToString) & "', `atvetel` = '" & AtvetelC.SelectedIndex.ToString & "', `szavatossag` = '" & MySqlHelper.EscapeString(SzavatosságT.Text.ToString) & "', `helyszin` = '" & MySqlHelper.EscapeString(HelyszinT.Text.ToString) & "', `datum`  = '" & DatumD.Value.ToString & "' where megrendelesid = '" & megrendelesid.ToString & "'"
                 MysqlUtasit(sqlu)
+                update = False
 
             End If
             feltolt = False
