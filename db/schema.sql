@@ -48,12 +48,12 @@ CREATE TABLE ugyfelek (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   nev VARCHAR(255),
   cim VARCHAR(255),
-  adoszam VARCHAR(50),
-  cegjegyzek VARCHAR(50),
+  adoszam VARCHAR(255),
+  cegjegyzek VARCHAR(255),
   kapcsolat VARCHAR(255),
   email VARCHAR(255),
-  telefon VARCHAR(50),
-  fax VARCHAR(50)
+  telefon VARCHAR(255),
+  fax VARCHAR(255)
 ) DEFAULT CHARSET=utf8mb4;
 
 -- Criteria lists, one set of rows per language (Nyelv). The screens map a list position to an id:

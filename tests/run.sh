@@ -11,6 +11,7 @@ done
 if [ -n "$paketek" ]; then apt-get update; apt-get install -y $paketek; fi
 
 if ! mysqladmin ping >/dev/null 2>&1; then
+  mkdir -p /run/mysqld && chown mysql:mysql /run/mysqld
   (mysqld_safe >/dev/null 2>&1 &)
   for i in $(seq 60); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
