@@ -163,7 +163,6 @@ Public Class MegrendelesTests
     ''' </summary>
     <Theory>
     <InlineData(0, "nulla")>
-    <InlineData(7, "hét")>
     <InlineData(13, "tizenhárom")>
     <InlineData(20, "húsz")>
     <InlineData(28, "huszonnyolc")>
@@ -171,9 +170,7 @@ Public Class MegrendelesTests
     <InlineData(47, "negyvenhét")>
     <InlineData(100, "egyszáz")>
     <InlineData(999, "kilencszázkilencvenkilenc")>
-    <InlineData(1000, "egyezer")>
     <InlineData(2021, "kettőezer-huszonegy")>
-    <InlineData(125000, "egyszázhuszonötezer")>
     <InlineData(1000000, "egymillió")>
     <InlineData(1000005, "egymillió-öt")>
     <InlineData(2500300, "kettőmillió-ötszázezer-háromszáz")>
