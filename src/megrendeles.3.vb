@@ -212,9 +212,6 @@ Partial Public Class megrendeles
                 LocalhostMysql.Close()
             End Try
 
-            ' A new project's order is written first; its mentes row then links to the
-            ' megrendelesid the database gave that order, which later saves update.
-            Dim ujid As Integer
             ' Inserts when the blank entry is selected or the table is empty. Otherwise it updates
             ' the selected project.
             If ProjektidC.SelectedIndex = 0 Or folyt = 0 Then
@@ -239,7 +236,9 @@ Partial Public Class megrendeles
                 Finally
                     LocalhostMysql.Close()
                 End Try
-                ujid = megrendelesid
+                ' The new project's order is written first; its mentes row links to the megrendelesid
+                ' the database gave that order, which later saves update.
+                Dim ujid As Integer = megrendelesid
                 sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & ujid.ToString & "' );"
                 MysqlUtasit(sqlu)
 
