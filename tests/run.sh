@@ -20,10 +20,11 @@ if [ -z "$(mysql -N solvalor -e 'SHOW TABLES')" ]; then mysql solvalor < db/sche
 
 bash stubs/pdf-printer.sh
 
-export DISPLAY=${DISPLAY:-:99}
-if [ ! -e "/tmp/.X${DISPLAY#:}-lock" ]; then
-  (Xvfb "$DISPLAY" -screen 0 1600x1000x24 >/dev/null 2>&1 &)
-  sleep 2
+export DISPLAY=:99
+if ! pgrep -f "Xvfb :99" >/dev/null; then
+  rm -f /tmp/.X99-lock /tmp/.X11-unix/X99
+  (Xvfb :99 -screen 0 1600x1000x24 >/dev/null 2>&1 &)
+  for i in $(seq 30); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 1; done
 fi
 pgrep -x openbox >/dev/null || (openbox >/dev/null 2>&1 &)
 
