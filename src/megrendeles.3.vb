@@ -238,8 +238,7 @@ Partial Public Class megrendeles
                 End Try
                 ' The new project's order is written first; its mentes row links to the megrendelesid
                 ' the database gave that order, which later saves update.
-                Dim ujid As Integer = megrendelesid
-                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & ujid.ToString & "' );"
+                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & megrendelesid.ToString & "' );"
                 MysqlUtasit(sqlu)
 
                 ' Both lists are rebuilt with the blank item first and the same ordered query,
