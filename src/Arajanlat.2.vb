@@ -162,6 +162,7 @@ Partial Public Class arajanlat
             "telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', " & _
             "fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
             osztalyok.MysqlUtasit(sqlu)
+            UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If
     End Sub
 

@@ -190,6 +190,7 @@ Public Class Fokepernyo
         toltes.Visible = True
         tanacsadas.MdiParent = Me
         tanacsadas.Show()
+        toltes.Visible = False
     End Sub
 
     'Árajánlat

@@ -167,7 +167,7 @@ Public Class Foliavago
             gr.Clear(picResult.BackColor)
             ' Width-0 pens draw one pixel wide whatever the 20x scale.
             gr.ScaleTransform(20, 20)
-            scale = CSng(picResult.Height / 20)
+            scale = CSng(bm.Height / 20)
 
             ' Draw squares on the background.
             pnNormal = New Pen(Color.White, 0)
@@ -377,9 +377,9 @@ Public Class Foliavago
                 i = utolsoidMentes + 1
                 For Each sor As DataGridViewRow In uvegmeretekD.Rows
                     If Not sor.IsNewRow Then
-                        ' An empty cell has Value Nothing, so ToString throws. Every cell,
-                        ' including info, must be filled.
-                        sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & SqlSzoveg(sor.Cells(0).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(1).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(2).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(3).Value.ToString) & "', '" & ujidMentes & "');"
+                        ' An empty cell has Value Nothing, so ToString throws: width, height and
+                        ' count must be filled; an empty note is saved as an empty note.
+                        sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & SqlSzoveg(sor.Cells(0).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(1).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(2).Value.ToString) & "', '" & SqlSzoveg(Convert.ToString(sor.Cells(3).Value)) & "', '" & ujidMentes & "');"
                         MysqlUtasit(sqlu)
                     End If
                 Next
@@ -402,7 +402,7 @@ Public Class Foliavago
                         szelesseg = sor.Cells(0).Value
                         hosszusag = sor.Cells(1).Value
                         darabszam = sor.Cells(2).Value
-                        info = sor.Cells(3).Value
+                        info = Convert.ToString(sor.Cells(3).Value)
                         sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & szelesseg.ToString & "', '" & hosszusag.ToString & "', '" & darabszam.ToString & "', '" & SqlSzoveg(info.ToString) & "', '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "');"
                         MysqlUtasit(sqlu)
                     End If

@@ -46,9 +46,9 @@ Partial Public Class tanacsadas
             'Adatok beküldése mysql-be
             If ProjektidC.SelectedIndex() = 0 Or mentesid = 0 Then
                 ' Combobox choices are stored as their SelectedIndex, so an unselected box saves
-                ' -1. Free-text fields are escaped. The column list and the value list must stay
+                ' -1; the customer is stored as its id. Free-text fields are escaped. The column list and the value list must stay
                 ' in the same order.
-                sqlu = "insert into mentes(nev, uvegrendszer, belatasvedelem, fenyszures, energiavedelem, megjelenes, biztonsag, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, idotartam, hutoteljesitmeny, felvettenergia, aramara) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', '" & UvegrendszerC.SelectedIndex.ToString() & "', '" & BelatasvedelemC.SelectedIndex.ToString() & "', '" & FenyszuresC.SelectedIndex.ToString & "', '" & EnergiavedelemC.SelectedIndex.ToString & "', '" & MegjelenesC.SelectedIndex.ToString() & "', '" & BiztonsagC.SelectedIndex.ToString() & "', '" & UgyfelidC.SelectedIndex.ToString() & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', '" & IdotartamC.SelectedIndex.ToString() & "', '" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "');"
+                sqlu = "insert into mentes(nev, uvegrendszer, belatasvedelem, fenyszures, energiavedelem, megjelenes, biztonsag, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, idotartam, hutoteljesitmeny, felvettenergia, aramara) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', '" & UvegrendszerC.SelectedIndex.ToString() & "', '" & BelatasvedelemC.SelectedIndex.ToString() & "', '" & FenyszuresC.SelectedIndex.ToString & "', '" & EnergiavedelemC.SelectedIndex.ToString & "', '" & MegjelenesC.SelectedIndex.ToString() & "', '" & BiztonsagC.SelectedIndex.ToString() & "', '" & Val(UgyfelidC.SelectedItem).ToString() & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', '" & IdotartamC.SelectedIndex.ToString() & "', '" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "');"
                 MysqlUtasit(sqlu)
 
                 ' Both lists are rebuilt with a blank entry at index 0 and then filled by the same
@@ -155,7 +155,7 @@ Partial Public Class tanacsadas
                 Dim besugarzott_feluletek_id() As Integer 'Primary Key
                 Dim besugarzott_feluletek_tajolas() As String 'Tajolás
                 Dim besugarzott_feluletek_dolesszog() As Integer 'Dőlésszög
-                Dim besugarzott_feluletek_felulet() As Integer 'Felület
+                Dim besugarzott_feluletek_felulet() As Double 'Felület
                 Dim besugarzott_feluletek_energia() As Integer 'Energia
 
                 'Lekérdezett adatok kiírása tömbbe
@@ -265,7 +265,7 @@ Partial Public Class tanacsadas
 
                 ' The row is matched by the id shown in ProjektidC. This branch is reached only
                 ' when that list has a real id selected, not the blank entry at index 0.
-                sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', uvegrendszer='" & UvegrendszerC.SelectedIndex.ToString() & "', belatasvedelem='" & BelatasvedelemC.SelectedIndex.ToString() & "', fenyszures= '" & FenyszuresC.SelectedIndex.ToString() & "', energiavedelem='" & EnergiavedelemC.SelectedIndex.ToString() & "', megjelenes='" & MegjelenesC.SelectedIndex.ToString() & "', biztonsag='" & BiztonsagC.SelectedIndex.ToString() & "', ugyfel='" & UgyfelidC.SelectedIndex.ToString() & "', epulet='" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', cim='" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', leiras='" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', projektcelja='" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', megjegyzes='" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', idotartam='" & IdotartamC.SelectedIndex.ToString() & "', hutoteljesitmeny='" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', felvettenergia='" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', aramara='" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "' where id = '" & ProjektidC.SelectedItem.ToString() & "';"
+                sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', uvegrendszer='" & UvegrendszerC.SelectedIndex.ToString() & "', belatasvedelem='" & BelatasvedelemC.SelectedIndex.ToString() & "', fenyszures= '" & FenyszuresC.SelectedIndex.ToString() & "', energiavedelem='" & EnergiavedelemC.SelectedIndex.ToString() & "', megjelenes='" & MegjelenesC.SelectedIndex.ToString() & "', biztonsag='" & BiztonsagC.SelectedIndex.ToString() & "', ugyfel='" & Val(UgyfelidC.SelectedItem).ToString() & "', epulet='" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', cim='" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', leiras='" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', projektcelja='" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', megjegyzes='" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', idotartam='" & IdotartamC.SelectedIndex.ToString() & "', hutoteljesitmeny='" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', felvettenergia='" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', aramara='" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "' where id = '" & ProjektidC.SelectedItem.ToString() & "';"
                 MysqlUtasit(sqlu)
 
                 ' The project's child rows are deleted before the copy below. The saved lists are
@@ -332,7 +332,7 @@ Partial Public Class tanacsadas
                 Dim besugarzott_feluletek_mentes_id() As Integer
                 Dim besugarzott_feluletek_tajolas() As String 'Tajolás
                 Dim besugarzott_feluletek_dolesszog() As Integer 'Dőlésszög
-                Dim besugarzott_feluletek_felulet() As Integer 'Felület
+                Dim besugarzott_feluletek_felulet() As Double 'Felület
                 Dim besugarzott_feluletek_energia() As Integer 'Energia
 
                 'Lekérdezett adatok kiírása tömbbe

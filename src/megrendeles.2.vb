@@ -147,10 +147,10 @@ Partial Public Class megrendeles
             ' raises SelectedIndexChanged, which loads that row's details back into the fields.
             UgyfelC.SelectedIndex = UgyfelC.Items.Count - 1
         Else
-            ' The lists are not rebuilt after an update, so the existing list items stay
-            ' unchanged.
+            ' The lists are not rebuilt after an update; the chosen entry takes the saved name.
             sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
             Call MysqlUtasit(sqlu)
+            UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If
 
 

@@ -53,7 +53,7 @@ Partial Public Class megrendeles
                             .CommandText = "Select * from mentes where id = '" & MySqlHelper.EscapeString(ProjektidC.SelectedItem.ToString) & "' limit 1;"
                             Dim dr As MySqlDataReader = .ExecuteReader()
                             While dr.Read()
-                                ' The stored customer value is used as a UgyfelC index.
+                                ' The stored customer id is looked up in UgyfelidC below.
                                 Ugyfelid = dr("ugyfel").ToString
                                 EpuletT.Text = dr("epulet").ToString
                                 EpuletCimT.Text = dr("cim").ToString
@@ -147,7 +147,7 @@ Partial Public Class megrendeles
 
                     End If
 
-                    UgyfelC.SelectedIndex = Ugyfelid
+                    UgyfelC.SelectedIndex = Math.Max(0, UgyfelidC.Items.IndexOf(Ugyfelid))
 
                 End If
                 letolt = False
@@ -238,7 +238,7 @@ Partial Public Class megrendeles
                 End Try
                 ' The new project's order is written first; its mentes row links to the megrendelesid
                 ' the database gave that order, which later saves update.
-                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & UgyfelidC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & megrendelesid.ToString & "' );"
+                sqlu = "insert into mentes(nev, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, megrendelesid) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "','" & Val(UgyfelidC.SelectedItem).ToString & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', '" & megrendelesid.ToString & "' );"
                 MysqlUtasit(sqlu)
 
                 ' Both lists are rebuilt with the blank item first and the same ordered query,
@@ -280,7 +280,7 @@ Partial Public Class megrendeles
                 ' Sets the flag that makes ProjektC_SelectedIndexChanged skip its work.
                 update = True
 
-                sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "', ugyfel = '" & UgyfelidC.SelectedIndex.ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "'   where id = '" & MySqlHelper.EscapeString(ProjektidC.SelectedItem.ToString) & "';"
+                sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "', ugyfel = '" & Val(UgyfelidC.SelectedItem).ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "'   where id = '" & MySqlHelper.EscapeString(ProjektidC.SelectedItem.ToString) & "';"
                 MysqlUtasit(sqlu)
 
                 ' Updates the order linked by megrendelesid from the last load, not by the

@@ -234,6 +234,7 @@ Partial Public Class tanacsadas
         Else
             sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & UgyfelidC.SelectedItem.ToString & "';"
             MysqlUtasit(sqlu)
+            UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If
     End Sub
 
@@ -397,7 +398,7 @@ Partial Public Class tanacsadas
             If besugarzottV = 0 Then
                 Dim energia As Integer
                 Dim felulet As String
-                energia = readerenergiamennyiseg * CInt(FeluletT.Text)
+                energia = readerenergiamennyiseg * FeluletT.Text
                 felulet = FeluletT.Text.Replace(",", ".")
                 sqlu = "Insert into besugarzott_feluletek(tajolas, dolesszog, felulet, energia) values(@p0, @p1, @p2, @p3);"
                 parameteresUtasit(sqlu, TajolasC.SelectedItem.ToString, DolesszogC.SelectedItem.ToString, felulet, energia.ToString)

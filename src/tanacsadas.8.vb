@@ -71,7 +71,7 @@ Partial Public Class tanacsadas
                     EnergiavedelemC.SelectedIndex = energved
                     MegjelenesC.SelectedIndex = megjel
                     BiztonsagC.SelectedIndex = bizt
-                    UgyfelC.SelectedIndex = ugyfel
+                    UgyfelC.SelectedIndex = Math.Max(0, UgyfelidC.Items.IndexOf(ugyfel))
 
                     ' The working tables carry no project key, so they are emptied before the
                     ' saved rows of the chosen project are copied in.
@@ -142,7 +142,7 @@ Partial Public Class tanacsadas
                     oldalrend = 0
                     Dim tajolas() As String
                     Dim dolesszog() As Integer
-                    Dim felulet() As Integer
+                    Dim felulet() As Double
                     Dim energia() As Integer
 
                     Try
@@ -178,7 +178,7 @@ Partial Public Class tanacsadas
 
                     For sor As Integer = 1 To oldalrend
                         ' Only tajolas is text and needs escaping; the other three values are
-                        ' Integers and cannot carry quotes.
+                        ' numbers and cannot carry quotes.
                         sql = "insert into besugarzott_feluletek(tajolas,dolesszog,felulet,energia) values('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(tajolas(sor).ToString) & "', '" & dolesszog(sor).ToString & "', '" & felulet(sor).ToString & "', '" & energia(sor).ToString & "');"
                         osztalyok.MysqlUtasit(sql)
                         feltolt_energia()
@@ -230,6 +230,8 @@ Partial Public Class tanacsadas
                     ' is reset.
                     Dim sql As String
                     sql = "delete from besugarzott_feluletek;"
+                    osztalyok.MysqlUtasit(sql)
+                    sql = "delete from besugarzott_feluletek_teli;"
                     osztalyok.MysqlUtasit(sql)
                     feltolt_energia()
 
@@ -290,7 +292,7 @@ Partial Public Class tanacsadas
                 osztalyok.ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
 
                 ' Setting index 0 here raises ProjektC_SelectedIndexChanged, which runs its
-                ' blank-entry branch and empties the summer surface and selected film tables too,
+                ' blank-entry branch and empties the surface and selected film tables too,
                 ' unless update or feltolt is True.
                 ProjektC.SelectedIndex = 0
                 UvegrendszerC.SelectedIndex = 0

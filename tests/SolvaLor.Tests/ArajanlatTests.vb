@@ -135,6 +135,48 @@ Public Class ArajanlatTests
     End Sub
 
     <Fact>
+    Public Sub Customers_RenamedOneKeepsItsNewName()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Kovács Bt.');")
+                   Dim ablak = Megnyit()
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfelC.Text = "Kovács és Társa Bt."
+                   ablak.UgyfelmentesG.PerformClick()
+                   ablak.UgyfelC.SelectedIndex = 0
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.TelefonT.Text = "+36 1 234 5678"
+                   ablak.UgyfelmentesG.PerformClick()
+                   Assert.Equal("Kovács és Társa Bt.", ablak.UgyfelC.Text)
+                   Assert.Equal({"Kovács és Társa Bt."}, Lekerdez("select nev from ugyfelek;"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Project_KeepsItsCustomerAndFilmsWhenAnEarlierCustomerIsDeleted()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Első Kft.'), ('Második Kft.'), ('Harmadik Kft.');")
+                   Dim ablak = Megnyit()
+                   Kitolt(ablak)
+                   Hozzaad(ablak, "Bronz 35")
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 3
+                   ablak.ProjektC.Text = "Harmadik boltja"
+                   Using figyelo As New Uzenetfigyelo()
+                       ablak.MentesG.PerformClick()
+                   End Using
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfeltorlesG.PerformClick()
+                   ablak.ProjektC.SelectedIndex = 0
+                   ablak.ProjektC.SelectedIndex = 1
+                   Assert.Equal("Harmadik Kft.", ablak.UgyfelC.Text)
+                   Assert.StartsWith("Bronz 35 ", Assert.Single(Arak(ablak)))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Project_SavedWithFilms_ChangedLoadedAndDeleted()
         Futtat(Sub()
                    Alaphelyzet()

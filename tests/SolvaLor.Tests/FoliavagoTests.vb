@@ -37,6 +37,10 @@ Public Class FoliavagoTests
                    ' Stripes of 82 (52, 52, 32 wide), 42 (32, 32) and 22 (102): 146 long.
                    Assert.Equal({"146", "14804", "6"}, {ablak.osszesfoliahossz.Text, ablak.osszesfoliaterulet.Text, ablak.uvegekszama.Text})
                    Assert.Equal(New Size(150 * 20 + 5, CInt((146 + 1.5) * 20)), ablak.picResult.Image.Size)
+                   ' The grid's line at 100 cm runs below the last stripe, and the panel scrolls to the plan's corner.
+                   Dim kep As Bitmap = ablak.picResult.Image
+                   Assert.Contains(Color.White.ToArgb(), Enumerable.Range(1998, 4).Select(Function(x) kep.GetPixel(x, kep.Height - 5).ToArgb()))
+                   Assert.True(ablak.SplitContainer1.Panel2.DisplayRectangle.Contains(ablak.picResult.Bounds))
                End Sub)
     End Sub
 
@@ -71,6 +75,28 @@ Public Class FoliavagoTests
                        ablak.MentesG.PerformClick()
                        Assert.Equal("Projektnév nem lehet üres!", figyelo.Szovegek.Last())
                    End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Project_PaneWithoutNoteIsSavedNewAndChanged()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Dim ablak = Megnyit()
+                   ablak.uvegmeretekD.Rows.Add("70", "100", "2", "nappali")
+                   ablak.uvegmeretekD.Rows.Add("40", "55", "3")
+                   ablak.ProjektC.Text = "Nagy iroda"
+                   Using figyelo As New Uzenetfigyelo()
+                       ablak.MentesG.PerformClick()
+                       ablak.ProjektC.SelectedIndex = 0
+                       ablak.ProjektC.SelectedIndex = 1
+                       CType(ablak.uvegmeretekD.DataSource, DataTable).Rows.Add("12", "28", "4")
+                       ablak.MentesG.PerformClick()
+                       Assert.Equal({"Mentés sikeres!", "Mentés sikeres!"}, figyelo.Szovegek)
+                   End Using
+                   ablak.ProjektC.SelectedIndex = 0
+                   ablak.ProjektC.SelectedIndex = 1
+                   Assert.Equal({"70 100 2 nappali", "40 55 3 ", "12 28 4 "}, Racs(ablak))
                End Sub)
     End Sub
 

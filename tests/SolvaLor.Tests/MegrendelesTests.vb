@@ -83,6 +83,47 @@ Public Class MegrendelesTests
     End Sub
 
     <Fact>
+    Public Sub Customers_RenamedOneKeepsItsNewName()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Kovács Bt.');")
+                   Dim ablak = Megnyit()
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfelC.Text = "Kovács és Társa Bt."
+                   ablak.UgyfelmentesG.PerformClick()
+                   ablak.UgyfelC.SelectedIndex = 0
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.TelefonT.Text = "+36 1 234 5678"
+                   ablak.UgyfelmentesG.PerformClick()
+                   Assert.Equal("Kovács és Társa Bt.", ablak.UgyfelC.Text)
+                   Assert.Equal({"Kovács és Társa Bt."}, Lekerdez("select nev from ugyfelek;"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Project_KeepsItsCustomerWhenAnEarlierCustomerIsDeleted()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Első Kft.'), ('Második Kft.'), ('Harmadik Kft.');")
+                   Dim ablak = Megnyit()
+                   ablak.NettoT.Text = "10000"
+                   ablak.AfaT.Text = "27"
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 3
+                   ablak.ProjektC.Text = "Harmadik irodája"
+                   Using figyelo As New Uzenetfigyelo()
+                       ablak.MentesG.PerformClick()
+                   End Using
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfeltorlesG.PerformClick()
+                   ablak.ProjektC.SelectedIndex = 0
+                   ablak.ProjektC.SelectedIndex = 1
+                   Assert.Equal("Harmadik Kft.", ablak.UgyfelC.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Project_SavedWithItsOrder_ChangedLoadedAndDeleted()
         Futtat(Sub()
                    Alaphelyzet()

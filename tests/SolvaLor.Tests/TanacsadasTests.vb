@@ -37,6 +37,9 @@ Public Class TanacsadasTests
                    Assert.Equal(7, Nevek(ablak.FoliakD).Length)
                    Assert.Equal("Biztonsági 100", Nevek(ablak.FoliakD)(0))
                    Assert.False(SolvaLor.My.MyProject.Forms.Fokepernyo.toltes.Visible)
+                   ' A second click on the picture, with the screen open, hides the loading picture too.
+                   Kattint(SolvaLor.My.MyProject.Forms.Fokepernyo.PictureBox1)
+                   Assert.False(SolvaLor.My.MyProject.Forms.Fokepernyo.toltes.Visible)
                End Sub)
     End Sub
 
@@ -119,6 +122,48 @@ Public Class TanacsadasTests
     End Sub
 
     <Fact>
+    Public Sub Customers_RenamedOneKeepsItsNewName()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Kovács Bt.');")
+                   Dim ablak = Megnyit()
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfelC.Text = "Kovács és Társa Bt."
+                   ablak.UgyfelmentesG.PerformClick()
+                   ablak.UgyfelC.SelectedIndex = 0
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.TelefonT.Text = "+36 1 234 5678"
+                   ablak.UgyfelmentesG.PerformClick()
+                   Assert.Equal("Kovács és Társa Bt.", ablak.UgyfelC.Text)
+                   Assert.Equal({"Kovács és Társa Bt."}, Lekerdez("select nev from ugyfelek;"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Project_KeepsItsCustomerAndFilmsWhenAnEarlierCustomerIsDeleted()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("insert into ugyfelek(nev) values('Első Kft.'), ('Második Kft.'), ('Harmadik Kft.');")
+                   Dim ablak = Megnyit()
+                   Kivalaszt(ablak, "Bronz 35")
+                   ablak.HozzaadG.PerformClick()
+                   ablak.TabControl1.SelectedTab = ablak.TabPage2
+                   ablak.UgyfelC.SelectedIndex = 3
+                   ablak.ProjektC.Text = "Harmadik háza"
+                   Using figyelo As New Uzenetfigyelo()
+                       ablak.MentesG.PerformClick()
+                   End Using
+                   ablak.UgyfelC.SelectedIndex = 1
+                   ablak.UgyfeltorlesG.PerformClick()
+                   ablak.ProjektC.SelectedIndex = 0
+                   ablak.ProjektC.SelectedIndex = 1
+                   Assert.Equal("Harmadik Kft.", ablak.UgyfelC.Text)
+                   Assert.Equal({"Bronz 35"}, ablak.KivalasztottfoliakD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value.ToString()))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Surfaces_EnergyFromIrradiationTableWithWinterRowAndTotals()
         Futtat(Sub()
                    Alaphelyzet()
@@ -180,6 +225,29 @@ Public Class TanacsadasTests
     End Sub
 
     <Fact>
+    Public Sub Surfaces_DecimalAreaGivesItsEnergyAndComesBackFromTheProject()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Dim ablak = Megnyit()
+                   ablak.TabControl1.SelectedTab = ablak.TabPage3
+                   ablak.TajolasC.SelectedItem = "S"
+                   ablak.DolesszogC.SelectedItem = "0"
+                   ablak.IdotartamC.SelectedIndex = 1
+                   ablak.FeluletT.Text = "2.5"
+                   ablak.HozzaadEnergiaG.PerformClick()
+                   ' Yearly S 0°: 1250 kWh/m², winter 350.
+                   Assert.Equal({"2.5", "3125", "875"}, {ablak.teruletoL.Text, ablak.besugarzotto.Text, ablak.besugarzottotel.Text})
+                   ablak.ProjektC.Text = "Terasz"
+                   Using figyelo As New Uzenetfigyelo()
+                       ablak.MentesG.PerformClick()
+                   End Using
+                   ablak.ProjektC.SelectedIndex = 0
+                   ablak.ProjektC.SelectedIndex = 1
+                   Assert.Equal({"2.5", "3125", "875"}, {ablak.teruletoL.Text, ablak.besugarzotto.Text, ablak.besugarzottotel.Text})
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Project_SavedWithFilmsAndSurfaces_ChangedLoadedAndDeleted()
         Futtat(Sub()
                    Alaphelyzet()
@@ -215,7 +283,8 @@ Public Class TanacsadasTests
                        Assert.Equal({"Mentés sikeres!", "Mentés sikeres!"}, figyelo.Szovegek)
 
                        ablak.ProjektC.SelectedIndex = 0
-                       Assert.Equal({"", "0", "0"}, {ablak.EpuletT.Text, ablak.besugarzotto.Text, ablak.KivalasztottfoliakD.RowCount.ToString()})
+                       Assert.Equal({"", "0", "0", "0"}, {ablak.EpuletT.Text, ablak.besugarzotto.Text, ablak.besugarzottotel.Text, ablak.KivalasztottfoliakD.RowCount.ToString()})
+                       Assert.Empty(Lekerdez("select id from besugarzott_feluletek_teli;"))
                        ablak.ProjektC.SelectedIndex = 1
                        Assert.Equal({"Irodaház B", "35", "3"}, {ablak.EpuletT.Text, ablak.HutoenergiaT.Text, ablak.FenyszuresC.SelectedIndex.ToString()})
                        Assert.Equal({"Ezüst 20", "Bronz 35"}, ablak.KivalasztottfoliakD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value.ToString()))
