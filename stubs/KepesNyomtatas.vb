@@ -21,14 +21,14 @@ Friend Class KepesNyomtatas
 
     Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
         papir = nyomtato.OnStartPage(document, e)
-        lap = New Bitmap(e.PageBounds.Width * 2, e.PageBounds.Height * 2)
-        ' One pixel of a 100 dpi bitmap is 1/100 inch, the printer's unit, and fonts are sized at
-        ' 100 dpi; the doubled scale draws them at 200 dpi.
+        lap = New Bitmap(e.PageBounds.Width, e.PageBounds.Height)
+        ' One pixel of a 100 dpi bitmap is 1/100 inch, the printer's unit. The page is drawn
+        ' unscaled: under a scale transform Mono gives the empty lines of a text less than their
+        ' height.
         lap.SetResolution(100, 100)
         rajz = Graphics.FromImage(lap)
         rajz.Clear(Color.White)
         rajz.PageUnit = GraphicsUnit.Pixel
-        rajz.ScaleTransform(2, 2)
         Return rajz
     End Function
 

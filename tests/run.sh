@@ -5,7 +5,7 @@ set -e
 cd "$(dirname "$0")/.."
 export DEBIAN_FRONTEND=noninteractive
 paketek=""
-for p in mono-complete xvfb openbox mariadb-server cups printer-driver-cups-pdf poppler-utils; do
+for p in mono-complete xvfb openbox mariadb-server cups printer-driver-cups-pdf poppler-utils fonts-crosextra-carlito python3-fonttools; do
   dpkg -s "$p" >/dev/null 2>&1 || paketek="$paketek $p"
 done
 if [ -n "$paketek" ]; then apt-get update; apt-get install -y $paketek; fi
@@ -19,6 +19,7 @@ mysql -e "CREATE DATABASE IF NOT EXISTS solvalor; CREATE USER IF NOT EXISTS 'sol
 if [ -z "$(mysql -N solvalor -e 'SHOW TABLES')" ]; then mysql solvalor < db/schema.sql; fi
 
 bash stubs/pdf-printer.sh
+bash stubs/calibri-font.sh
 
 export DISPLAY=:99
 if ! pgrep -f "Xvfb :99" >/dev/null; then
