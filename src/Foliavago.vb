@@ -425,6 +425,15 @@ Public Class Foliavago
                 If ProjektC.SelectedIndex <> 0 Then
                     sqlu = "Select mentes_optimizalas.szelesseg, mentes_optimizalas.hosszusag, mentes_optimizalas.darabszam, mentes_optimizalas.info from mentes_optimizalas where mentesid = '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "' ;"
                     MysqlDGV(sqlu, uvegmeretekD)
+                    ' Mono's DataGridView throws when a user adds a row to a grid bound to a table,
+                    ' so the loaded sizes are copied into the grid's own rows.
+                    Dim meretek As DataTable = uvegmeretekD.DataSource
+                    If meretek IsNot Nothing Then
+                        uvegmeretekD.DataSource = Nothing
+                        For Each meret As DataRow In meretek.Rows
+                            uvegmeretekD.Rows.Add(meret.ItemArray)
+                        Next
+                    End If
 
                 Else
                     ProjektC.SelectedIndex = 0

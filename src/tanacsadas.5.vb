@@ -704,7 +704,7 @@ Partial Public Class tanacsadas
             ' The energy table's stripes start at 0, so the first surface row is white and the
             ' second shaded, the reverse of the film tables.
             Dim szin = 0
-            Dim Foliasor As Integer = 0
+            Dim Foliasor As Double = 0
 
             Try
                 szin = 0
@@ -727,10 +727,8 @@ Partial Public Class tanacsadas
 
                         ev.Graphics.DrawString((readerna3w("tajolas")).ToString, New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 50, 16), right_aligned_style)
                         ev.Graphics.DrawString(((readerna3w("dolesszog")).ToString + " °"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(130, y_poszicio, 80, 16), right_aligned_style)
-                        ' Integer + String adds numerically. The text is converted to Double and
-                        ' the sum is rounded back to Integer on every row. Two surfaces of 1.4 m²
-                        ' give 1, then 2, not the 3 that rounding the exact 2.8 would give.
-                        ' Foliasor is used again as the total area in the winter balance.
+                        ' Double + String adds numerically, so decimal areas are summed as they
+                        ' are. Foliasor is used again as the total area in the winter balance.
                         Foliasor = Foliasor + (readerna3w("felulet")).ToString
                         ev.Graphics.DrawString(((readerna3w("felulet")).ToString & " m²"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(210, y_poszicio, 80, 16), right_aligned_style)
                         ev.Graphics.DrawString(((readerna3w("energia")).ToString & " kW / év"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(580, y_poszicio, 170, 16), right_aligned_style)

@@ -90,7 +90,8 @@ Public Class FoliavagoTests
                        ablak.MentesG.PerformClick()
                        ablak.ProjektC.SelectedIndex = 0
                        ablak.ProjektC.SelectedIndex = 1
-                       CType(ablak.uvegmeretekD.DataSource, DataTable).Rows.Add("12", "28", "4")
+                       ' A pane added to a loaded project goes into the grid's own rows, as a user's does.
+                       ablak.uvegmeretekD.Rows.Add("12", "28", "4")
                        ablak.MentesG.PerformClick()
                        Assert.Equal({"Mentés sikeres!", "Mentés sikeres!"}, figyelo.Szovegek)
                    End Using
