@@ -46,8 +46,8 @@ Partial Public Class tanacsadas
             'Adatok beküldése mysql-be
             If ProjektidC.SelectedIndex() = 0 Or mentesid = 0 Then
                 ' Combobox choices are stored as their SelectedIndex, so an unselected box saves
-                ' -1; the customer is stored as its id. Free-text fields are escaped. The column list and the value list must stay
-                ' in the same order.
+                ' -1; the customer is stored as its id. Free-text fields are escaped. The column
+                ' list and the value list must stay in the same order.
                 sqlu = "insert into mentes(nev, uvegrendszer, belatasvedelem, fenyszures, energiavedelem, megjelenes, biztonsag, ugyfel, epulet, cim, leiras, projektcelja, megjegyzes, idotartam, hutoteljesitmeny, felvettenergia, aramara) values('" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', '" & UvegrendszerC.SelectedIndex.ToString() & "', '" & BelatasvedelemC.SelectedIndex.ToString() & "', '" & FenyszuresC.SelectedIndex.ToString & "', '" & EnergiavedelemC.SelectedIndex.ToString & "', '" & MegjelenesC.SelectedIndex.ToString() & "', '" & BiztonsagC.SelectedIndex.ToString() & "', '" & Val(UgyfelidC.SelectedItem).ToString() & "', '" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', '" & IdotartamC.SelectedIndex.ToString() & "', '" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', '" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "');"
                 MysqlUtasit(sqlu)
 

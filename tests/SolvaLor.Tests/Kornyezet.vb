@@ -163,6 +163,39 @@ Public Module Kornyezet
     End Function
 
     ''' <summary>
+    ''' The customer at position 1, typed over with a new name and saved, keeps it: chosen again it
+    ''' shows the new name, and a later save of that customer does not write the old one back.
+    ''' </summary>
+    Public Sub UgyfelAtnevezese(ByVal ugyfel As ComboBox, ByVal telefon As TextBox, ByVal mentes As Button)
+        ugyfel.SelectedIndex = 1
+        ugyfel.Text = "Kovács és Társa Bt."
+        mentes.PerformClick()
+        ugyfel.SelectedIndex = 0
+        ugyfel.SelectedIndex = 1
+        telefon.Text = "+36 1 234 5678"
+        mentes.PerformClick()
+        Assert.Equal("Kovács és Társa Bt.", ugyfel.Text)
+        Assert.Equal({"Kovács és Társa Bt."}, Lekerdez("select nev from ugyfelek;"))
+    End Sub
+
+    ''' <summary>
+    ''' A project saved with the third of three customers loads that customer again after the first
+    ''' one is deleted.
+    ''' </summary>
+    Public Sub ProjektUgyfeleAzElsoTorleseUtan(ByVal ugyfel As ComboBox, ByVal ugyfelTorles As Button, ByVal projekt As ComboBox, ByVal mentes As Button)
+        ugyfel.SelectedIndex = 3
+        projekt.Text = "Harmadik projektje"
+        Using figyelo As New Uzenetfigyelo()
+            mentes.PerformClick()
+        End Using
+        ugyfel.SelectedIndex = 1
+        ugyfelTorles.PerformClick()
+        projekt.SelectedIndex = 0
+        projekt.SelectedIndex = 1
+        Assert.Equal("Harmadik Kft.", ugyfel.Text)
+    End Sub
+
+    ''' <summary>
     ''' A click on a label or picture, which has no PerformClick.
     ''' </summary>
     Public Sub Kattint(ByVal vezerlo As Control)

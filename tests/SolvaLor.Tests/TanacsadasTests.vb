@@ -128,15 +128,7 @@ Public Class TanacsadasTests
                    Vegrehajt("insert into ugyfelek(nev) values('Kovács Bt.');")
                    Dim ablak = Megnyit()
                    ablak.TabControl1.SelectedTab = ablak.TabPage2
-                   ablak.UgyfelC.SelectedIndex = 1
-                   ablak.UgyfelC.Text = "Kovács és Társa Bt."
-                   ablak.UgyfelmentesG.PerformClick()
-                   ablak.UgyfelC.SelectedIndex = 0
-                   ablak.UgyfelC.SelectedIndex = 1
-                   ablak.TelefonT.Text = "+36 1 234 5678"
-                   ablak.UgyfelmentesG.PerformClick()
-                   Assert.Equal("Kovács és Társa Bt.", ablak.UgyfelC.Text)
-                   Assert.Equal({"Kovács és Társa Bt."}, Lekerdez("select nev from ugyfelek;"))
+                   UgyfelAtnevezese(ablak.UgyfelC, ablak.TelefonT, ablak.UgyfelmentesG)
                End Sub)
     End Sub
 
@@ -149,16 +141,7 @@ Public Class TanacsadasTests
                    Kivalaszt(ablak, "Bronz 35")
                    ablak.HozzaadG.PerformClick()
                    ablak.TabControl1.SelectedTab = ablak.TabPage2
-                   ablak.UgyfelC.SelectedIndex = 3
-                   ablak.ProjektC.Text = "Harmadik háza"
-                   Using figyelo As New Uzenetfigyelo()
-                       ablak.MentesG.PerformClick()
-                   End Using
-                   ablak.UgyfelC.SelectedIndex = 1
-                   ablak.UgyfeltorlesG.PerformClick()
-                   ablak.ProjektC.SelectedIndex = 0
-                   ablak.ProjektC.SelectedIndex = 1
-                   Assert.Equal("Harmadik Kft.", ablak.UgyfelC.Text)
+                   ProjektUgyfeleAzElsoTorleseUtan(ablak.UgyfelC, ablak.UgyfeltorlesG, ablak.ProjektC, ablak.MentesG)
                    Assert.Equal({"Bronz 35"}, ablak.KivalasztottfoliakD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value.ToString()))
                End Sub)
     End Sub
