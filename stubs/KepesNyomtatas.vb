@@ -14,6 +14,7 @@ Friend Class KepesNyomtatas
     Private papir As Graphics
     Private lap As Bitmap
     Private rajz As Graphics
+    Private Const arany As Single = 0.956F
 
     Public Overrides Sub OnStartPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
         nyomtato.OnStartPrint(document, e)
@@ -21,14 +22,17 @@ Friend Class KepesNyomtatas
 
     Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
         papir = nyomtato.OnStartPage(document, e)
-        lap = New Bitmap(e.PageBounds.Width, e.PageBounds.Height)
-        ' One pixel of a 100 dpi bitmap is 1/100 inch, the printer's unit. The page is drawn
-        ' unscaled: under a scale transform Mono gives the empty lines of a text less than their
-        ' height.
-        lap.SetResolution(100, 100)
+        lap = New Bitmap(CInt(e.PageBounds.Width * arany), CInt(e.PageBounds.Height * arany))
+        ' The printer's unit is 1/100 inch; the page is drawn at the scale arany on a bitmap as
+        ' much smaller. Mono spaces the lines of a text by whole units, 20 for Calibri 12 (Windows:
+        ' 20.35), but an empty line by that height divided by the scale, here 20.9: a page's mix of
+        ' text and empty lines keeps Windows' spacing, so the items that the forms place at fixed
+        ' positions fall into the blank lines left for them.
+        lap.SetResolution(100 * arany, 100 * arany)
         rajz = Graphics.FromImage(lap)
         rajz.Clear(Color.White)
         rajz.PageUnit = GraphicsUnit.Pixel
+        rajz.ScaleTransform(arany, arany)
         Return rajz
     End Function
 
