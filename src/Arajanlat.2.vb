@@ -137,7 +137,7 @@ Partial Public Class arajanlat
     Private Sub UgyfelmentesG_Click(sender As System.Object, e As System.EventArgs) Handles UgyfelmentesG.Click
         ' The blank id entry means the typed name is a new customer, so the row is inserted rather
         ' than updated. The name comes from the combo's editable text, not from a list item.
-        If UgyfelidC.SelectedIndex = 0 Then
+        If UgyfelidC.SelectedIndex <= 0 Then
             sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) " & _
             "values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"
             osztalyok.MysqlUtasit(sqlu)

@@ -105,72 +105,72 @@ Partial Public Class arajanlat
         ' Setting Text inside its own TextChanged raises the event again when the value differs.
         ' The cleaned or "0" value is then handled by a second pass, so arosszeg can run twice for
         ' one edit.
-        If Not IsNumeric(OsszesfeluletT.Text) Then OsszesfeluletT.Text = System.Text.RegularExpressions.Regex.Replace(OsszesfeluletT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(OsszesfeluletT.Text) Then OsszesfeluletT.Text = System.Text.RegularExpressions.Regex.Replace(OsszesfeluletT.Text, "[^0-9]", "")
         If OsszesfeluletT.Text = String.Empty Then OsszesfeluletT.Text = "0"
         arosszeg()
     End Sub
     Private Sub AfaT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AfaT.TextChanged
-        If Not IsNumeric(AfaT.Text) Then AfaT.Text = System.Text.RegularExpressions.Regex.Replace(AfaT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(AfaT.Text) Then AfaT.Text = System.Text.RegularExpressions.Regex.Replace(AfaT.Text, "[^0-9]", "")
         If AfaT.Text = String.Empty Then AfaT.Text = "0"
         arosszeg()
     End Sub
     Private Sub EltavolitasT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EltavolitasT.TextChanged
-        If Not IsNumeric(EltavolitasT.Text) Then EltavolitasT.Text = System.Text.RegularExpressions.Regex.Replace(EltavolitasT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(EltavolitasT.Text) Then EltavolitasT.Text = System.Text.RegularExpressions.Regex.Replace(EltavolitasT.Text, "[^0-9]", "")
         If EltavolitasT.Text = String.Empty Then EltavolitasT.Text = "0"
         arosszeg()
     End Sub
     Private Sub RagasztasT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RagasztasT.TextChanged
-        If Not IsNumeric(RagasztasT.Text) Then RagasztasT.Text = System.Text.RegularExpressions.Regex.Replace(RagasztasT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(RagasztasT.Text) Then RagasztasT.Text = System.Text.RegularExpressions.Regex.Replace(RagasztasT.Text, "[^0-9]", "")
         If RagasztasT.Text = String.Empty Then RagasztasT.Text = "0"
         arosszeg()
     End Sub
     Private Sub ElzarasT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ElzarasT.TextChanged
-        If Not IsNumeric(ElzarasT.Text) Then ElzarasT.Text = System.Text.RegularExpressions.Regex.Replace(ElzarasT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(ElzarasT.Text) Then ElzarasT.Text = System.Text.RegularExpressions.Regex.Replace(ElzarasT.Text, "[^0-9]", "")
         If ElzarasT.Text = String.Empty Then ElzarasT.Text = "0"
         arosszeg()
     End Sub
     Private Sub EjszakaT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EjszakaT.TextChanged
-        If Not IsNumeric(EjszakaT.Text) Then EjszakaT.Text = System.Text.RegularExpressions.Regex.Replace(EjszakaT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(EjszakaT.Text) Then EjszakaT.Text = System.Text.RegularExpressions.Regex.Replace(EjszakaT.Text, "[^0-9]", "")
         If EjszakaT.Text = String.Empty Then EjszakaT.Text = "0"
         arosszeg()
     End Sub
     Private Sub FeluletT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FeluletT.TextChanged
-        If Not IsNumeric(FeluletT.Text) Then FeluletT.Text = System.Text.RegularExpressions.Regex.Replace(FeluletT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(FeluletT.Text) Then FeluletT.Text = System.Text.RegularExpressions.Regex.Replace(FeluletT.Text, "[^0-9]", "")
         If FeluletT.Text = String.Empty Then FeluletT.Text = "0"
         arosszeg()
     End Sub
     Private Sub AlpinT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlpinT.TextChanged
-        If Not IsNumeric(AlpinT.Text) Then AlpinT.Text = System.Text.RegularExpressions.Regex.Replace(AlpinT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(AlpinT.Text) Then AlpinT.Text = System.Text.RegularExpressions.Regex.Replace(AlpinT.Text, "[^0-9]", "")
         If AlpinT.Text = String.Empty Then AlpinT.Text = "0"
         arosszeg()
     End Sub
     Private Sub HetvegeT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HetvegeT.TextChanged
-        If Not IsNumeric(HetvegeT.Text) Then HetvegeT.Text = System.Text.RegularExpressions.Regex.Replace(HetvegeT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(HetvegeT.Text) Then HetvegeT.Text = System.Text.RegularExpressions.Regex.Replace(HetvegeT.Text, "[^0-9]", "")
         If HetvegeT.Text = String.Empty Then HetvegeT.Text = "0"
         arosszeg()
     End Sub
     Private Sub EgyebT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EgyebT.TextChanged
-        If Not IsNumeric(EgyebT.Text) Then EgyebT.Text = System.Text.RegularExpressions.Regex.Replace(EgyebT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(EgyebT.Text) Then EgyebT.Text = System.Text.RegularExpressions.Regex.Replace(EgyebT.Text, "[^0-9]", "")
         If EgyebT.Text = String.Empty Then EgyebT.Text = "0"
         arosszeg()
     End Sub
     Private Sub EszkozT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EszkozT.TextChanged
-        If Not IsNumeric(EszkozT.Text) Then EszkozT.Text = System.Text.RegularExpressions.Regex.Replace(EszkozT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(EszkozT.Text) Then EszkozT.Text = System.Text.RegularExpressions.Regex.Replace(EszkozT.Text, "[^0-9]", "")
         If EszkozT.Text = String.Empty Then EszkozT.Text = "0"
         arosszeg()
     End Sub
     Private Sub AllvanyT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllvanyT.TextChanged
-        If Not IsNumeric(AllvanyT.Text) Then AllvanyT.Text = System.Text.RegularExpressions.Regex.Replace(AllvanyT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(AllvanyT.Text) Then AllvanyT.Text = System.Text.RegularExpressions.Regex.Replace(AllvanyT.Text, "[^0-9]", "")
         If AllvanyT.Text = String.Empty Then AllvanyT.Text = "0"
         arosszeg()
     End Sub
     Private Sub ElzaroanyagT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ElzaroanyagT.TextChanged
-        If Not IsNumeric(ElzaroanyagT.Text) Then ElzaroanyagT.Text = System.Text.RegularExpressions.Regex.Replace(ElzaroanyagT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(ElzaroanyagT.Text) Then ElzaroanyagT.Text = System.Text.RegularExpressions.Regex.Replace(ElzaroanyagT.Text, "[^0-9]", "")
         If ElzaroanyagT.Text = String.Empty Then ElzaroanyagT.Text = "0"
         arosszeg()
     End Sub
     Private Sub KiszallasT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KiszallasT.TextChanged
-        If Not IsNumeric(KiszallasT.Text) Then KiszallasT.Text = System.Text.RegularExpressions.Regex.Replace(KiszallasT.Text, "[a-zA-Z.<>@ -+]", "")
+        If Not IsNumeric(KiszallasT.Text) Then KiszallasT.Text = System.Text.RegularExpressions.Regex.Replace(KiszallasT.Text, "[^0-9]", "")
         If KiszallasT.Text = String.Empty Then KiszallasT.Text = "0"
         arosszeg()
     End Sub

@@ -24,10 +24,12 @@ Public Class Fokepernyo
     Private Sub Fokepernyo_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
 
         'Ablakméret mentése bezáráskor
-        beallito.SaveSetting("formx", Me.Width)
-        beallito.SaveSetting("formy", Me.Height)
+        ' A minimized window saves its normal size and state.
+        Dim minimalis As Boolean = (Me.WindowState = FormWindowState.Minimized)
+        beallito.SaveSetting("formx", If(minimalis, Me.RestoreBounds.Width, Me.Width))
+        beallito.SaveSetting("formy", If(minimalis, Me.RestoreBounds.Height, Me.Height))
         ' Load reads this back and converts it to a FormWindowState.
-        beallito.SaveSetting("wstate", Me.WindowState)
+        beallito.SaveSetting("wstate", If(minimalis, FormWindowState.Normal, Me.WindowState))
 
     End Sub
 
@@ -91,12 +93,12 @@ Public Class Fokepernyo
         g.FillRectangle(ButtonBrush, New Rectangle(1, 0, TanacsadasCaption.Width - 1, TanacsadasCaption.Height - 1))
 
         'Draw the outline
-        Dim rectOutline As New Rectangle(0, 0, ErtekesitesPanel.Width - 1, ErtekesitesPanel.Height - 1)
+        Dim rectOutline As New Rectangle(0, 0, TanacsadasCaption.Width - 1, TanacsadasCaption.Height - 1)
         ' A 1-pixel DrawRectangle covers Width+1 by Height+1 pixels, hence the -1s. A 200x36
         ' caption gets an outline from 0,0 to 199,35.
         e.Graphics.DrawRectangle(OutlinePen, rectOutline)
         'Dispose the objects
-        e.Dispose()
+        ButtonBrush.Dispose()
     End Sub
 
     'Megrendelés gomb
@@ -112,8 +114,9 @@ Public Class Fokepernyo
         g.FillRectangle(ButtonBrush, New Rectangle(1, 0, MegrendelesCaption.Width - 1, MegrendelesCaption.Height - 1))
 
         'Draw the outline
-        Dim rectOutline As New Rectangle(0, 0, WebshopPanel.Width - 1, WebshopPanel.Height - 1)
+        Dim rectOutline As New Rectangle(0, 0, MegrendelesCaption.Width - 1, MegrendelesCaption.Height - 1)
         e.Graphics.DrawRectangle(OutlinePen, rectOutline)
+        ButtonBrush.Dispose()
     End Sub
 
     'Árajánlat gomb
@@ -131,6 +134,7 @@ Public Class Fokepernyo
         'Draw the outline
         Dim rectOutline As New Rectangle(0, 0, ArajanlatCaption.Width - 1, ArajanlatCaption.Height - 1)
         e.Graphics.DrawRectangle(OutlinePen, rectOutline)
+        ButtonBrush.Dispose()
     End Sub
 
     'Vágás gomb
@@ -148,6 +152,7 @@ Public Class Fokepernyo
         'Draw the outline
         Dim rectOutline As New Rectangle(0, 0, VagasCaption.Width - 1, VagasCaption.Height - 1)
         e.Graphics.DrawRectangle(OutlinePen, rectOutline)
+        ButtonBrush.Dispose()
     End Sub
 
     'Beállítások gomb
@@ -165,6 +170,7 @@ Public Class Fokepernyo
         'Draw the outline
         Dim rectOutline As New Rectangle(0, 0, BeallitasokCaption.Width - 1, BeallitasokCaption.Height - 1)
         e.Graphics.DrawRectangle(OutlinePen, rectOutline)
+        ButtonBrush.Dispose()
     End Sub
 
     'Beállítások

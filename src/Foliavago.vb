@@ -188,10 +188,12 @@ Public Class Foliavago
             Next i
 
             ' Cross the middle of the cutting stock
+            pnHighlight.Dispose()
             pnHighlight = New Pen(Color.Gray, 0)
             gr.DrawLine(pnHighlight, CSng(bin_wid / 2), 0, CSng(bin_wid / 2), CSng(bin_hgt))
 
             ' Draw line across the bottom of the bounding box.
+            pnHighlight.Dispose()
             pnHighlight = New Pen(Color.Red, 0)
             gr.DrawLine(pnHighlight, 0, bin_hgt, bin_wid, bin_hgt)
             osszesfoliahossz.Text = bin_hgt
@@ -206,7 +208,8 @@ Public Class Foliavago
 
             Next i
 
-            ' Display the result.
+            ' Display the result, releasing the previous one.
+            If picResult.Image IsNot Nothing Then picResult.Image.Dispose()
             picResult.Image = bm
 
             ' Clean up.
@@ -336,9 +339,22 @@ Public Class Foliavago
             Catch ex As Exception
                 Dim hiba As String = "M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message
                 MsgBox(hiba)
+                ' Without it an existing project would be saved again as a new one.
+                feltolt = False
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
+
+            ' Every size must be a number, or the save would stop halfway, after the project's
+            ' saved sizes were deleted.
+            For Each sor As DataGridViewRow In uvegmeretekD.Rows
+                If Not sor.IsNewRow AndAlso Not (IsNumeric(sor.Cells(0).Value) And IsNumeric(sor.Cells(1).Value) And IsNumeric(sor.Cells(2).Value)) Then
+                    feltolt = False
+                    MsgBox("Csak szám lehet!", MsgBoxStyle.Information, "Hiba")
+                    Exit Sub
+                End If
+            Next
 
             ' The blank entry or an empty table means a new mentes row is inserted.
             If (ProjektidC.SelectedIndex = 0) Or (utolsoidMentes = 0) Then
@@ -371,14 +387,17 @@ Public Class Foliavago
                 Catch ex As Exception
                     Dim hiba As String = "M2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message
                     MsgBox(hiba)
+                    ' Without the new id the sizes would be saved to no project.
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
                 i = utolsoidMentes + 1
                 For Each sor As DataGridViewRow In uvegmeretekD.Rows
                     If Not sor.IsNewRow Then
-                        ' An empty cell has Value Nothing, so ToString throws: width, height and
-                        ' count must be filled; an empty note is saved as an empty note.
+                        ' Width, height and count are filled (checked above); an empty note is
+                        ' saved as an empty note.
                         sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & SqlSzoveg(sor.Cells(0).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(1).Value.ToString) & "', '" & SqlSzoveg(sor.Cells(2).Value.ToString) & "', '" & SqlSzoveg(Convert.ToString(sor.Cells(3).Value)) & "', '" & ujidMentes & "');"
                         MysqlUtasit(sqlu)
                     End If
@@ -398,7 +417,6 @@ Public Class Foliavago
                     If Not sor.IsNewRow Then
                         Dim szelesseg, hosszusag, darabszam As Integer
                         Dim info As String
-                        ' Non-numeric cell text throws here on the Integer conversion.
                         szelesseg = sor.Cells(0).Value
                         hosszusag = sor.Cells(1).Value
                         darabszam = sor.Cells(2).Value

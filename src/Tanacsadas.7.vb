@@ -21,8 +21,7 @@ Partial Public Class tanacsadas
                 With mysqlpara
                     .Connection = LocalhostMysql
                     ' This only finds out whether the mentes table has any rows. mentesid stays 0
-                    ' when the table is empty or the read fails, and 0 forces the insert branch
-                    ' below.
+                    ' when the table is empty, and 0 forces the insert branch below.
                     .CommandText = "Select * from mentes order by id desc limit 1;"
                     Dim mysqlserv As MySqlDataReader
                     mysqlserv = .ExecuteReader
@@ -38,6 +37,8 @@ Partial Public Class tanacsadas
 
             Catch ex As Exception
                 MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                feltolt = False
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
@@ -66,8 +67,6 @@ Partial Public Class tanacsadas
                 ProjektC.SelectedIndex = ProjektC.Items.Count() - 1
                 ProjektidC.SelectedIndex = ProjektC.SelectedIndex
 
-                ' Left at 0 if the read below fails, because an unassigned Integer starts at 0.
-                ' The child rows would then be saved with mentes_id 0.
                 Dim ujmentesid As Integer
 
                 'Csak az id-ra van szükség, ezért nincs szükség teljes beolvasásra
@@ -92,6 +91,8 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -130,6 +131,8 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -142,6 +145,8 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        feltolt = False
+                        Exit Sub
                         ' A failed child insert ends the whole Sub. Rows already inserted stay,
                         ' feltolt stays True and no success message is shown.
                         Exit Sub
@@ -188,6 +193,8 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M5 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -200,6 +207,7 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -242,6 +250,8 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M5 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -252,6 +262,7 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -259,24 +270,12 @@ Partial Public Class tanacsadas
                 Next
 
             Else 'Update-es folyamat (Tehát van ID szám a cím mellett, azaz a projekt létezik)
-                ' The flag is cleared again only at the end of this branch. An early Exit Sub
-                ' leaves it True.
+                ' The flag is cleared again at the end of this branch or at an early Exit Sub.
                 update = True
 
                 ' The row is matched by the id shown in ProjektidC. This branch is reached only
                 ' when that list has a real id selected, not the blank entry at index 0.
                 sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString()) & "', uvegrendszer='" & UvegrendszerC.SelectedIndex.ToString() & "', belatasvedelem='" & BelatasvedelemC.SelectedIndex.ToString() & "', fenyszures= '" & FenyszuresC.SelectedIndex.ToString() & "', energiavedelem='" & EnergiavedelemC.SelectedIndex.ToString() & "', megjelenes='" & MegjelenesC.SelectedIndex.ToString() & "', biztonsag='" & BiztonsagC.SelectedIndex.ToString() & "', ugyfel='" & Val(UgyfelidC.SelectedItem).ToString() & "', epulet='" & MySqlHelper.EscapeString(EpuletT.Text.ToString()) & "', cim='" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString()) & "', leiras='" & MySqlHelper.EscapeString(LeirasT.Text.ToString()) & "', projektcelja='" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString()) & "', megjegyzes='" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString()) & "', idotartam='" & IdotartamC.SelectedIndex.ToString() & "', hutoteljesitmeny='" & MySqlHelper.EscapeString(HutoenergiaT.Text.ToString()) & "', felvettenergia='" & MySqlHelper.EscapeString(FelvettenergiaT.Text.ToString()) & "', aramara='" & MySqlHelper.EscapeString(AramaraT.Text.ToString()) & "' where id = '" & ProjektidC.SelectedItem.ToString() & "';"
-                MysqlUtasit(sqlu)
-
-                ' The project's child rows are deleted before the copy below. The saved lists are
-                ' thus replaced by the current table contents, not added to.
-                sqlu = "delete from mentes_besugarzott_feluletek where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
-                MysqlUtasit(sqlu)
-
-                sqlu = "delete from mentes_besugarzott_feluletek_teli where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
-                MysqlUtasit(sqlu)
-
-                sqlu = "delete from mentes_kivalasztott_foliak where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
                 MysqlUtasit(sqlu)
 
                 ' Same 1-based array rule as in the insert branch.
@@ -309,9 +308,16 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    update = False
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
+                ' Each list of the project's saved rows is deleted once the current table is read,
+                ' and then replaced by the current table contents, not added to.
+                sqlu = "delete from mentes_kivalasztott_foliak where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
+                MysqlUtasit(sqlu)
 
                 For i = 1 To j
                     Try
@@ -321,6 +327,8 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M7 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        update = False
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -368,9 +376,14 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M8 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    update = False
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
+                sqlu = "delete from mentes_besugarzott_feluletek where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
+                MysqlUtasit(sqlu)
 
                 For i = 1 To j
                     Try
@@ -378,6 +391,8 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M9 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        update = False
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -417,9 +432,14 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M5 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    update = False
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
+                sqlu = "delete from mentes_besugarzott_feluletek_teli where mentes_id =  '" & ProjektidC.SelectedItem.ToString() & "';"
+                MysqlUtasit(sqlu)
 
                 For i = 1 To j
                     Try
@@ -428,6 +448,8 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        update = False
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -435,11 +457,9 @@ Partial Public Class tanacsadas
                 Next
 
 
-                ' Cleared only when every insert in this branch succeeded.
                 update = False
             End If
-            ' This is also reached after a failed read (M1, M2, M3, M5, M6, M8), because only the
-            ' insert loops exit early.
+            ' Reached only when every read and insert succeeded.
             feltolt = False
             MsgBox("Mentés sikeres!", MsgBoxStyle.Information, "Üzenet")
         Else

@@ -176,7 +176,7 @@ Partial Public Class arajanlat
                     utolsoreader = .ExecuteReader
                 End With
 
-                ' utolso stays 0 when mentes has no rows or the query fails. Either zero here or
+                ' utolso stays 0 when mentes has no rows. Either zero here or
                 ' the blank entry at index 0 sends the save down the insert path.
                 Do While utolsoreader.Read
                     utolso = utolsoreader("id")
@@ -186,6 +186,9 @@ Partial Public Class arajanlat
 
             Catch ex As Exception
                 MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                ' Without it an existing project would be saved again as a new one.
+                feltolt = False
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
@@ -234,6 +237,9 @@ Partial Public Class arajanlat
 
                 Catch ex As Exception
                     MsgBox("M2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    ' Without the new id the films would be saved to no project.
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -265,6 +271,9 @@ Partial Public Class arajanlat
 
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    update = False
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
@@ -280,6 +289,7 @@ Partial Public Class arajanlat
                         MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
                         ' A failed insert stops the save here. Films written before it remain, and
                         ' the success message is not shown.
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -290,11 +300,6 @@ Partial Public Class arajanlat
                 update = True
                 'mentés tábla update
                 sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text.ToString) & "', ugyfel = '" & Val(UgyfelidC.SelectedItem).ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text.ToString) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text.ToString) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text.ToString) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text.ToString) & "', osszes_felulet = '" & MySqlHelper.EscapeString(OsszesfeluletT.Text.ToString) & "', afa =  '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', folia_eltavolitasa = '" & MySqlHelper.EscapeString(EltavolitasT.Text.ToString) & "', folia_ragasztasa = '" & MySqlHelper.EscapeString(RagasztasT.Text.ToString) & "', elzaras =  '" & MySqlHelper.EscapeString(ElzarasT.Text.ToString) & "', ejszakai_munkavegzes = '" & MySqlHelper.EscapeString(EjszakaT.Text.ToString) & "', felulet_tisztitas =  '" & MySqlHelper.EscapeString(FeluletT.Text.ToString) & "', alpintechnika = '" & MySqlHelper.EscapeString(AlpinT.Text.ToString) & "', hetvegi_munkavegzes = '" & MySqlHelper.EscapeString(HetvegeT.Text.ToString) & "', egyeb_koltsegek = '" & MySqlHelper.EscapeString(EgyebT.Text.ToString) & "', eszkozok = '" & MySqlHelper.EscapeString(EszkozT.Text.ToString) & "', allvanyozas = '" & MySqlHelper.EscapeString(AllvanyT.Text.ToString) & "', kiszallasi_dij = '" & MySqlHelper.EscapeString(KiszallasT.Text.ToString) & "', elzaro_anyag = '" & MySqlHelper.EscapeString(ElzaroanyagT.Text.ToString) & "'  where id = '" & ProjektidC.SelectedItem.ToString & "';"
-                MysqlUtasit(sqlu)
-                'folia_arak_mentés tábla rekordok törlése a projekttől
-                sqlu = "delete from foliak_arak_mentes where foliak_mentes_id =  '" & ProjektidC.SelectedItem.ToString & "';"
-                ' Saved films are replaced wholesale: every row of this project is deleted, then
-                ' the current contents of folia_kivalasztott_t are written back.
                 MysqlUtasit(sqlu)
                 'folia_kivalasztott_t rekordok lekérdezése
                 Dim szamlalo As Integer = 0
@@ -322,9 +327,18 @@ Partial Public Class arajanlat
 
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    update = False
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try
+                'folia_arak_mentés tábla rekordok törlése a projekttől
+                sqlu = "delete from foliak_arak_mentes where foliak_mentes_id =  '" & ProjektidC.SelectedItem.ToString & "';"
+                ' Saved films are replaced wholesale once the working list is read: every row of
+                ' this project is deleted, then the current contents of folia_kivalasztott_t are
+                ' written back.
+                MysqlUtasit(sqlu)
 
                 For i = 1 To szamlalo
                     Try
@@ -332,6 +346,8 @@ Partial Public Class arajanlat
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                        update = False
+                        feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
@@ -438,7 +454,7 @@ Partial Public Class arajanlat
             Dim sqlfoliareader As MySqlDataReader
             With sqlfoliacommand
                 .Connection = LocalhostMysql
-                .CommandText = "Select * from folia_kivalasztott_t order by foliaid;"
+                .CommandText = "Select * from folia_kivalasztott_t order by id;"
                 sqlfoliareader = .ExecuteReader
             End With
 

@@ -128,9 +128,9 @@ Partial Public Class megrendeles
     End Sub
 
     Private Sub UgyfelmentesG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UgyfelmentesG.Click
-        ' With the blank entry selected, the typed details are saved as a new customer. Otherwise
-        ' the selected customer's row is updated by its id.
-        If UgyfelidC.SelectedIndex = 0 Then
+        ' With the blank entry (or none) selected, the typed details are saved as a new customer.
+        ' Otherwise the selected customer's row is updated by its id.
+        If UgyfelidC.SelectedIndex <= 0 Then
             ' The values are placed directly into the SQL string, so each one goes through
             ' EscapeString to keep quotes in the input from ending the string literal.
             sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"

@@ -41,6 +41,8 @@ Partial Public Class megrendeles
                     SzavatosságT.Text = ""
                     HelyszinT.Text = ""
                     DatumD.Value = Date.Now
+                    ' No order is loaded, so a delete or save cannot reach the last one.
+                    megrendelesid = 0
                 Else
                     Dim Ugyfelid As Integer
 
@@ -136,11 +138,11 @@ Partial Public Class megrendeles
                         HelyszinT.Text = ""
                         DatumD.Value = Date.Now
 
-                    Else
+                    ElseIf IsNumeric(NettoT.Text) AndAlso IsNumeric(AfaT.Text) Then
                         ' Gross is net plus net × VAT% / 100, rounded to an Integer with banker's
                         ' rounding. For example, 10000 at 27 gives 12700, and 50 at 5 gives 52.5,
-                        ' which becomes 52. Unlike the TextChanged handlers, nothing checks here
-                        ' that both fields are numeric.
+                        ' which becomes 52. As in the TextChanged handlers, both fields must be
+                        ' numeric.
                         Dim brutto As Integer = CInt(NettoT.Text) + CInt(NettoT.Text) * CInt(AfaT.Text) / 100
 
                         BruttoT.Text = brutto.ToString
@@ -189,7 +191,7 @@ Partial Public Class megrendeles
     Private Sub MentesG_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MentesG.Click
         ' An empty project name is rejected before anything is written.
         If ProjektC.Text <> String.Empty Then
-            ' Stays 0 if mentes has no rows or the read fails, and then the insert path is taken.
+            ' Stays 0 if mentes has no rows, and then the insert path is taken.
             Dim folyt As Integer = 0
             ' Keeps the reselection below from reloading the project.
             feltolt = True
@@ -208,6 +210,9 @@ Partial Public Class megrendeles
                 LocalhostMysql.Close()
             Catch ex As Exception
                 MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                ' Without it an existing project would be saved again as a new one.
+                feltolt = False
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
@@ -233,6 +238,9 @@ Partial Public Class megrendeles
                     End With
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                    ' Without the new order's id the project would link to another order.
+                    feltolt = False
+                    Exit Sub
                 Finally
                     LocalhostMysql.Close()
                 End Try

@@ -62,7 +62,7 @@ Partial Public Class megrendeles
             ' Adószám at 315.
             ev.Graphics.DrawString(UgyfelC.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(210, 215, 210, 40), leftAlign)
             ev.Graphics.DrawString("Cím:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, 255, 120, 60), rightAlign)
-            ev.Graphics.DrawString(CimT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(220, 255, 210, 60), leftAlign)
+            ev.Graphics.DrawString(CimT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(210, 255, 210, 60), leftAlign)
             ev.Graphics.DrawString("Adószám:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, 315, 120, 20), rightAlign)
             ev.Graphics.DrawString(AdoszamT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(210, 315, 210, 20), leftAlign)
             ev.Graphics.DrawString("Cégjegyzék:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, 335, 120, 20), rightAlign)

@@ -5,13 +5,12 @@ Partial Public Class megrendeles
 
 
     ''' <summary>
-    ''' Runs only when the second payment option is selected. Both boxes must hold numbers: VB
-    ''' converts the strings for the subtraction, so empty or non-numeric text throws. Net 10000,
-    ''' first 4000 gives 6000.
+    ''' Runs only when the second payment option is selected. Val reads an empty or non-numeric
+    ''' box as 0 (or its leading number). Net 10000, first 4000 gives 6000.
     ''' </summary>
     Private Sub Reszlet1T_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reszlet1T.TextChanged
         If KifizetesC.SelectedIndex = 1 Then
-            Reszlet2T.Text = NettoT.Text - Reszlet1T.Text
+            Reszlet2T.Text = Val(NettoT.Text) - Val(Reszlet1T.Text)
         End If
     End Sub
 
@@ -21,7 +20,7 @@ Partial Public Class megrendeles
     ''' </summary>
     Private Sub Reszlet2T_TextChanged(sender As System.Object, e As System.EventArgs) Handles Reszlet2T.TextChanged
         If KifizetesC.SelectedIndex = 2 Then
-            Reszlet3T.Text = NettoT.Text - Reszlet1T.Text - Reszlet2T.Text
+            Reszlet3T.Text = Val(NettoT.Text) - Val(Reszlet1T.Text) - Val(Reszlet2T.Text)
         End If
     End Sub
 

@@ -1256,7 +1256,7 @@ Partial Class megrendeles
         '
         'BefejezesD
         '
-        Me.BefejezesD.CustomFormat = "yyyy. MM. dd. hh:mm"
+        Me.BefejezesD.CustomFormat = "yyyy. MM. dd. HH:mm"
         Me.BefejezesD.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.BefejezesD.Location = New System.Drawing.Point(407, 143)
         Me.BefejezesD.Name = "BefejezesD"
@@ -1275,7 +1275,7 @@ Partial Class megrendeles
         '
         'KezdesD
         '
-        Me.KezdesD.CustomFormat = "yyyy. MM. dd. hh:mm"
+        Me.KezdesD.CustomFormat = "yyyy. MM. dd. HH:mm"
         Me.KezdesD.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.KezdesD.Location = New System.Drawing.Point(113, 144)
         Me.KezdesD.Name = "KezdesD"

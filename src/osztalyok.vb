@@ -129,7 +129,7 @@ Module osztalyok
         End Select
     End Function
 
-    Public Function mysqldate(tol As DateTime) As Int32
+    Public Function mysqldate(tol As DateTime) As String
         Dim mdate As String
         mdate = tol.Year.ToString & "-" & tol.Month.ToString & "-" & tol.Day.ToString & " " & tol.Hour.ToString & ":" & tol.Minute.ToString
         Return mdate

@@ -137,6 +137,7 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
             Catch ex As Exception
                 MsgBox("A1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message())
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try

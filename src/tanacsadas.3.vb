@@ -78,11 +78,11 @@ Partial Public Class tanacsadas
             LocalhostMysql.Close()
         End Try
 
-        For sorszam = 1 To UBound(id)
+        For sorszam = 1 To darab
             Try
 
-                sqlu = "insert into foliak_t(id, uvegrendszer, folia_neve, telepithetoseg, fenyszures, energiavedelem, megjelenes, belatasvedelem, biztonsag, energiaszures, pontszam) values('" & id(sorszam).ToString & "', '" & uvegrendszer(sorszam).ToString & "', '" & nev(sorszam).ToString & "', '" & telepithetoseg(sorszam).ToString & "', '" & fenyszures_s(sorszam).ToString & "', '" & energiavedelem_s(sorszam).ToString & "', '" & megjelenes_s(sorszam).ToString & "', '" & belatasvedelem_s(sorszam).ToString & "', '" & biztonsag_s(sorszam).ToString & "', '" & energiaszures(sorszam).ToString & "', '" & pontszam(sorszam).ToString & "');"
-                MysqlUtasit(sqlu)
+                sqlu = "insert into foliak_t(id, uvegrendszer, folia_neve, telepithetoseg, fenyszures, energiavedelem, megjelenes, belatasvedelem, biztonsag, energiaszures, pontszam) values(@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10);"
+                parameteresUtasit(sqlu, id(sorszam), uvegrendszer(sorszam), nev(sorszam), telepithetoseg(sorszam), fenyszures_s(sorszam), energiavedelem_s(sorszam), megjelenes_s(sorszam), belatasvedelem_s(sorszam), biztonsag_s(sorszam), energiaszures(sorszam), pontszam(sorszam))
 
             Catch ex As Exception
                 MsgBox("L2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
@@ -210,14 +210,14 @@ Partial Public Class tanacsadas
                 feltolt_kivalasztottfoliak()
 
             Catch ex As Exception
-
+                MsgBox("HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
             End Try
         End If
 
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles UgyfelmentesG.Click
-        If UgyfelidC.SelectedIndex = 0 Then
+        If UgyfelidC.SelectedIndex <= 0 Then
             sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"
             MysqlUtasit(sqlu)
 
@@ -319,7 +319,7 @@ Partial Public Class tanacsadas
         Dim command_1, command_2, command_3 As MySqlCommand
         Dim readerenergiamennyiseg_t, readerenergiamennyiseg_tk, readerbesugarzottfelulet As MySqlDataReader
 
-        If Not FeluletT.Text = String.Empty Then
+        If IsNumeric(FeluletT.Text) Then
 
             Try
                 LocalhostMysql.Close()
@@ -343,6 +343,7 @@ Partial Public Class tanacsadas
 
             Catch ex As Exception
                 MsgBox("BF1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
@@ -364,6 +365,7 @@ Partial Public Class tanacsadas
 
             Catch ex As Exception
                 MsgBox("BF1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
+                Exit Sub
             Finally
                 LocalhostMysql.Close()
             End Try
@@ -404,7 +406,7 @@ Partial Public Class tanacsadas
                 parameteresUtasit(sqlu, TajolasC.SelectedItem.ToString, DolesszogC.SelectedItem.ToString, felulet, energia.ToString)
 
                 besugarzott = readerenergiamennyiseg_k * FeluletT.Text
-                besugarzottotel.Text = CInt(besugarzottotel.Text) + besugarzott
+                besugarzottotel.Text = CDbl(besugarzottotel.Text) + besugarzott
                 sqlu = "Insert into besugarzott_feluletek_teli(tajolas, dolesszog, felulet, energia) values(@p0, @p1, @p2, @p3);"
                 parameteresUtasit(sqlu, TajolasC.SelectedItem.ToString, DolesszogC.SelectedItem.ToString, felulet, besugarzott.ToString)
 

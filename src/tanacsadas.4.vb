@@ -6,7 +6,7 @@ Partial Public Class tanacsadas
     Private Sub feltolt_energia()
         Dim energia As Integer
         Dim terulet As Double
-        Dim energia_teli As Integer
+        Dim energia_teli As Double
         'energia
         Dim szamlal, kezdoertek, vegertek As Integer
         sqlu = "Select * from besugarzott_feluletek order by id;"
@@ -49,8 +49,8 @@ Partial Public Class tanacsadas
                 mColumnReader = .ExecuteReader()
             End With
             While mColumnReader.Read
-                ' Each row is added as a Double and rounded back into an Integer, so fractions are
-                ' lost per row: three rows of 0.5 give 0, not 1.5.
+                ' Each row is added as a Double, so fractions are kept: three rows of 0.5 give
+                ' 1.5.
                 energia_teli = energia_teli + CDbl(mColumnReader.Item("energia").ToString)
             End While
 

@@ -315,11 +315,14 @@ Partial Public Class tanacsadas
                             'folia neve
                             ev.Graphics.DrawString((readerlrw("folia_neve")).ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
 
-                            ' This uses the same 55-characters-per-line estimate, capped at three
-                            ' lines (60).
+                            ' This uses the same 55-characters-per-line estimate, at least one
+                            ' line (20) and capped at three lines (60).
                             Dim sn As Integer = (((readerlrw("leiras")).ToString.Length / 55) * 20)
                             If sn > 60 Then
                                 sn = 60
+                            End If
+                            If sn < 20 Then
+                                sn = 20
                             End If
 
                             ev.Graphics.DrawString((readerlrw("leiras")).ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, sn), left_aligned_style)
@@ -885,8 +888,9 @@ Partial Public Class tanacsadas
 
             Dim cop_h1 As String
             ' cop_h3 is HutoenergiaT divided by FelvettenergiaT, e.g. 3.5 / 1 gives 3.5. It is set
-            ' only when both fields are filled; otherwise it stays Nothing. And evaluates both
-            ' sides, which is harmless here since both sides are plain Text comparisons.
+            ' only when both fields are filled and the power input is not 0; otherwise it stays
+            ' Nothing and the savings columns show "-". And evaluates both sides, which is
+            ' harmless here since both sides are plain Text comparisons.
             If HutoenergiaT.Text <> String.Empty Then
                 cop_h1 = HutoenergiaT.Text
             End If
@@ -897,7 +901,7 @@ Partial Public Class tanacsadas
             End If
 
             Dim cop_h3 As String
-            If FelvettenergiaT.Text <> String.Empty And HutoenergiaT.Text <> String.Empty Then
+            If FelvettenergiaT.Text <> String.Empty And HutoenergiaT.Text <> String.Empty AndAlso Val(FelvettenergiaT.Text) <> 0 Then
                 cop_h3 = (cop_h1 / cop_h2)
             End If
 
@@ -944,7 +948,7 @@ Partial Public Class tanacsadas
                         ev.Graphics.DrawString((readerna3w("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
 
                         'folia keszletrol a szuresi ertek (besugarzott energia)
-                        If (((readerna3w("energiaszures")).ToString <> "-")) Then
+                        If (((readerna3w("energiaszures")).ToString <> "-")) And cop_h3 IsNot Nothing Then
                             kiszurt3 = Math.Round(besugarzotto.Text * (1 - ((readerna3w("energiaszures")).ToString / 100)))
                             kivul3 = Math.Round(besugarzotto.Text * (readerna3w("energiaszures")).ToString / 100)
                             ' This divides the energy kept out by the ratio: kivul3 3000 with

@@ -30,8 +30,7 @@ Partial Public Class tanacsadas
         End While
 
 
-        ' If no value is above zero, mag stays 0 and the division gives no finite height, so the
-        ' integer conversion throws.
+        ' If no value is above zero, mag stays 0 and RemoveZeros divides by 1 instead.
         For Each v As Integer In aY
             If v > mag Then mag = v
         Next
@@ -46,12 +45,15 @@ Partial Public Class tanacsadas
         For i = 0 To aX.Count - 1
             ' Heights scale to the largest value, which gets 55 px; 20 of a 50 maximum gives 22
             ' px.
-            bar_height = Convert.ToDouble(aY(i)) / Convert.ToDouble(mag) * Convert.ToDouble(55)
+            bar_height = Convert.ToDouble(aY(i)) / Convert.ToDouble(RemoveZeros(mag)) * Convert.ToDouble(55)
             rect = New Rectangle(posX, 80 - bar_height, 60, bar_height)
 
-            brush = New Drawing2D.LinearGradientBrush(rect, Color.FromArgb((68), (200), (245)), Color.FromArgb((255), (255), (255)), Drawing2D.LinearGradientMode.Vertical)
+            ' A bar of no height has nothing to fill, and the brush takes no empty rectangle.
+            If bar_height > 0 Then
+                brush = New Drawing2D.LinearGradientBrush(rect, Color.FromArgb((68), (200), (245)), Color.FromArgb((255), (255), (255)), Drawing2D.LinearGradientMode.Vertical)
 
-            graphic.FillRectangle(brush, rect)
+                graphic.FillRectangle(brush, rect)
+            End If
 
 
             graphic.DrawString(aX(i), New System.Drawing.Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), posX, 80)

@@ -93,6 +93,11 @@ Public Class ArajanlatTests
                    ablak.EltavolitasT.Text = "12a5b0"
                    ablak.AfaT.Text = "x"
                    Assert.Equal({"1250", "0"}, {ablak.EltavolitasT.Text, ablak.AfaT.Text})
+                   ' Minus, comma, slash and accented letters go too.
+                   ablak.FeluletT.Text = "-"
+                   ablak.RagasztasT.Text = "1,2/3é"
+                   Assert.Equal({"0", "123"}, {ablak.FeluletT.Text, ablak.RagasztasT.Text})
+                   ablak.RagasztasT.Text = "0"
                    Assert.Equal({"1250 Ft", "1250 Ft"}, {ablak.NettoL.Text, ablak.BruttoL.Text})
                End Sub)
     End Sub

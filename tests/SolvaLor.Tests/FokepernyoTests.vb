@@ -38,6 +38,13 @@ Public Class FokepernyoTests
                    foablak = Indit()
                    Varakozik(Function() foablak.Width > 900)
                    Assert.True(foablak.Width > 900 AndAlso foablak.Height > 650)
+                   ' Closed minimized, it keeps the normal size and state.
+                   foablak.WindowState = FormWindowState.Normal
+                   foablak.Size = New Size(900, 650)
+                   foablak.WindowState = FormWindowState.Minimized
+                   Application.DoEvents()
+                   foablak.Close()
+                   Assert.Equal({"900", "650", "0"}, {beallito.GetSetting("formx"), beallito.GetSetting("formy"), beallito.GetSetting("wstate")})
                End Sub)
     End Sub
 

@@ -60,6 +60,11 @@ Public Class FoliavagoTests
                        Assert.Equal({"Mentés sikeres!", "Mentés sikeres!"}, figyelo.Szovegek)
                        Assert.Equal({"50 80 2 nappali", "30 40 3 fürdő", "100 20 4 konyha"},
                                     Lekerdez("select concat_ws(' ', szelesseg, hosszusag, darabszam, info) from mentes_optimizalas order by id;"))
+                       ' A size that is no number is refused, and the saved sizes stay.
+                       ablak.uvegmeretekD.Rows(0).Cells(0).Value = "5O"
+                       ablak.MentesG.PerformClick()
+                       Assert.Equal("Csak szám lehet!", figyelo.Szovegek.Last())
+                       Assert.Equal(3, Lekerdez("select id from mentes_optimizalas;").Count)
 
                        ablak.ProjektC.SelectedIndex = 1
                        Assert.Empty(Racs(ablak))

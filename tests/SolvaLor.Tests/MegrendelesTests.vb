@@ -52,6 +52,9 @@ Public Class MegrendelesTests
                    Assert.Equal({"+0", "+0", "-0"}, Reszletek(ablak))
                    ablak.Reszlet1T.Text = "4000"
                    Assert.Equal({"+4000", "+6000", "-0"}, Reszletek(ablak))
+                   ' A cleared box counts as 0.
+                   ablak.Reszlet1T.Text = ""
+                   Assert.Equal({"+", "+10000", "-0"}, Reszletek(ablak))
                    ablak.KifizetesC.SelectedIndex = 2
                    ablak.Reszlet1T.Text = "3000"
                    ablak.Reszlet2T.Text = "4000"
@@ -153,6 +156,18 @@ Public Class MegrendelesTests
                        ablak.ProjekttorleseB.PerformClick()
                        Assert.Equal({"", "Iroda"}, ablak.ProjektC.Items.Cast(Of String)())
                        Assert.Equal({"10000"}, Lekerdez("select netto from megrendeles;"))
+                       ' Delete on the blank entry after a load leaves that project's order.
+                       ablak.ProjektC.SelectedIndex = 1
+                       ablak.ProjektC.SelectedIndex = 0
+                       ablak.ProjekttorleseB.PerformClick()
+                       Assert.Equal({"10000"}, Lekerdez("select netto from megrendeles;"))
+                       ' A project saved with no net amount loads again.
+                       ablak.ProjektC.Text = "Üres"
+                       ablak.MentesG.PerformClick()
+                       ablak.ProjektC.SelectedIndex = 0
+                       ablak.ProjektC.SelectedIndex = 2
+                       Assert.Equal({"Üres", ""}, {ablak.ProjektC.Text, ablak.NettoT.Text})
+                       ablak.ProjektC.SelectedIndex = 0
                        ' The blank entry after the delete: the fields follow the payment choice again.
                        ablak.NettoT.Text = "500"
                        ablak.AfaT.Text = "10"

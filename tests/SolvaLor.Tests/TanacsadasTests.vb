@@ -198,10 +198,12 @@ Public Class TanacsadasTests
                    ablak.TabControl1.SelectedTab = ablak.TabPage3
                    Using figyelo As New Uzenetfigyelo()
                        ablak.HozzaadEnergiaG.PerformClick()
+                       ablak.FeluletT.Text = "3 m2"
+                       ablak.HozzaadEnergiaG.PerformClick()
                        ablak.FeluletT.Text = "3"
                        ablak.HozzaadEnergiaG.PerformClick()
                        ablak.HozzaadEnergiaG.PerformClick()
-                       Assert.Equal({"Felület nem lehet üres!", "Az adott irányban már szerepel adat!"}, figyelo.Szovegek)
+                       Assert.Equal({"Felület nem lehet üres!", "Felület nem lehet üres!", "Az adott irányban már szerepel adat!"}, figyelo.Szovegek)
                    End Using
                    Assert.Single(Lekerdez("select id from besugarzott_feluletek;"))
                End Sub)
@@ -227,6 +229,11 @@ Public Class TanacsadasTests
                    ablak.ProjektC.SelectedIndex = 0
                    ablak.ProjektC.SelectedIndex = 1
                    Assert.Equal({"2.5", "3125", "875"}, {ablak.teruletoL.Text, ablak.besugarzotto.Text, ablak.besugarzottotel.Text})
+                   ' The winter total keeps the half of 0.25 × 350.
+                   ablak.TajolasC.SelectedItem = "E"
+                   ablak.FeluletT.Text = "0.25"
+                   ablak.HozzaadEnergiaG.PerformClick()
+                   Assert.Equal({"2.75", "3437", "962.5"}, {ablak.teruletoL.Text, ablak.besugarzotto.Text, ablak.besugarzottotel.Text})
                End Sub)
     End Sub
 
@@ -299,6 +306,31 @@ Public Class TanacsadasTests
                    Using figyelo As New Uzenetfigyelo()
                        Assert.Equal(5, Nyomtat(Sub() ablak.ExportalasB.PerformClick()))
                        Assert.Equal(5, Nyomtat(Sub() ablak.NyomtatasB.PerformClick()))
+                       Assert.Empty(figyelo.Szovegek)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Chart_ZeroValuesGiveNoBarAndNoError()
+        Futtat(Sub()
+                   Dim ablak As New tanacsadas()
+                   Assert.Equal(195, ablak.DrawBarGraph(New ArrayList({"A", "B"}), New ArrayList({50, 0})).Width)
+                   Assert.Equal(195, ablak.DrawBarGraph(New ArrayList({"A", "B"}), New ArrayList({0, 0})).Width)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FilmList_NameWithApostropheAndEmptyTable()
+        Futtat(Sub()
+                   Alaphelyzet()
+                   Vegrehajt("update foliak set folia_neve = 'Ezüst 20 ''Plus''' where id = 1;")
+                   Using figyelo As New Uzenetfigyelo()
+                       Dim ablak = Megnyit()
+                       Assert.Contains("Ezüst 20 'Plus'", Nevek(ablak.FoliakD))
+                       Vegrehajt("delete from foliak;")
+                       ablak.FenyszuresC.SelectedIndex = 1
+                       Assert.Empty(Nevek(ablak.FoliakD))
                        Assert.Empty(figyelo.Szovegek)
                    End Using
                End Sub)
