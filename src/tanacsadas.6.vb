@@ -53,6 +53,7 @@ Partial Public Class tanacsadas
                 brush = New Drawing2D.LinearGradientBrush(rect, Color.FromArgb((68), (200), (245)), Color.FromArgb((255), (255), (255)), Drawing2D.LinearGradientMode.Vertical)
 
                 graphic.FillRectangle(brush, rect)
+                brush.Dispose()
             End If
 
 
@@ -61,6 +62,7 @@ Partial Public Class tanacsadas
             posX = posX + 85
         Next
 
+        graphic.Dispose()
         Return bitMap
     End Function
 
