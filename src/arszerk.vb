@@ -11,6 +11,11 @@ Public Class arszerk
     End Sub
 
     Private Sub MentesG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MentesG.Click
+        ' An emptied price is not saved: the quote screen prices every film with it.
+        If ArT.Text = String.Empty Then
+            MsgBox("Csak szám lehet!", MsgBoxStyle.Information, "Hiba")
+            Exit Sub
+        End If
         Dim utasitas As String = "Update foliak_arak set ar = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ArT.Text.ToString) & "' where id = " & SolvaLor.Alap.arszerkid.ToString & ";"
         SolvaLor.osztalyok.MysqlUtasit(utasitas)
         ' Raised only after the update call returns, so listeners reloading prices see the new

@@ -59,6 +59,13 @@ Public Class ArajanlatTests
                    ablak.ArakszergeszteseB.PerformClick()
                    Dim szerkeszto = Application.OpenForms.OfType(Of arszerk)().Single(Function(f) f.Visible)
                    Assert.Equal({"Semleges 70", "7200"}, {szerkeszto.FoliaL.Text, szerkeszto.ArT.Text})
+                   ' An emptied price is refused.
+                   szerkeszto.ArT.Text = ""
+                   Using figyelo As New Uzenetfigyelo()
+                       szerkeszto.MentesG.PerformClick()
+                       Assert.Equal({"Csak szám lehet!"}, figyelo.Szovegek)
+                   End Using
+                   Assert.Equal({"7200"}, Lekerdez("select ar from foliak_arak where nev = 'Semleges 70';"))
                    szerkeszto.ArT.Text = "7900"
                    szerkeszto.MentesG.PerformClick()
                    Assert.Equal({"7900"}, Lekerdez("select ar from foliak_arak where nev = 'Semleges 70';"))
