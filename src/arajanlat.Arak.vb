@@ -17,7 +17,7 @@ Partial Public Class arajanlat
         Dim foliar() As Integer
         ' The VAT rate becomes a multiplier in percent. For example, 27 gives 127, so gross = net
         ' * 127 / 100.
-        Dim afa As Integer = 100 + CInt(AfaT.Text)
+        Dim afaszorzo As Integer = 100 + CInt(AfaT.Text)
         Try
             LocalhostMysql.Close()
             LocalhostMysql.Open()
@@ -47,14 +47,14 @@ Partial Public Class arajanlat
         ' The arrays stay Nothing when no row was read or the read failed. In that case no rows
         ' are inserted, but the list is still refreshed.
         If folia_kivalasztott_id Is Nothing = False Then
-            Dim folia_elembiz As Integer = UBound(foliaid, 1)
-            For i = 1 To folia_elembiz
+            Dim folia_elemszam As Integer = UBound(foliaid, 1)
+            For i = 1 To folia_elemszam
                 Try
-                    ' Worked example with surface 10, film price 2000, osszkoltseg 5000 and afa
+                    ' Worked example with surface 10, film price 2000, osszkoltseg 5000 and afaszorzo
                     ' 127: net 20000, gross 25400, fitted net 25000, net per m2 2500, fitted gross
                     ' 31750, gross per m2 3175. Because "/" gives a Double, the gross and per-m2
                     ' values can carry fractions.
-                    sql = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & folia_kivalasztott_id(i).ToString & "', '" & (CInt(OsszesfeluletT.Text) * foliar(i)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) * afa) / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & (((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) * afa) / 100).ToString & "', '" & (((((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)) * afa) / 100)).ToString & "' );"
+                    sql = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & folia_kivalasztott_id(i).ToString & "', '" & (CInt(OsszesfeluletT.Text) * foliar(i)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) * afaszorzo) / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & (((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) * afaszorzo) / 100).ToString & "', '" & (((((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)) * afaszorzo) / 100)).ToString & "' );"
                     osztalyok.MysqlUtasit(sql)
                 Catch ex As Exception
                     MsgBox("AR2 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
@@ -92,8 +92,8 @@ Partial Public Class arajanlat
                     Dim munkakoltsegbrutto As Integer = CInt(munkakoltseg + ((munkakoltseg * CInt(AfaT.Text)) / 100))
                     BruttoL.Text = (munkakoltsegbrutto).ToString & " Ft"
                     EgyebnettoL.Text = (egyebkoltseg).ToString & " Ft"
-                    Dim egyeboltsegbrutto As Integer = CInt(egyebkoltseg + ((egyebkoltseg * CInt(AfaT.Text)) / 100))
-                    EgyebbruttoL.Text = (egyeboltsegbrutto).ToString & " Ft"
+                    Dim egyebkoltsegbrutto As Integer = CInt(egyebkoltseg + ((egyebkoltseg * CInt(AfaT.Text)) / 100))
+                    EgyebbruttoL.Text = (egyebkoltsegbrutto).ToString & " Ft"
                     ' Any edit in any field rewrites the whole price table.
                     Atnezarak()
                 End If

@@ -10,11 +10,11 @@ Partial Public Class arajanlat
         ' the handler leaves -1 after the cost page, so the next print run starts at the cover
         ' again.
         If oldalszam = -1 Then oldalszam = 2
-        ' arany drives the zebra shading of table rows. A row is filled grey when arany is 1, and
+        ' szurkesor drives the zebra shading of table rows. A row is filled grey when szurkesor is 1, and
         ' the two steps then take it 1 → -1 → 0; the next row takes it from 0 back to 1. So it
         ' alternates 1, 0, 1, ...: the first row of a table is grey, the second plain, the third
         ' grey.
-        Dim arany As Integer = 1
+        Dim szurkesor As Integer = 1
         Dim formatjobb As New StringFormat
         formatjobb.Alignment = StringAlignment.Far
         formatjobb.LineAlignment = StringAlignment.Near
@@ -77,10 +77,10 @@ Partial Public Class arajanlat
             ev.Graphics.DrawImage(My.Resources.oldalak_teljes_margoval, 0, 0, 827, 1170)
             Dim FF As New Font("Calibri", 8, FontStyle.Regular)
             Dim F1 As New Rectangle(194, 82, 555, 15)
-            Dim L1 As Date = Now
+            Dim Datum As Date = Now
             ' The date comes from the clock when the page prints, and the page label is fixed
             ' text. The cost page draws the same header with "3 / 3", after its tables.
-            ev.Graphics.DrawString(ProjektC.Text & " • " & Format(L1, "yyyy.MM.dd.") & " • oldal: 2 / 3", FF, New SolidBrush(Color.Black), F1, formatjobb)
+            ev.Graphics.DrawString(ProjektC.Text & " • " & Format(Datum, "yyyy.MM.dd.") & " • oldal: 2 / 3", FF, New SolidBrush(Color.Black), F1, formatjobb)
 
             Dim Felirat_F As New Font("Calibri", 16, FontStyle.Bold)
             Dim Felirat1 As New Rectangle(80, 145, 335, 24)
@@ -205,24 +205,24 @@ Partial Public Class arajanlat
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim arlistacolumn As New MySqlCommand
-                With arlistacolumn
+                Dim arlistacommand As New MySqlCommand
+                With arlistacommand
                     .Connection = LocalhostMysql
                     ' The query reads every row of folia_kivalasztott_t with no filter, and each
                     ' row prints one line. The left joins keep a selected film even without a
                     ' matching price row; its NULL columns then reach the subtraction below.
                     .CommandText = "Select foliak_arak.nev, foliak_arak.ar, foliak_arak_t.ar_netto, foliak_arak_t.ar_brutto from folia_kivalasztott_t left join foliak_arak_t on foliak_arak_t.folia_kivalasztott_id = folia_kivalasztott_t.id left join foliak_arak ON foliak_arak.id =  folia_kivalasztott_t.foliaid;"
                 End With
-                Dim arlistareader As MySqlDataReader = arlistacolumn.ExecuteReader
+                Dim arlistareader As MySqlDataReader = arlistacommand.ExecuteReader
                 Dim Kulonbseg As Integer
                 While arlistareader.Read = True
-                    If arany = 1 Then
+                    If szurkesor = 1 Then
                         ' The grey fill must come before the row's text, or it would paint over
                         ' it.
                         ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                        arany = arany - 2
+                        szurkesor = szurkesor - 2
                     End If
-                    arany = arany + 1
+                    szurkesor = szurkesor + 1
 
 
                     ' The VAT column is gross minus net as stored in the database, not a value
@@ -267,18 +267,18 @@ Partial Public Class arajanlat
 
             Dim Osszesmunkadij As Integer = 0
             Dim Afa As Integer
-            ' arany is reset so the labour table always starts with a grey row, however many rows
+            ' szurkesor is reset so the labour table always starts with a grey row, however many rows
             ' the film table drew.
-            arany = 1
+            szurkesor = 1
             ' A row is left out only when the field holds exactly the text "0"; "00" or " 0" still
             ' prints a row of zeros. Each shown field and AfaT must convert with CInt. A
             ' conversion error here is not inside any Try, so it stops the drawing of the page.
             If Not EltavolitasT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 ' VAT for a row is net × AfaT / 100. The division gives a Double, and storing it
@@ -297,11 +297,11 @@ Partial Public Class arajanlat
             End If
 
             If Not FeluletT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(FeluletT.Text) * (CInt(AfaT.Text) / 100)
@@ -314,11 +314,11 @@ Partial Public Class arajanlat
             End If
 
             If Not RagasztasT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(RagasztasT.Text) * (CInt(AfaT.Text) / 100)
@@ -330,11 +330,11 @@ Partial Public Class arajanlat
             End If
 
             If Not ElzarasT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(ElzarasT.Text) * (CInt(AfaT.Text) / 100)
@@ -346,11 +346,11 @@ Partial Public Class arajanlat
             End If
 
             If Not EjszakaT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EjszakaT.Text) * (CInt(AfaT.Text) / 100)
@@ -363,11 +363,11 @@ Partial Public Class arajanlat
             End If
 
             If Not AlpinT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(AlpinT.Text) * (CInt(AfaT.Text) / 100)
@@ -380,11 +380,11 @@ Partial Public Class arajanlat
             End If
 
             If Not HetvegeT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(HetvegeT.Text) * (CInt(AfaT.Text) / 100)
@@ -397,11 +397,11 @@ Partial Public Class arajanlat
             End If
 
             If Not EgyebT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EgyebT.Text) * (CInt(AfaT.Text) / 100)
@@ -433,16 +433,16 @@ Partial Public Class arajanlat
             Osszesmunkadij = 0
             ' Both counters are reset so this table starts shading from a grey row, independent of
             ' the labour table.
-            arany = 1
+            szurkesor = 1
 
             ' The same rules as for the labour rows apply here: only the exact text "0" hides a
             ' row, and VAT is net × AfaT / 100 rounded to an Integer.
             If Not EszkozT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EszkozT.Text) * (CInt(AfaT.Text) / 100)
@@ -455,11 +455,11 @@ Partial Public Class arajanlat
             End If
 
             If Not AllvanyT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(AllvanyT.Text) * (CInt(AfaT.Text) / 100)
@@ -472,11 +472,11 @@ Partial Public Class arajanlat
             End If
 
             If Not KiszallasT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(KiszallasT.Text) * (CInt(AfaT.Text) / 100)
@@ -489,11 +489,11 @@ Partial Public Class arajanlat
             End If
 
             If Not ElzaroanyagT.Text = "0" Then
-                If arany = 1 Then
+                If szurkesor = 1 Then
                     ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                    arany = arany - 2
+                    szurkesor = szurkesor - 2
                 End If
-                arany = arany + 1
+                szurkesor = szurkesor + 1
 
                 Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(ElzaroanyagT.Text) * (CInt(AfaT.Text) / 100)
@@ -531,23 +531,23 @@ Partial Public Class arajanlat
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim arlistacolumn As New MySqlCommand
-                With arlistacolumn
+                Dim arlistacommand As New MySqlCommand
+                With arlistacommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select foliak_arak.nev, foliak_arak.ar, foliak_arak_t.ar_m2_netto, foliak_arak_t.kivitelezes_ara_netto, foliak_arak_t.kivitelezes_ara_brutto from folia_kivalasztott_t left join foliak_arak_t on foliak_arak_t.folia_kivalasztott_id = folia_kivalasztott_t.id left join foliak_arak ON foliak_arak.id =  folia_kivalasztott_t.foliaid;"
                 End With
-                Dim arlistareader As MySqlDataReader = arlistacolumn.ExecuteReader
+                Dim arlistareader As MySqlDataReader = arlistacommand.ExecuteReader
                 Dim Kulonbseg As Integer
                 While arlistareader.Read = True
-                    ' arany is not set back to 1 before this table, so the shading carries on from
+                    ' szurkesor is not set back to 1 before this table, so the shading carries on from
                     ' where the other-costs table left it. If that table drew an odd number of
                     ' rows, this table starts with a plain row; after an even number, or none, it
                     ' starts grey.
-                    If arany = 1 Then
+                    If szurkesor = 1 Then
                         ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, arlistaY, 670, 16)
-                        arany = arany - 2
+                        szurkesor = szurkesor - 2
                     End If
-                    arany = arany + 1
+                    szurkesor = szurkesor + 1
 
                     ' This works like the first film table, but on the whole-job columns. VAT is
                     ' kivitelezes_ara_brutto − kivitelezes_ara_netto, for example 63500 − 50000 =
@@ -575,10 +575,10 @@ Partial Public Class arajanlat
             ev.Graphics.DrawString("Lorem de honnan?", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 670, 120), formatbal)
 
             Dim F1 As New Rectangle(194, 82, 555, 15)
-            Dim L1 As Date = Now
+            Dim Datum As Date = Now
             ' This header at y 82 lies above the title at 145, so drawing it last overlaps nothing
             ' on the page.
-            ev.Graphics.DrawString(ProjektC.Text & " • " & Format(L1, "yyyy.MM.dd.") & " • oldal: 3 / 3", New Font("Calibri", 8, FontStyle.Regular), New SolidBrush(Color.Black), F1, formatjobb)
+            ev.Graphics.DrawString(ProjektC.Text & " • " & Format(Datum, "yyyy.MM.dd.") & " • oldal: 3 / 3", New Font("Calibri", 8, FontStyle.Regular), New SolidBrush(Color.Black), F1, formatjobb)
 
         End If
 

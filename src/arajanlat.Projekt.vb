@@ -23,42 +23,42 @@ Partial Public Class arajanlat
                 ' resets every field to its empty or zero default.
                 If ProjektC.SelectedIndex <> 0 Then
                     'ugyfel data lekerdezés
-                    Dim ugyfelreader As MySqlDataReader
-                    Dim ugyfelcommand As MySqlCommand
+                    Dim projektreader As MySqlDataReader
+                    Dim projektcommand As MySqlCommand
                     Dim ugyfel As Integer
                     Try
                         LocalhostMysql.Close()
                         LocalhostMysql.Open()
 
-                        ugyfelcommand = New MySqlCommand()
-                        With ugyfelcommand
+                        projektcommand = New MySqlCommand()
+                        With projektcommand
                             .Connection = LocalhostMysql
                             .CommandText = "Select * from mentes where id = @id limit 1;"
                             .Parameters.AddWithValue("@id", ProjektidC.SelectedItem.ToString)
-                            ugyfelreader = .ExecuteReader
+                            projektreader = .ExecuteReader
                         End With
 
-                        Do While ugyfelreader.Read
-                            ugyfel = ugyfelreader("ugyfel").ToString
-                            EpuletT.Text = ugyfelreader("epulet").ToString
-                            EpuletCimT.Text = ugyfelreader("cim").ToString
-                            LeirasT.Text = ugyfelreader("leiras").ToString
-                            ProjektceljaT.Text = ugyfelreader("projektcelja").ToString
-                            MegjegyzesT.Text = ugyfelreader("megjegyzes").ToString
-                            OsszesfeluletT.Text = ugyfelreader("osszes_felulet").ToString
-                            AfaT.Text = ugyfelreader("afa").ToString
-                            EltavolitasT.Text = ugyfelreader("folia_eltavolitasa").ToString
-                            RagasztasT.Text = ugyfelreader("folia_ragasztasa").ToString
-                            ElzarasT.Text = ugyfelreader("elzaras").ToString
-                            EjszakaT.Text = ugyfelreader("ejszakai_munkavegzes").ToString
-                            FeluletT.Text = ugyfelreader("felulet_tisztitas").ToString
-                            AlpinT.Text = ugyfelreader("alpintechnika").ToString
-                            HetvegeT.Text = ugyfelreader("hetvegi_munkavegzes").ToString
-                            EgyebT.Text = ugyfelreader("egyeb_koltsegek").ToString
-                            EszkozT.Text = ugyfelreader("eszkozok").ToString
-                            AllvanyT.Text = ugyfelreader("allvanyozas").ToString
-                            KiszallasT.Text = ugyfelreader("kiszallasi_dij").ToString
-                            ElzaroanyagT.Text = ugyfelreader("elzaro_anyag").ToString
+                        Do While projektreader.Read
+                            ugyfel = projektreader("ugyfel").ToString
+                            EpuletT.Text = projektreader("epulet").ToString
+                            EpuletCimT.Text = projektreader("cim").ToString
+                            LeirasT.Text = projektreader("leiras").ToString
+                            ProjektceljaT.Text = projektreader("projektcelja").ToString
+                            MegjegyzesT.Text = projektreader("megjegyzes").ToString
+                            OsszesfeluletT.Text = projektreader("osszes_felulet").ToString
+                            AfaT.Text = projektreader("afa").ToString
+                            EltavolitasT.Text = projektreader("folia_eltavolitasa").ToString
+                            RagasztasT.Text = projektreader("folia_ragasztasa").ToString
+                            ElzarasT.Text = projektreader("elzaras").ToString
+                            EjszakaT.Text = projektreader("ejszakai_munkavegzes").ToString
+                            FeluletT.Text = projektreader("felulet_tisztitas").ToString
+                            AlpinT.Text = projektreader("alpintechnika").ToString
+                            HetvegeT.Text = projektreader("hetvegi_munkavegzes").ToString
+                            EgyebT.Text = projektreader("egyeb_koltsegek").ToString
+                            EszkozT.Text = projektreader("eszkozok").ToString
+                            AllvanyT.Text = projektreader("allvanyozas").ToString
+                            KiszallasT.Text = projektreader("kiszallasi_dij").ToString
+                            ElzaroanyagT.Text = projektreader("elzaro_anyag").ToString
                         Loop
                     Catch ex As Exception
                         MsgBox("M1 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
@@ -419,7 +419,7 @@ Partial Public Class arajanlat
     ''' <summary>
     ''' This is raised by the price editor opened from ArakszergeszteseB when it saves a change.
     ''' </summary>
-    Private Sub frm_szerkeszto_valtozott() Handles frm_arszerk.ValtozasMentese
+    Private Sub frm_arszerk_ValtozasMentese() Handles frm_arszerk.ValtozasMentese
         feltolt_foliak()
     End Sub
 
@@ -472,7 +472,7 @@ Partial Public Class arajanlat
 
         ' This is the VAT multiplier in percent: an AfaT of 27 gives 127, so gross = net * 127 /
         ' 100.
-        Dim vegosszeg As Integer = 100 + CInt(AfaT.Text)
+        Dim afaszorzo As Integer = 100 + CInt(AfaT.Text)
 
         ' Worked example with AfaT 27, OsszesfeluletT 10, a price cell of 2000 and osszkoltseg
         ' 5000: ar_netto 20000, ar_brutto 25400, kivitelezes_ara_netto 25000, ar_m2_netto 2500,
@@ -481,7 +481,7 @@ Partial Public Class arajanlat
         ' throws OverflowException if it leaves the Integer range. The "/" divisions yield Double,
         ' so an area of 0 stores a non-finite value instead of raising an error. The decimal
         ' separator in the stored text follows the current culture.
-        sqlu = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & maxid.ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value)).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) * vegosszeg / 100).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) * vegosszeg / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text) * vegosszeg / 100).ToString & "' );"
+        sqlu = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & maxid.ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value)).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) * afaszorzo / 100).ToString & "', '" & (CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) * afaszorzo / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * CInt(FoliaarakD.CurrentRow.Cells(2).Value) + osszkoltseg) / CInt(OsszesfeluletT.Text) * afaszorzo / 100).ToString & "' );"
         MysqlUtasit(sqlu)
 
     End Sub

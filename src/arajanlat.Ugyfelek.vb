@@ -196,6 +196,6 @@ Partial Public Class arajanlat
     ''' Reads a key of the private settings file that the settings window and the other forms share.
     ''' </summary>
     Private Function GetSetting(ByVal key As String) As String
-        Return a.GetSetting(key)
+        Return beallitasok.GetSetting(key)
     End Function
 End Class

@@ -152,7 +152,7 @@ Partial Public Class arajanlat
     ''' This initializer runs once per form instance, before the constructor body and
     ''' InitializeComponent.
     ''' </summary>
-    Private a As ClassBeallitasok = New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
+    Private beallitasok As ClassBeallitasok = New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
     Private sqlu As String
 
     ''' <summary>
