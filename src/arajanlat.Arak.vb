@@ -50,10 +50,10 @@ Partial Public Class arajanlat
             Dim folia_elemszam As Integer = UBound(foliaid, 1)
             For i = 1 To folia_elemszam
                 Try
-                    ' Worked example with surface 10, film price 2000, osszkoltseg 5000 and afaszorzo
-                    ' 127: net 20000, gross 25400, fitted net 25000, net per m2 2500, fitted gross
-                    ' 31750, gross per m2 3175. Because "/" gives a Double, the gross and per-m2
-                    ' values can carry fractions.
+                    ' Worked example with surface 10, film price 2000, osszkoltseg 5000 and
+                    ' afaszorzo 127: net 20000, gross 25400, fitted net 25000, net per m2 2500,
+                    ' fitted gross 31750, gross per m2 3175. Because "/" gives a Double, the gross
+                    ' and per-m2 values can carry fractions.
                     sql = "Insert into foliak_arak_t(folia_kivalasztott_id, ar_netto, ar_brutto, kivitelezes_ara_netto, ar_m2_netto, kivitelezes_ara_brutto, ar_m2_brutto) values('" & folia_kivalasztott_id(i).ToString & "', '" & (CInt(OsszesfeluletT.Text) * foliar(i)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) * afaszorzo) / 100).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg)).ToString & "', '" & ((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)).ToString & "', '" & (((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) * afaszorzo) / 100).ToString & "', '" & (((((CInt(OsszesfeluletT.Text) * foliar(i) + osszkoltseg) / CInt(OsszesfeluletT.Text)) * afaszorzo) / 100)).ToString & "' );"
                     osztalyok.MysqlUtasit(sql)
                 Catch ex As Exception
@@ -196,11 +196,9 @@ Partial Public Class arajanlat
     End Sub
 
     Private Sub NyomtatasB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NyomtatasB.Click
-        ' The print counters are reset before every print, so a repeated print starts again from
+        ' The page counter is reset before every print, so a repeated print starts again from
         ' the beginning.
         oldalszam = 2
-        count4 = 0
-        count3 = 0
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1
         pdg.Document = pd

@@ -5,8 +5,6 @@ Partial Public Class arajanlat
 
         ' Reset on every click so repeated exports start alike.
         oldalszam = 2
-        count4 = 0
-        count3 = 0
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1
         ' Must name an installed printer, or Print throws.

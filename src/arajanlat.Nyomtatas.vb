@@ -10,9 +10,9 @@ Partial Public Class arajanlat
         ' the handler leaves -1 after the cost page, so the next print run starts at the cover
         ' again.
         If oldalszam = -1 Then oldalszam = 2
-        ' szurkesor drives the zebra shading of table rows. A row is filled grey when szurkesor is 1, and
-        ' the two steps then take it 1 → -1 → 0; the next row takes it from 0 back to 1. So it
-        ' alternates 1, 0, 1, ...: the first row of a table is grey, the second plain, the third
+        ' szurkesor drives the zebra shading of table rows. A row is filled grey when szurkesor is
+        ' 1, and the two steps then take it 1 → -1 → 0; the next row takes it from 0 back to 1. So
+        ' it alternates 1, 0, 1, ...: the first row of a table is grey, the second plain, the third
         ' grey.
         Dim szurkesor As Integer = 1
         Dim formatjobb As New StringFormat
@@ -49,8 +49,6 @@ Partial Public Class arajanlat
             Dim NevF As New Font("Calibri", 18, FontStyle.Bold)
             Dim NevT As New Rectangle(80, 540, 670, 30)
             ev.Graphics.DrawString(CegnevL.Text, NevF, Brushes.Black, NevT, formatkozep)
-
-            Dim KisF As New Font("Calibri", 18, FontStyle.Regular)
 
             '******************************************************CÉGCÍM
             Dim CimY As Integer = 565
@@ -168,7 +166,7 @@ Partial Public Class arajanlat
             ev.Graphics.DrawImage(My.Resources.oldalak_teljes_margoval, 0, 0, 827, 1170)
 
             '******************************************************OLDAL CÍM
-            ev.Graphics.DrawString("KÖLTSÉGSZÁMÍTÁS - FELÜLET " & OsszesfeluletT.Text.ToString & "m²", New Font("Calibri", 16, FontStyle.Bold), New SolidBrush(Color.FromArgb(11, 114, 178)), New Rectangle(80, 145, 670, 24), formatbal)
+            ev.Graphics.DrawString("KÖLTSÉGSZÁMÍTÁS - FELÜLET " & OsszesfeluletT.Text & "m²", New Font("Calibri", 16, FontStyle.Bold), New SolidBrush(Color.FromArgb(11, 114, 178)), New Rectangle(80, 145, 670, 24), formatbal)
             ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(11, 114, 178)), 80, 170, 670, 5)
 
             '******************************************************ÁRLISTA
@@ -265,10 +263,9 @@ Partial Public Class arajanlat
             arlistaY = arlistaY + 17
             ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 255)), 80, arlistaY, 670, 16)
 
-            Dim Osszesmunkadij As Integer = 0
             Dim Afa As Integer
-            ' szurkesor is reset so the labour table always starts with a grey row, however many rows
-            ' the film table drew.
+            ' szurkesor is reset so the labour table always starts with a grey row, however many
+            ' rows the film table drew.
             szurkesor = 1
             ' A row is left out only when the field holds exactly the text "0"; "00" or " 0" still
             ' prints a row of zeros. Each shown field and AfaT must convert with CInt. A
@@ -280,7 +277,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 ' VAT for a row is net × AfaT / 100. The division gives a Double, and storing it
                 ' in the Integer Afa rounds it, with banker's rounding on .5. For example, net
                 ' 10000 at 27 gives 2700, and net 1001 at 27 gives 270.27, stored as 270. AfaT
@@ -303,7 +299,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(FeluletT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Felület tisztítás, előkészítés", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(FeluletT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -320,7 +315,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(RagasztasT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Fólia ragasztása", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 150, 16), formatbal)
                 ev.Graphics.DrawString(RagasztasT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -336,7 +330,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(ElzarasT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Élzárás", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(ElzarasT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -352,7 +345,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EjszakaT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Éjszakai munkavégzés díja", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(EjszakaT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -369,7 +361,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(AlpinT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Alpintechnika felára", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(AlpinT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -386,7 +377,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(HetvegeT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Hétvégi munkavégzés felára", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(HetvegeT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -403,7 +393,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EgyebT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Egyéb kivitelezési költségek", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 180, 16), formatbal)
                 ev.Graphics.DrawString(EgyebT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -430,9 +419,8 @@ Partial Public Class arajanlat
 
             ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(255, 255, 255)), 80, arlistaY, 670, 16)
 
-            Osszesmunkadij = 0
-            ' Both counters are reset so this table starts shading from a grey row, independent of
-            ' the labour table.
+            ' szurkesor is reset so this table starts shading from a grey row, independent of the
+            ' labour table.
             szurkesor = 1
 
             ' The same rules as for the labour rows apply here: only the exact text "0" hides a
@@ -444,7 +432,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(EszkozT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Eszközök", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 150, 16), formatbal)
                 ev.Graphics.DrawString(EszkozT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -461,7 +448,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(AllvanyT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Állványozás felára", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 150, 16), formatbal)
                 ev.Graphics.DrawString(AllvanyT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -478,7 +464,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(KiszallasT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Kiszálási díj", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 150, 16), formatbal)
                 ev.Graphics.DrawString(KiszallasT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -495,7 +480,6 @@ Partial Public Class arajanlat
                 End If
                 szurkesor = szurkesor + 1
 
-                Osszesmunkadij = Osszesmunkadij + 1
                 Afa = CInt(ElzaroanyagT.Text) * (CInt(AfaT.Text) / 100)
                 ev.Graphics.DrawString("Élzáró anyag", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, arlistaY, 150, 16), formatbal)
                 ev.Graphics.DrawString(ElzaroanyagT.Text & " Ft", New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(420, arlistaY, 80, 16), formatbal)
@@ -539,8 +523,8 @@ Partial Public Class arajanlat
                 Dim arlistareader As MySqlDataReader = arlistacommand.ExecuteReader
                 Dim Kulonbseg As Integer
                 While arlistareader.Read = True
-                    ' szurkesor is not set back to 1 before this table, so the shading carries on from
-                    ' where the other-costs table left it. If that table drew an odd number of
+                    ' szurkesor is not set back to 1 before this table, so the shading carries on
+                    ' from where the other-costs table left it. If that table drew an odd number of
                     ' rows, this table starts with a plain row; after an even number, or none, it
                     ' starts grey.
                     If szurkesor = 1 Then

@@ -1,4 +1,3 @@
-Imports MySql.Data
 Imports MySql.Data.MySqlClient
 
 Partial Public Class arajanlat
@@ -139,7 +138,7 @@ Partial Public Class arajanlat
         ' than updated. The name comes from the combo's editable text, not from a list item.
         If UgyfelidC.SelectedIndex <= 0 Then
             sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) " & _
-            "values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"
+            "values('" & MySqlHelper.EscapeString(UgyfelC.Text) & "', '" & MySqlHelper.EscapeString(CimT.Text) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', '" & MySqlHelper.EscapeString(EmailT.Text) & "', '" & MySqlHelper.EscapeString(TelefonT.Text) & "', '" & MySqlHelper.EscapeString(FaxT.Text) & "');"
             osztalyok.MysqlUtasit(sqlu)
             UgyfelidC.Items.Clear()
             UgyfelC.Items.Clear()
@@ -154,13 +153,13 @@ Partial Public Class arajanlat
         Else
             ' The row is found by the id combo's current item, so the name can be changed by
             ' typing over it.
-            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', " & _
-            "cim = '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', " & _
-            "cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', " & _
-            "kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', " & _
-            "email = '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', " & _
-            "telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', " & _
-            "fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
+            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text) & "', " & _
+            "cim = '" & MySqlHelper.EscapeString(CimT.Text) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', " & _
+            "cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', " & _
+            "kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', " & _
+            "email = '" & MySqlHelper.EscapeString(EmailT.Text) & "', " & _
+            "telefon = '" & MySqlHelper.EscapeString(TelefonT.Text) & "', " & _
+            "fax = '" & MySqlHelper.EscapeString(FaxT.Text) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
             osztalyok.MysqlUtasit(sqlu)
             UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If

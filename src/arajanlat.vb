@@ -140,14 +140,9 @@ Partial Public Class arajanlat
     Private osszkoltseg As Integer
     Private munkakoltseg As Integer
     Private egyebkoltseg As Integer
-    Private energiaszam As Integer = 0
-    Private foliaszam As Integer = 0
     Private feltolt As Boolean = True
     Private letolt As Boolean = True
     Private oldalszam As Integer = 3
-    Private count3 As Integer = 0
-    Private count4 As Integer = 0
-    Private szerkeszteni As String = "nincs"
     ''' <summary>
     ''' This initializer runs once per form instance, before the constructor body and
     ''' InitializeComponent.

@@ -16,7 +16,7 @@ Public Class arszerk
             MsgBox("Csak szám lehet!", MsgBoxStyle.Information, "Hiba")
             Exit Sub
         End If
-        Dim utasitas As String = "Update foliak_arak set ar = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ArT.Text.ToString) & "' where id = " & SolvaLor.Alap.arszerkid.ToString & ";"
+        Dim utasitas As String = "Update foliak_arak set ar = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ArT.Text) & "' where id = " & SolvaLor.Alap.arszerkid & ";"
         SolvaLor.osztalyok.MysqlUtasit(utasitas)
         ' Raised only after the update call returns, so listeners reloading prices see the new
         ' value.
