@@ -1,7 +1,7 @@
 Imports SolvaLor
 
 ''' <summary>
-''' Jobs 12-16: the quote screen.
+''' The quote screen.
 ''' </summary>
 Public Class ArajanlatTests
 
