@@ -14,7 +14,6 @@ Partial Public Class megrendeles
         If oldalszam = -1 Then
             oldalszam = 5
         End If
-        Dim oldal As Integer = 1
 
         ' All three formats use LineAlignment Near, so text starts at the top of its rectangle and
         ' any extra height is room for wrapping.
@@ -50,7 +49,6 @@ Partial Public Class megrendeles
 
             'megrendelo
             Dim megrendeloFONT As New Font("Calibri", 16, FontStyle.Bold)
-            Dim megrendeloBounds As New Rectangle(415, 145, 335, 24)
             ev.Graphics.DrawString("VÁLLALKOZÓI SZERZŐDÉS", megrendeloFONT, New SolidBrush(Color.FromArgb(11, 114, 178)), New Rectangle(80, 145, 335, 24), leftAlign)
 
             ev.Graphics.DrawString("amely egyrészről létrejött", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, 175, 335, 24), leftAlign)
@@ -122,7 +120,6 @@ Partial Public Class megrendeles
             ev.Graphics.DrawString("Vállalkozói szerződés • " & mai_datum_szoveg & " • oldal: 2 / 6", pageAndDateFont, New SolidBrush(Color.Black), pageAndDateBounds, rightAlign)
 
             'tárgy
-            Dim m3LINE1FONT As New Font("Calibri", 16, FontStyle.Bold)
             ev.Graphics.DrawString(FoliaC.Text & vbNewLine & "típusú fóliával I. osztályú minőségben.", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 175, 750 - 80, 215 - 175), leftAlign)
 
             ev.Graphics.DrawString("2." & vbTab & "A munkavégzés követelményei", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 315, 750 - 80, 70 - 50), leftAlign)

@@ -192,7 +192,7 @@ Partial Public Class megrendeles
         ' An empty project name is rejected before anything is written.
         If ProjektC.Text <> String.Empty Then
             ' Stays 0 if mentes has no rows, and then the insert path is taken.
-            Dim folyt As Integer = 0
+            Dim utolso As Integer = 0
             ' Keeps the reselection below from reloading the project.
             feltolt = True
             Try
@@ -203,7 +203,7 @@ Partial Public Class megrendeles
                     .CommandText = "Select * from mentes order by id desc limit 1;"
                     Dim dr As MySqlDataReader = .ExecuteReader()
                     While dr.Read()
-                        folyt = dr("id")
+                        utolso = dr("id")
                     End While
 
                 End With
@@ -219,7 +219,7 @@ Partial Public Class megrendeles
 
             ' Inserts when the blank entry is selected or the table is empty. Otherwise it updates
             ' the selected project.
-            If ProjektidC.SelectedIndex = 0 Or folyt = 0 Then
+            If ProjektidC.SelectedIndex = 0 Or utolso = 0 Then
                 ' Dates are written with DateTimePicker.Value.ToString, which uses the current
                 ' culture's format, so MySQL must accept that text as a date.
                 sqlu = "insert into megrendeles(`hivatkozas`, `foliaid`, `kezdes`, `befejezes`, `netto`, `afa`, `kifizetes`, `mod`, `reszlet1`, `reszlet1d`, `reszlet2`, `reszlet2d`, `reszlet3`, `reszlet3d`, `megrendelo`, `vallakozo`, `atvetel`, `szavatossag`, `helyszin`, `datum`) values('" & HivatkozasC.SelectedIndex.ToString & "','" & FoliaC.SelectedIndex.ToString & "', '" & KezdesD.Value.ToString & "', '" & BefejezesD.Value.ToString & "', '" & MySqlHelper.EscapeString(NettoT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AfaT.Text.ToString) & "', '" & KifizetesC.SelectedIndex.ToString & "', '" & ModC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(Reszlet1T.Text.ToString) & "', '" & Reszlet1D.Value.ToString & "','" & MySqlHelper.EscapeString(Reszlet2T.Text.ToString) & "', '" & Reszlet2D.Value.ToString & "','" & MySqlHelper.EscapeString(Reszlet3T.Text.ToString) & "', '" & Reszlet3D.Value.ToString & "','" & MySqlHelper.EscapeString(MegrendeloT.Text.ToString) & "', '" & MySqlHelper.EscapeString(VallalkozoT.Text.ToString) & "', '" & AtvetelC.SelectedIndex.ToString & "', '" & MySqlHelper.EscapeString(SzavatosságT.Text.ToString) & "', '" & MySqlHelper.EscapeString(HelyszinT.Text.ToString) & "','" & DatumD.Value.ToString & "');"
@@ -410,11 +410,9 @@ Partial Public Class megrendeles
 
     Private Sub NyomtatasB_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NyomtatasB.Click
 
-        ' These counters are reset on every button press, so repeated prints start from the same
-        ' values.
+        ' The page counter is reset on every button press, so repeated prints start from the same
+        ' page.
         oldalszam = 5
-        count4 = 0
-        count3 = 0
 
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1

@@ -27,8 +27,6 @@ Partial Public Class megrendeles
     Private Sub ExportalasB_Click(sender As System.Object, e As System.EventArgs) Handles ExportalasB.Click
         ' These fields are set before Print, so every run starts from the same values.
         oldalszam = 5
-        count4 = 0
-        count3 = 0
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1
         pd.PrinterSettings.PrinterName = "CutePDF Writer"

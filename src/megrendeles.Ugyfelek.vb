@@ -5,7 +5,6 @@ Partial Public Class megrendeles
 
     Private Sub megrendeles_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = GetSetting("tstate")
-        Dim Nyelvek As String = GetSetting("Nyelv")
         ' A blank first entry is added to each list, so index 0 means "nothing selected". Each
         ' name list and its id list are filled from the same query in the same id order, so the
         ' same index points to the same row in both.
@@ -78,8 +77,8 @@ Partial Public Class megrendeles
         ' the same items in the same order.
         UgyfelidC.SelectedIndex = UgyfelC.SelectedIndex
 
-        Dim Reader As MySql.Data.MySqlClient.MySqlDataReader
-        Dim Sql As MySqlCommand
+        Dim Reader As MySqlDataReader
+        Dim komm As MySqlCommand
         ' Index 0 is the blank entry, so no query runs and all detail fields are cleared.
         If UgyfelC.SelectedIndex <> 0 Then
             Try
@@ -87,9 +86,9 @@ Partial Public Class megrendeles
                 ' that is already open throws, so it is closed first.
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
-                Sql = New MySqlCommand
+                komm = New MySqlCommand
 
-                With Sql
+                With komm
                     .Connection = LocalhostMysql
                     .CommandText = "Select * from ugyfelek where id = @id;"
                     .Parameters.AddWithValue("@id", UgyfelidC.SelectedItem.ToString)
@@ -187,6 +186,6 @@ Partial Public Class megrendeles
     ''' Reads a key of the private settings file that the settings window and the other forms share.
     ''' </summary>
     Private Function GetSetting(ByVal key As String) As String
-        Return a.GetSetting(key)
+        Return beallitasok.GetSetting(key)
     End Function
 End Class

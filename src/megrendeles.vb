@@ -97,24 +97,15 @@ Partial Public Class megrendeles
     ''' <summary>
     ''' Integer fields without an initializer start at 0 and hold whole numbers only.
     ''' </summary>
-    Dim osszkoltseg As Integer
     Dim megrendelesid As Integer
-    Dim munkakoltseg As Integer
-    Dim egyebkoltseg As Integer
-    'felszereles
-    Dim energiaszam As Integer = 0
-    Dim foliaszam As Integer = 0
     Dim feltolt As Boolean = True
     Dim letolt As Boolean = True
     Dim oldalszam As Integer = 3
-    Dim count3 As Integer = 0
-    Dim count4 As Integer = 0
-    Dim szerkeszteni As String = "nincs"
     ''' <summary>
     ''' This initializer runs for every new instance of the form, before the constructor body and
     ''' InitializeComponent. Nothing it does can rely on a control of this form.
     ''' </summary>
-    Dim a As New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
+    Dim beallitasok As New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
     ''' <summary>
     ''' This holds Nothing, not an empty string, until it is assigned. Calling a String method on it
     ''' before then throws a NullReferenceException.
