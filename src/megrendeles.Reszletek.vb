@@ -1,5 +1,3 @@
-Imports MySql.Data.MySqlClient
-Imports System.Drawing.Printing
 Partial Public Class megrendeles
     Inherits System.Windows.Forms.Form
 

@@ -132,7 +132,7 @@ Partial Public Class megrendeles
         If UgyfelidC.SelectedIndex <= 0 Then
             ' The values are placed directly into the SQL string, so each one goes through
             ' EscapeString to keep quotes in the input from ending the string literal.
-            sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"
+            sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text) & "', '" & MySqlHelper.EscapeString(CimT.Text) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', '" & MySqlHelper.EscapeString(EmailT.Text) & "', '" & MySqlHelper.EscapeString(TelefonT.Text) & "', '" & MySqlHelper.EscapeString(FaxT.Text) & "');"
             Call MysqlUtasit(sqlu)
             ' Both lists are rebuilt so the new row appears with its id. The blank entry is added
             ' back first so that index 0 still means "nothing selected".
@@ -147,7 +147,7 @@ Partial Public Class megrendeles
             UgyfelC.SelectedIndex = UgyfelC.Items.Count - 1
         Else
             ' The lists are not rebuilt after an update; the chosen entry takes the saved name.
-            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
+            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text) & "' where id = '" & MySqlHelper.EscapeString(UgyfelidC.SelectedItem.ToString) & "';"
             Call MysqlUtasit(sqlu)
             UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If

@@ -1,7 +1,3 @@
-Imports MySql.Data.MySqlClient
-Imports System.Drawing.Printing
-Imports System.Data.OleDb
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class megrendeles
     Inherits System.Windows.Forms.Form

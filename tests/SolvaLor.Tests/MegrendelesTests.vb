@@ -1,7 +1,7 @@
 Imports SolvaLor
 
 ''' <summary>
-''' Jobs 20-23: the order screen.
+''' The order screen.
 ''' </summary>
 Public Class MegrendelesTests
 
