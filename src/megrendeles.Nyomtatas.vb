@@ -133,15 +133,10 @@ Partial Public Class megrendeles
             ev.Graphics.DrawString(BefejezesD.Value, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(120, 820, 750 - 80, 70 - 50), leftAlign)
 
 
-            Dim myXEl As XElement
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf & "• ")
-            ' Value returns the text that was added, so elso is a line feed followed by a bullet;
-            ' the XElement only holds the string.
-            Dim elso As String = myXEl.Value
+            ' elso is a line feed followed by a bullet.
+            Dim elso As String = vbLf & "• "
 
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf & vbLf &
+            Dim utolso As String = vbLf & vbLf &
                       vbLf & vbLf & "A fenti munkák magukban foglalják a munkaterület állag- és vagyonvédelmét, balesetvédelmét és tisz-tántartását, esetleges bontási és építési törmelék összegyűjtését, valamint a napi munkavégzést követő takarítást." & vbLf &
                       vbLf & vbLf & vbLf & "Az üvegfóliázás elvégzéséhez az alábbi követelményeknek teljesülnie kell." & vbLf &
                       vbLf & "• Az üvegfelületnek teljesen sértetlennek kell lennie." & vbLf &
@@ -157,8 +152,7 @@ Partial Public Class megrendeles
                       vbLf & "  " & vbLf &
                       vbLf & "Vállalkozó előteljesítésre jogosult. " & vbLf &
                       "A kültéri fóliák telepítése esetén a kivitelezés határideje minden egyes csapadékos, és erősen szeles nap számával meghosszabbodik. Minden egyes csapadékos és erősen szeles nap megtörténte írásban (naponta) kerül rögzítésre." & vbLf &
-                      "            ")
-            Dim utolso As String = myXEl.Value
+                      "            "
             ' HivatkozasC.Text becomes the bulleted first line of the page body, ahead of the
             ' fixed text in utolso.
             Dim mdText As String = elso & HivatkozasC.Text & utolso
@@ -187,13 +181,10 @@ Partial Public Class megrendeles
             ' VAT rate is printed as typed in AfaT.
             ev.Graphics.DrawString(NettoT.Text & " Ft + " & AfaT.Text & " % ÁFA (azaz " & osztalyok.NumberToText(NettoT.Text) & " forint + ÁFA)", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 215, 750 - 80, 70 - 50), leftAlign)
 
-            Dim myXEl As XElement
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf &
+            Dim szoveg As String = vbLf &
                       "fix összegben állapítják meg, mely a teljes átalánydíjas vállalkozói díjat tartalmazza, azaz minden a kivi-telezési munkával kapcsolatosan felmerülő költséget, így különösen anyagot, segédanyagot, munkabért, túlóradíjat stb., mely az 1. pontban rögzített munkák teljes körű I. osztályú elvégzéséhez és átadásához szükséges. Ezen vállalkozási díjon felül Vállalkozó semmilyen jogcímen nem jogosult többletdíjazásra. A Vállalkozó a fenti vállalási árat nem módosíthatja." & vbLf &
-                      "                     ")
-            Dim string2 As String = myXEl.Value
-            ev.Graphics.DrawString(string2, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 235, 750 - 80, 415), leftAlign)
+                      "                     "
+            ev.Graphics.DrawString(szoveg, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 235, 750 - 80, 415), leftAlign)
 
             'fizetési feltételek
             Dim yLoc As Integer = 235 + 145 + 15
@@ -244,24 +235,21 @@ Partial Public Class megrendeles
             ' Index 0 is cash on site. Every other entry is a transfer whose day count comes from
             ' the item text.
             If ModC.SelectedIndex = 0 Then
-                myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-                myXEl.Add(
-                          "a sikeres végső átadás-átvételt alkalmával teljesítésigazolás kiállítását követően a magyar számviteli szabályoknak megfelelően kiállított számlát a kézhezvételét követően a helyszínen készpénzben egyenlíti ki.")
-                string2 = myXEl.Value
+                szoveg = "a sikeres végső átadás-átvételt alkalmával teljesítésigazolás kiállítását követően a magyar számviteli szabályoknak megfelelően kiállított számlát a kézhezvételét követően a helyszínen készpénzben egyenlíti ki."
 
                 yLoc += 40
-                ev.Graphics.DrawString(string2, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, yLoc, 750 - 80, 70 - 10), leftAlign)
+                ev.Graphics.DrawString(szoveg, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, yLoc, 750 - 80, 70 - 10), leftAlign)
             Else
                 ' Strings.Split with no delimiter splits on spaces, and only words2(0) is used, so
                 ' each transfer item in ModC must begin with its number of days. Empty text gives
                 ' one empty element, which leaves the day count blank rather than failing.
                 Dim words2() As String = Strings.Split(ModC.Text)
-                string2 = "a sikeres végső átadás-átvétel alkalmával teljesítésigazolás kiállítását követően a magyar szám-viteli szabályoknak megfelelően kiállított számla kézhezvételét követő " & vbNewLine & vbNewLine & words2(0) & " napon belül" & vbNewLine & vbNewLine & "átutalással egyenlíti ki Vállalkozó felé, a Vállalkozó számláján feltüntetett bankszámlára történő átutalással."
+                szoveg = "a sikeres végső átadás-átvétel alkalmával teljesítésigazolás kiállítását követően a magyar szám-viteli szabályoknak megfelelően kiállított számla kézhezvételét követő " & vbNewLine & vbNewLine & words2(0) & " napon belül" & vbNewLine & vbNewLine & "átutalással egyenlíti ki Vállalkozó felé, a Vállalkozó számláján feltüntetett bankszámlára történő átutalással."
 
                 yLoc += 40
                 ' 200 units of height, against 60 for the cash branch, make room for the four
                 ' extra line breaks around the day count.
-                ev.Graphics.DrawString(string2, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, yLoc, 750 - 80, 200), leftAlign)
+                ev.Graphics.DrawString(szoveg, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(Color.Black), New Rectangle(80, yLoc, 750 - 80, 200), leftAlign)
             End If
 
         ElseIf oldalszam = 2 Then
@@ -274,9 +262,7 @@ Partial Public Class megrendeles
             ev.Graphics.DrawString("Vállalkozói szerződés • " & mai_datum_szoveg & " • oldal: 4 / 6", pageAndDateFont, New SolidBrush(Color.Black), pageAndDateBounds, rightAlign)
 
 
-            Dim myXEl As XElement
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf & vbLf & "5.1 A szerződő feleket kölcsönös együttműködési, tájékoztatási, figyelem-felhívási és kármegelőzési kötelezettség terheli, amely kötelezettség megszegéséért a felek kártérítési felelősséggel tartoznak. " & vbLf & vbLf &
+            Dim szoveg As String = vbLf & vbLf & "5.1 A szerződő feleket kölcsönös együttműködési, tájékoztatási, figyelem-felhívási és kármegelőzési kötelezettség terheli, amely kötelezettség megszegéséért a felek kártérítési felelősséggel tartoznak. " & vbLf & vbLf &
                       "5.2 A Megrendelő a helyszínen biztosítja a víz és elektromos áram lecsatlakozási helyét, és azok térítés-mentes vételezési lehetőségét. " & vbLf & vbLf &
                       "A szerződő felek képviselete a munkavégzés helyszínén:" & vbLf & vbLf &
                       "  a Megrendelő képviselője:" & vbLf & vbLf &
@@ -284,11 +270,10 @@ Partial Public Class megrendeles
                       "A képviselők jelen szerződést nem módosíthatják, azt csak a Felek cégjegyzésre jogosult képviselői tehetik meg. A Megrendelő képviselője jogosult az átadás-átvétel során Megrendelőt képviselni illetve teljesítésigazolás kiadására, mely alapján vállalkozó végszámláját benyújthatja." & vbLf & vbLf &
                       "5.3 A Vállalkozó jogosult alvállalkozót igénybe venni. Az alvállalkozó munkavégzéséért és magatar-tásáért a Vállalkozó úgy felel, mintha saját maga járt volna el. " & vbLf & vbLf &
                       "5.4 A Vállalkozó a kivitelezés időtartama alatt köteles a vagyonvédelmi, a munka- és tűzrendészeti elő-írásokat betartani, illetve betartatni. A kivitelezéssel kapcsolatos építészrendészeti, balesetvédelmi elő-írások megszegéséből származó következmények a Vállalkozót terhelik." & vbLf & vbLf &
-                      "5.5. A Vállalkozó a munkavégzés pontos idejét, ütemezését illetve az alább rögzített átadás-átvételek menetrendjét Megrendelő képviselőjével köteles előzeteses egyeztetni." & vbLf)
-            Dim string1 As String = myXEl.Value
+                      "5.5. A Vállalkozó a munkavégzés pontos idejét, ütemezését illetve az alább rögzített átadás-átvételek menetrendjét Megrendelő képviselőjével köteles előzeteses egyeztetni." & vbLf
             ' The text opens with two line feeds so the section heading drawn next at y 135 sits
             ' in its blank top. Pages 5 and 6 use the same overlay.
-            ev.Graphics.DrawString(string1, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 125, 750 - 80, 125 + 775), leftAlign)
+            ev.Graphics.DrawString(szoveg, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 125, 750 - 80, 125 + 775), leftAlign)
 
 
             ev.Graphics.DrawString("5." & vbTab & "Felek jogai és kötelezettségei", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 135, 750 - 80, 70 - 50), leftAlign)
@@ -308,16 +293,13 @@ Partial Public Class megrendeles
             ev.Graphics.DrawString("Vállalkozói szerződés • " & mai_datum_szoveg & " • oldal: 5 / 6", pageAndDateFont, New SolidBrush(Color.Black), pageAndDateBounds, rightAlign)
 
 
-            Dim myXEl As XElement
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf & vbLf & "6.1 A munka elvégzését követően a felek átadás-átvételi eljárást folytatnak le. Az átadás-átvételi eljárá-sok eredményéről a felek jegyzőkönyvet vesznek fel, amelyben rögzítik a teljesítést, az esetleges hiányait és minőségi hibáit, valamint az esetleges hibák kijavítására megállapított határidőt. A jelen szerződés szerinti szavatossági határidő a munkák hiba és hiánymentes végső átadásának napján kezdődik. A vállalkozó teljesítése akkor hibátlan, ha a munkálatokat I. osztályú minőségben, és határidőre teljesítette." & vbLf & vbLf &
+            Dim szoveg As String = vbLf & vbLf & "6.1 A munka elvégzését követően a felek átadás-átvételi eljárást folytatnak le. Az átadás-átvételi eljárá-sok eredményéről a felek jegyzőkönyvet vesznek fel, amelyben rögzítik a teljesítést, az esetleges hiányait és minőségi hibáit, valamint az esetleges hibák kijavítására megállapított határidőt. A jelen szerződés szerinti szavatossági határidő a munkák hiba és hiánymentes végső átadásának napján kezdődik. A vállalkozó teljesítése akkor hibátlan, ha a munkálatokat I. osztályú minőségben, és határidőre teljesítette." & vbLf & vbLf &
                       "6.2 A sikeres és hiánymentes végső átadás-átvételi jegyzőkönyv aláírását követően Megrendelő képviselője" & vbLf & vbLf & " " & vbLf & vbLf &
                       "kiállítja a teljesítésigazolást, amely alapján Vállalkozó a végszámlát jogosult benyújtani." & vbLf & vbLf & vbLf & vbLf & vbLf &
                       "A Vállalkozó szavatosságot vállal azért, hogy az 1. pontban rögzített munkák minősége – mind a felhasz-nált anyagok, mind a kivitelezés megvalósítása szempontjából – a hatályos jogszabályokban valamint a jelen szerződésben foglalt követelményeket kielégíti. " & vbLf &
                       "A szavatossági időszak a sikeres átadás-átvételről szóló jegyzőkönyv aláírásától számított" & vbLf & vbLf & vbLf &
-                      "A szavatosság a termék cseréjére vonatkozik abban a valószínűtlen esetben, ha a fólia termék-, vagy telepítési hibából adódóan leválik, szétválik, vagy felbuborékosodik. A szavatosság vonatkozik továbbá fémkiválásra is. Külső mechanikai behatások által keletkezett sérülésekre a szavatosság nem vonatkozik. A szavatosság nem terjed ki a karcolt, megrepedt, vagy hibás üvegre, nem vonatkozik továbbá ívelt felületű üvegre, plexire, felirattal, vagy bármely más bevonattal ellátott üvegre. A fólia tisztításáról és kezelésérő bővebb információkat a munka végeztével kiállított Tanúsítvány tartalmaz." & vbLf)
-            Dim string4 As String = myXEl.Value
-            ev.Graphics.DrawString(string4, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 125, 750 - 80, 125 + 775), leftAlign)
+                      "A szavatosság a termék cseréjére vonatkozik abban a valószínűtlen esetben, ha a fólia termék-, vagy telepítési hibából adódóan leválik, szétválik, vagy felbuborékosodik. A szavatosság vonatkozik továbbá fémkiválásra is. Külső mechanikai behatások által keletkezett sérülésekre a szavatosság nem vonatkozik. A szavatosság nem terjed ki a karcolt, megrepedt, vagy hibás üvegre, nem vonatkozik továbbá ívelt felületű üvegre, plexire, felirattal, vagy bármely más bevonattal ellátott üvegre. A fólia tisztításáról és kezelésérő bővebb információkat a munka végeztével kiállított Tanúsítvány tartalmaz." & vbLf
+            ev.Graphics.DrawString(szoveg, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 125, 750 - 80, 125 + 775), leftAlign)
 
 
             ev.Graphics.DrawString("6. Átadás-átvétel", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 135, 750 - 80, 70 - 50), leftAlign)
@@ -325,7 +307,7 @@ Partial Public Class megrendeles
 
             ev.Graphics.DrawString("7." & vbTab & "Szavatosság", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 465, 750 - 80, 70 - 50), leftAlign)
 
-            ' The fixed y values 375 and 590 rely on string4's line count to fall in the blank
+            ' The fixed y values 375 and 590 rely on szoveg's line count to fall in the blank
             ' lines after "Megrendelő képviselője" and after "számított".
             ev.Graphics.DrawString(AtvetelC.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 375, 750 - 80, 70 - 50), leftAlign)
             ev.Graphics.DrawString(SzavatosságT.Text & " év.", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 590, 750 - 80, 70 - 50), leftAlign)
@@ -339,16 +321,13 @@ Partial Public Class megrendeles
             Dim mai_datum_szoveg As String = Format(mai_datum, "yyyy.MM.dd.")
             ev.Graphics.DrawString("Vállalkozói szerződés • " & mai_datum_szoveg & " • oldal: 6 / 6", pageAndDateFont, New SolidBrush(Color.Black), pageAndDateBounds, rightAlign)
 
-            Dim myXEl As XElement
-            myXEl = New XElement(XName.Get("s", "")) 'create an instance to work with
-            myXEl.Add(vbLf &
+            Dim szoveg As String = vbLf &
                       "A jelen szerződésben nem szabályozott kérdésekben a Polgári Törvénykönyv rendelkezéseit kell alkalmazni." & vbLf & vbLf &
                       "A jelen szerződés módosítása csak írásban érvényes, mely rendelkezés az írásbeliség követelményétől való eltérésre is irányadó. " & vbLf & vbLf &
-                      "A jelen szerződést – amely két, egymással szó szerint megegyező eredeti példányban készült – szerződő felek elolvasták, és mint akaratukkal egyezőt aláírták." & vbLf)
-            Dim string1 As String = myXEl.Value
+                      "A jelen szerződést – amely két, egymással szó szerint megegyező eredeti példányban készült – szerződő felek elolvasták, és mint akaratukkal egyezőt aláírták." & vbLf
             ' This page starts the body at y 145 with one leading line feed, instead of 125 with
             ' two as on earlier pages, so heading 8 at 135 still lands above the first line.
-            ev.Graphics.DrawString(string1, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 145, 750 - 80, 900), leftAlign)
+            ev.Graphics.DrawString(szoveg, New Font("Calibri", 12), New SolidBrush(Color.Black), New Rectangle(80, 145, 750 - 80, 900), leftAlign)
 
             ev.Graphics.DrawString("8. Egyebek", New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(Color.Black), New Rectangle(80, 135, 750 - 80, 70 - 50), leftAlign)
 
