@@ -13,9 +13,6 @@ Partial Public Class arajanlat
     Private Sub arajanlat_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = GetSetting("tstate")
 
-
-        Dim nyelv As String
-        nyelv = GetSetting("Nyelv")
         UgyfelidC.Items.Add("")
         UgyfelC.Items.Add("")
         ProjektidC.Items.Add("")
