@@ -100,13 +100,13 @@ Partial Public Class tanacsadas
             ' right edge.
             Dim oldal_fejlec_rectangle As New Rectangle(194, 82, 555, 15)
 
-            Dim data = Now()
-            Dim dataF As String = Format(data, "yyyy.MM.dd.")
+            Dim datum = Now()
+            Dim datum_szoveg As String = Format(datum, "yyyy.MM.dd.")
 
             ' The footer page number is 5 minus the counter: counter 3 prints "2 / 5" and counter
             ' 0 prints "5 / 5". The cover has no header, so adding or removing a page means
             ' editing every one of these literals.
-            ev.Graphics.DrawString(ProjektC.Text + " • " + dataF + " • oldal: 2 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
+            ev.Graphics.DrawString(ProjektC.Text + " • " + datum_szoveg + " • oldal: 2 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
 
             '# FELADÓK ÉS CÍMZETTEK ARKOD # 
 
@@ -276,10 +276,10 @@ Partial Public Class tanacsadas
             Dim oldal_fejlec_rectangle As New Rectangle(194, 82, 555, 15)
 
 
-            Dim data = Now()
-            Dim dataF As String = Format(data, "yyyy.MM.dd.")
+            Dim datum = Now()
+            Dim datum_szoveg As String = Format(datum, "yyyy.MM.dd.")
 
-            ev.Graphics.DrawString(ProjektC.Text + " • " + dataF + " • oldal: 3 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
+            ev.Graphics.DrawString(ProjektC.Text + " • " + datum_szoveg + " • oldal: 3 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
             ' y holds the foliaid of the last printed film for the duplicate check, while
             ' y_position is the drawing position.
             Dim y As Integer = 0
@@ -292,14 +292,14 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim MysqlCommandwa As New MySqlCommand
-                With MysqlCommandwa
+                Dim leirascommand As New MySqlCommand
+                With leirascommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select foliak_leirasok.leiras, foliak.folia_neve, foliak.energiaszures, foliak.foliaid FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid LEFT JOIN foliak_leirasok ON foliak_leirasok.foliaid = foliak.foliaid order by foliak.foliaid;"
-                    Dim readerlrw As MySqlDataReader = .ExecuteReader
-                    While readerlrw.Read = True
+                    Dim leirasreader As MySqlDataReader = .ExecuteReader
+                    While leirasreader.Read = True
                         'PRINTNÉL NINCS HIBÁS FOLIA
-                        Dim Folia_sortor As Integer = ((readerlrw("foliaid")).ToString)
+                        Dim foliaid As Integer = ((leirasreader("foliaid")).ToString)
                         ' The descriptions are joined by foliaid, so a film with several
                         ' description rows, or one selected twice, comes back on several rows.
                         ' ORDER BY foliak.foliaid makes those rows adjacent, and comparing with
@@ -307,33 +307,33 @@ Partial Public Class tanacsadas
                         ' starts at 0, a foliaid of 0 is never printed. A row whose film is
                         ' missing from foliak has an empty foliaid, so the Integer conversion
                         ' above throws and the Catch ends the list at that row.
-                        If (Folia_sortor <> y) Then
+                        If (foliaid <> y) Then
 
                             ev.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(231, 231, 231)), 80, y_position, 670, 3)
                             y_position = y_position + 10
 
                             'folia neve
-                            ev.Graphics.DrawString((readerlrw("folia_neve")).ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+                            ev.Graphics.DrawString((leirasreader("folia_neve")).ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
 
                             ' This uses the same 55-characters-per-line estimate, at least one
                             ' line (20) and capped at three lines (60).
-                            Dim sn As Integer = (((readerlrw("leiras")).ToString.Length / 55) * 20)
-                            If sn > 60 Then
-                                sn = 60
+                            Dim leiras_magassag As Integer = (((leirasreader("leiras")).ToString.Length / 55) * 20)
+                            If leiras_magassag > 60 Then
+                                leiras_magassag = 60
                             End If
-                            If sn < 20 Then
-                                sn = 20
+                            If leiras_magassag < 20 Then
+                                leiras_magassag = 20
                             End If
 
-                            ev.Graphics.DrawString((readerlrw("leiras")).ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, sn), left_aligned_style)
+                            ev.Graphics.DrawString((leirasreader("leiras")).ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, leiras_magassag), left_aligned_style)
 
 
                             ' Each film takes 10 above its text, the text height and 10 below,
                             ' plus the 3-unit rule at its top. A 110-character description gives
                             ' 40, so the position advances 10 + 40 + 10 = 60.
-                            y_position = y_position + (sn + 10)
+                            y_position = y_position + (leiras_magassag + 10)
 
-                            y = Folia_sortor
+                            y = foliaid
 
                         End If
 
@@ -365,10 +365,10 @@ Partial Public Class tanacsadas
 
 
             'OLDALFEJLÉC ELEMEK
-            Dim data = Now()
-            Dim dataF As String = Format(data, "yyyy.MM.dd.")
+            Dim datum = Now()
+            Dim datum_szoveg As String = Format(datum, "yyyy.MM.dd.")
 
-            ev.Graphics.DrawString(ProjektC.Text + " • " + dataF + " • oldal: 4 / 5", New Font("Calibri", 8, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(194, 82, 555, 15), right_aligned_style)
+            ev.Graphics.DrawString(ProjektC.Text + " • " + datum_szoveg + " • oldal: 4 / 5", New Font("Calibri", 8, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(194, 82, 555, 15), right_aligned_style)
 
 
             'Változóók
@@ -384,27 +384,27 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim MysqlCommandNem1 As New MySqlCommand
-                With MysqlCommandNem1
+                Dim diagramcommand As New MySqlCommand
+                With diagramcommand
                     .Connection = LocalhostMysql
                     ' This query orders by foliak.foliaid, while the table below orders by
                     ' foliak_kivalasztott.id. The chart bars and the table rows can therefore come
                     ' in different orders.
                     .CommandText = "Select foliak.folia_neve, foliak.energiaszures FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid order by foliak.foliaid;"
-                    Dim readerNem1 As MySqlDataReader = .ExecuteReader
-                    While readerNem1.Read = True
+                    Dim diagramreader As MySqlDataReader = .ExecuteReader
+                    While diagramreader.Read = True
                         ' A TSER of "-" is kept as the string "-" and anything else as Int32, so
                         ' the lists hold mixed types. Convert.ToInt32 accepts only whole numbers:
                         ' a value such as "45.5" throws, and the Catch ends both lists there. The
                         ' value is added before the name, so a failing conversion still leaves the
                         ' two lists the same length.
-                        If (readerNem1("energiaszures")).ToString = "-" Then
+                        If (diagramreader("energiaszures")).ToString = "-" Then
                             arrValues.Add("-")
                         Else
-                            arrValues.Add(Convert.ToInt32((readerNem1("energiaszures")).ToString))
+                            arrValues.Add(Convert.ToInt32((diagramreader("energiaszures")).ToString))
                         End If
 
-                        arrTexts.Add((readerNem1("folia_neve")).ToString)
+                        arrTexts.Add((diagramreader("folia_neve")).ToString)
                     End While
 
                     LocalhostMysql.Close()
@@ -453,14 +453,14 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim MysqlCommandnyh As New MySqlCommand
-                With MysqlCommandnyh
+                Dim uvegrendszercommand As New MySqlCommand
+                With uvegrendszercommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select * from uvegrendszerek where uvegrendszerid = @uvegrendszerid;"
                     .Parameters.AddWithValue("@uvegrendszerid", Uvegrendszer.ToString)
-                    Dim readernyh As MySqlDataReader = .ExecuteReader
-                    While readernyh.Read = True
-                        Besugarzas = ((readernyh("besugarzas")).ToString)
+                    Dim uvegrendszerreader As MySqlDataReader = .ExecuteReader
+                    While uvegrendszerreader.Read = True
+                        Besugarzas = ((uvegrendszerreader("besugarzas")).ToString)
 
                     End While
 
@@ -489,13 +489,13 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
 
-                Dim MysqlCommandnaa As New MySqlCommand
-                With MysqlCommandnaa
+                Dim foliacommand As New MySqlCommand
+                With foliacommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select foliak_kivalasztott.id, foliak.id, nyelv_uvegrendszerek.nev as uvegrendszer, foliak.vlt, foliak.vlr_in, foliak.vlr_ex, foliak.uwinter, foliak.folia_neve, nyelv_telepithetoseg.nev as telepithetoseg, nyelv_fenyszures.nev as fenyszures, nyelv_energiavedelem.nev as energiavedelem, nyelv_megjelenes.nev as megjelenes, nyelv_belatasvedelem.nev as belatasvedelem, nyelv_biztonsag.nev as biztonsag, foliak.energiaszures FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid LEFT JOIN nyelv_telepithetoseg ON nyelv_telepithetoseg.id = foliak.telepithetoseg LEFT JOIN nyelv_uvegrendszerek ON nyelv_uvegrendszerek.id = foliak.uvegrendszer LEFT JOIN nyelv_fenyszures ON foliak.fenyszures =  nyelv_fenyszures.id LEFT JOIN nyelv_energiavedelem ON nyelv_energiavedelem.id = foliak.energiavedelem LEFT JOIN nyelv_megjelenes ON  nyelv_megjelenes.id = foliak.megjelenes LEFT JOIN nyelv_belatasvedelem ON nyelv_belatasvedelem.id = foliak.belatasvedelem LEFT JOIN nyelv_biztonsag ON nyelv_biztonsag.id = foliak.biztonsag order by foliak_kivalasztott.id;"
-                    Dim readerna3w As MySqlDataReader = .ExecuteReader
+                    Dim foliareader As MySqlDataReader = .ExecuteReader
 
-                    While readerna3w.Read = True
+                    While foliareader.Read = True
 
                         ' The position advances before drawing, because the bare-glass row was
                         ' drawn at the current y. Each film row lands 17 below the previous one:
@@ -513,23 +513,23 @@ Partial Public Class tanacsadas
 
 
                         'folia neve
-                        ev.Graphics.DrawString((readerna3w("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_position, 110, 16), right_aligned_style)
+                        ev.Graphics.DrawString((foliareader("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_position, 110, 16), right_aligned_style)
 
 
                         'tser
-                        ev.Graphics.DrawString(((readerna3w("energiaszures")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(190, y_position, 60, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((foliareader("energiaszures")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(190, y_position, 60, 16), right_aligned_style)
 
                         'VLT
-                        ev.Graphics.DrawString(((readerna3w("vlt")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(250, y_position, 80, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((foliareader("vlt")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(250, y_position, 80, 16), right_aligned_style)
 
                         'VLR IN
-                        ev.Graphics.DrawString(((readerna3w("vlr_in")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(330, y_position, 95, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((foliareader("vlr_in")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(330, y_position, 95, 16), right_aligned_style)
 
                         'VLR EX
-                        ev.Graphics.DrawString(((readerna3w("vlr_ex")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(425, y_position, 105, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((foliareader("vlr_ex")).ToString + " %"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(425, y_position, 105, 16), right_aligned_style)
 
                         'UWINTER
-                        ev.Graphics.DrawString(((readerna3w("uwinter")).ToString + " W/(m²×K)"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(600, y_position, 105, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((foliareader("uwinter")).ToString + " W/(m²×K)"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(600, y_position, 105, 16), right_aligned_style)
 
                     End While
 
@@ -564,29 +564,29 @@ Partial Public Class tanacsadas
 
             ev.Graphics.DrawImage(DrawBarGraph(arrTexts, arrValues), 80, y_position, intChartX, intChartY)
 
-            Dim Text As String
-            Dim Config As String
+            Dim Felirat As String
+            Dim Magyarazat As String
             Dim y_eltolas As Integer
 
 
             '===============================================================================================================
             'TSER MAGYARÁZAT
 
-            Text = "TSER:"
-            Config = "A teljes szoláris energia spektrumban százalékosan meghatározott kiszűrt energiaérték százalékban. A hővédő üvegfóliák legfontosabb mutatója, mely hővédelmi hatásfokukat mutatja. Hatalmas eltérések lehetnek különböző üvegrendszereken."
+            Felirat = "TSER:"
+            Magyarazat = "A teljes szoláris energia spektrumban százalékosan meghatározott kiszűrt energiaérték százalékban. A hővédő üvegfóliák legfontosabb mutatója, mely hővédelmi hatásfokukat mutatja. Hatalmas eltérések lehetnek különböző üvegrendszereken."
             ' The explanations start 325 below the chart's top, which assumes a chart no taller
             ' than 325.
             y_position = y_position + 325
 
             ' The cap of 60 is three lines, and any text over 165 characters reaches it, as this
             ' one does.
-            y_eltolas = (Config.ToString.Length / 55) * 20
+            y_eltolas = (Magyarazat.Length / 55) * 20
             If y_eltolas > 60 Then
                 y_eltolas = 60
             End If
 
-            ev.Graphics.DrawString(Text.ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
-            ev.Graphics.DrawString(Config.ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
+            ev.Graphics.DrawString(Felirat, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+            ev.Graphics.DrawString(Magyarazat, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
 
             ' Each explanation advances the position by its height plus 15.
             y_position = y_position + y_eltolas + 15
@@ -595,18 +595,18 @@ Partial Public Class tanacsadas
             '===============================================================================================================
             'VLT MAGYARÁZAT
 
-            Text = "VLT:"
-            Config = "Az elektromágneses sugárzás látható fény tartományában áteresztett mennyisége százalékban."
+            Felirat = "VLT:"
+            Magyarazat = "Az elektromágneses sugárzás látható fény tartományában áteresztett mennyisége százalékban."
 
             ' This one adds 5 to the estimate. A 90-character text gives 90 / 55 * 20 + 5 = 37.7,
             ' stored as 38; the result is still capped at 60.
-            y_eltolas = (Config.ToString.Length / 55) * 20 + 5
+            y_eltolas = (Magyarazat.Length / 55) * 20 + 5
             If y_eltolas > 60 Then
                 y_eltolas = 60
             End If
 
-            ev.Graphics.DrawString(Text.ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
-            ev.Graphics.DrawString(Config.ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
+            ev.Graphics.DrawString(Felirat, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+            ev.Graphics.DrawString(Magyarazat, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
 
             y_position = y_position + y_eltolas + 15
 
@@ -614,16 +614,16 @@ Partial Public Class tanacsadas
             '===============================================================================================================
             'VLR IN MAGYARÁZAT
 
-            Text = "VLR IN:"
-            Config = "Az elektromágneses sugárzás látható fény tartományában a belső tér felé visszatükrözött mennyisége százalékban."
+            Felirat = "VLR IN:"
+            Magyarazat = "Az elektromágneses sugárzás látható fény tartományában a belső tér felé visszatükrözött mennyisége százalékban."
 
-            y_eltolas = (Config.ToString.Length / 55) * 20
+            y_eltolas = (Magyarazat.Length / 55) * 20
             If y_eltolas > 60 Then
                 y_eltolas = 60
             End If
 
-            ev.Graphics.DrawString(Text.ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
-            ev.Graphics.DrawString(Config.ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
+            ev.Graphics.DrawString(Felirat, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+            ev.Graphics.DrawString(Magyarazat, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
 
             y_position = y_position + y_eltolas + 15
 
@@ -631,16 +631,16 @@ Partial Public Class tanacsadas
             '===============================================================================================================
             'VLR EX MAGYARÁZAT
 
-            Text = "VLR EX:"
-            Config = "Az elektromágneses sugárzás látható fény tartományában a külső tér felé visszatükrözött mennyisége százalékban."
+            Felirat = "VLR EX:"
+            Magyarazat = "Az elektromágneses sugárzás látható fény tartományában a külső tér felé visszatükrözött mennyisége százalékban."
 
-            y_eltolas = (Config.ToString.Length / 55) * 20
+            y_eltolas = (Magyarazat.Length / 55) * 20
             If y_eltolas > 60 Then
                 y_eltolas = 60
             End If
 
-            ev.Graphics.DrawString(Text.ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
-            ev.Graphics.DrawString(Config.ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
+            ev.Graphics.DrawString(Felirat, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+            ev.Graphics.DrawString(Magyarazat, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
 
             y_position = y_position + y_eltolas + 15
 
@@ -648,16 +648,16 @@ Partial Public Class tanacsadas
             '===============================================================================================================
             'UWINTER MAGYARÁZAT
 
-            Text = "UWINTER:"
-            Config = "Megmutatja, hogy az üvegszerkezeten egységnyi idő alatt mennyi energia távozik."
+            Felirat = "UWINTER:"
+            Magyarazat = "Megmutatja, hogy az üvegszerkezeten egységnyi idő alatt mennyi energia távozik."
 
-            y_eltolas = (Config.ToString.Length / 55) * 20
+            y_eltolas = (Magyarazat.Length / 55) * 20
             If y_eltolas > 60 Then
                 y_eltolas = 60
             End If
 
-            ev.Graphics.DrawString(Text.ToString, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
-            ev.Graphics.DrawString(Config.ToString, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
+            ev.Graphics.DrawString(Felirat, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, y_position, 70, 20), right_aligned_style)
+            ev.Graphics.DrawString(Magyarazat, New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(160, y_position, 585, y_eltolas), left_aligned_style)
 
             'UWINTER MAGYARÁZAT VÉGE
             '===============================================================================================================
@@ -678,10 +678,10 @@ Partial Public Class tanacsadas
             Dim oldal_fejlec_font As New Font("Calibri", 8, FontStyle.Regular)
             Dim oldal_fejlec_rectangle As New Rectangle(194, 82, 555, 15)
 
-            Dim data = Now()
-            Dim dataF As String = Format(data, "yyyy.MM.dd.")
+            Dim datum = Now()
+            Dim datum_szoveg As String = Format(datum, "yyyy.MM.dd.")
 
-            ev.Graphics.DrawString(ProjektC.Text + " • " + dataF + " • oldal: 5 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
+            ev.Graphics.DrawString(ProjektC.Text + " • " + datum_szoveg + " • oldal: 5 / 5", oldal_fejlec_font, New SolidBrush(System.Drawing.Color.Black), oldal_fejlec_rectangle, right_aligned_style)
 
 
             '# kiírások #
@@ -713,12 +713,12 @@ Partial Public Class tanacsadas
                 szin = 0
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
-                Dim MysqlCommandnaa As New MySqlCommand
-                With MysqlCommandnaa
+                Dim feluletcommand As New MySqlCommand
+                With feluletcommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select * from besugarzott_feluletek order by id;"
-                    Dim readerna3w As MySqlDataReader = .ExecuteReader
-                    While readerna3w.Read = True
+                    Dim feluletreader As MySqlDataReader = .ExecuteReader
+                    While feluletreader.Read = True
 
                         y_poszicio = y_poszicio + 17
 
@@ -728,13 +728,13 @@ Partial Public Class tanacsadas
                         End If
                         szin = szin + 1
 
-                        ev.Graphics.DrawString((readerna3w("tajolas")).ToString, New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 50, 16), right_aligned_style)
-                        ev.Graphics.DrawString(((readerna3w("dolesszog")).ToString + " °"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(130, y_poszicio, 80, 16), right_aligned_style)
+                        ev.Graphics.DrawString((feluletreader("tajolas")).ToString, New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 50, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((feluletreader("dolesszog")).ToString + " °"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(130, y_poszicio, 80, 16), right_aligned_style)
                         ' Double + String adds numerically, so decimal areas are summed as they
                         ' are. Foliasor is used again as the total area in the winter balance.
-                        Foliasor = Foliasor + (readerna3w("felulet")).ToString
-                        ev.Graphics.DrawString(((readerna3w("felulet")).ToString & " m²"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(210, y_poszicio, 80, 16), right_aligned_style)
-                        ev.Graphics.DrawString(((readerna3w("energia")).ToString & " kW / év"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(580, y_poszicio, 170, 16), right_aligned_style)
+                        Foliasor = Foliasor + (feluletreader("felulet")).ToString
+                        ev.Graphics.DrawString(((feluletreader("felulet")).ToString & " m²"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(210, y_poszicio, 80, 16), right_aligned_style)
+                        ev.Graphics.DrawString(((feluletreader("energia")).ToString & " kW / év"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(580, y_poszicio, 170, 16), right_aligned_style)
 
                     End While
 
@@ -790,14 +790,14 @@ Partial Public Class tanacsadas
                 Dim Uvegrendszer = CStr(UvegrendszerC.SelectedIndex + 1)
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
-                Dim MysqlCommandpf As New MySqlCommand
-                With MysqlCommandpf
+                Dim uvegrendszercommand As New MySqlCommand
+                With uvegrendszercommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select * from uvegrendszerek where uvegrendszerid = @uvegrendszerid;"
                     .Parameters.AddWithValue("@uvegrendszerid", Uvegrendszer.ToString)
-                    Dim readerpfw As MySqlDataReader = .ExecuteReader
-                    While readerpfw.Read = True
-                        Besugarzas = ((readerpfw("besugarzas")).ToString)
+                    Dim uvegrendszerreader As MySqlDataReader = .ExecuteReader
+                    While uvegrendszerreader.Read = True
+                        Besugarzas = ((uvegrendszerreader("besugarzas")).ToString)
                     End While
                     LocalhostMysql.Close()
                 End With
@@ -828,13 +828,13 @@ Partial Public Class tanacsadas
             Try
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
-                Dim MysqlCommandnaa As New MySqlCommand
-                With MysqlCommandnaa
+                Dim foliacommand As New MySqlCommand
+                With foliacommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select foliak_kivalasztott.id, foliak.id, nyelv_uvegrendszerek.nev as uvegrendszer, foliak.folia_neve, nyelv_telepithetoseg.nev as telepithetoseg, nyelv_fenyszures.nev as fenyszures, nyelv_energiavedelem.nev as energiavedelem, nyelv_megjelenes.nev as megjelenes, nyelv_belatasvedelem.nev as belatasvedelem, nyelv_biztonsag.nev as biztonsag, foliak.energiaszures as energiaszures FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid LEFT JOIN nyelv_telepithetoseg ON nyelv_telepithetoseg.id = foliak.telepithetoseg LEFT JOIN nyelv_uvegrendszerek ON nyelv_uvegrendszerek.id = foliak.uvegrendszer LEFT JOIN nyelv_fenyszures ON foliak.fenyszures =  nyelv_fenyszures.id LEFT JOIN nyelv_energiavedelem ON nyelv_energiavedelem.id = foliak.energiavedelem LEFT JOIN nyelv_megjelenes ON  nyelv_megjelenes.id = foliak.megjelenes LEFT JOIN nyelv_belatasvedelem ON nyelv_belatasvedelem.id = foliak.belatasvedelem LEFT JOIN nyelv_biztonsag ON nyelv_biztonsag.id = foliak.biztonsag order by foliak_kivalasztott.id;"
-                    Dim readerna3w As MySqlDataReader = .ExecuteReader
+                    Dim foliareader As MySqlDataReader = .ExecuteReader
 
-                    While readerna3w.Read = True
+                    While foliareader.Read = True
 
                         y_poszicio = y_poszicio + 17
 
@@ -845,16 +845,16 @@ Partial Public Class tanacsadas
                         szin = szin + 1
 
                         'folia neve
-                        ev.Graphics.DrawString((readerna3w("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
+                        ev.Graphics.DrawString((foliareader("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
 
                         'folia keszletrol a szuresi ertek (besugarzott energia)
-                        If (((readerna3w("energiaszures")).ToString <> "-")) Then
+                        If (((foliareader("energiaszures")).ToString <> "-")) Then
                             ' This is the same split per film, using its energiaszures. Films
                             ' marked "-" get dashes and no calculation. Each part is rounded
                             ' separately, so the two columns can differ from besugarzotto by 1 in
                             ' total: 5 at 50 % gives 2 and 2.
-                            Dim kiszurt2 As String = Math.Round(besugarzotto.Text * (1 - ((readerna3w("energiaszures")).ToString / 100)))
-                            Dim kivul2 As String = Math.Round(besugarzotto.Text * (readerna3w("energiaszures")).ToString / 100)
+                            Dim kiszurt2 As String = Math.Round(besugarzotto.Text * (1 - ((foliareader("energiaszures")).ToString / 100)))
+                            Dim kivul2 As String = Math.Round(besugarzotto.Text * (foliareader("energiaszures")).ToString / 100)
                             ev.Graphics.DrawString((kiszurt2.ToString & " kW"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(400, y_poszicio, 130, 16), right_aligned_style)
                             ev.Graphics.DrawString((kivul2.ToString & " kW"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(580, y_poszicio, 170, 16), right_aligned_style)
                         Else
@@ -928,13 +928,13 @@ Partial Public Class tanacsadas
             Try
                 LocalhostMysql.Close()
                 LocalhostMysql.Open()
-                Dim MysqlCommandnaa As New MySqlCommand
-                With MysqlCommandnaa
+                Dim foliacommand As New MySqlCommand
+                With foliacommand
                     .Connection = LocalhostMysql
                     .CommandText = "Select foliak_kivalasztott.id, foliak.id, nyelv_uvegrendszerek.nev as uvegrendszer, foliak.folia_neve, nyelv_telepithetoseg.nev as telepithetoseg, nyelv_fenyszures.nev as fenyszures, nyelv_energiavedelem.nev as energiavedelem, nyelv_megjelenes.nev as megjelenes, nyelv_belatasvedelem.nev as belatasvedelem, nyelv_biztonsag.nev as biztonsag, foliak.energiaszures as energiaszures FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid LEFT JOIN nyelv_telepithetoseg ON nyelv_telepithetoseg.id = foliak.telepithetoseg LEFT JOIN nyelv_uvegrendszerek ON nyelv_uvegrendszerek.id = foliak.uvegrendszer LEFT JOIN nyelv_fenyszures ON foliak.fenyszures =  nyelv_fenyszures.id LEFT JOIN nyelv_energiavedelem ON nyelv_energiavedelem.id = foliak.energiavedelem LEFT JOIN nyelv_megjelenes ON  nyelv_megjelenes.id = foliak.megjelenes LEFT JOIN nyelv_belatasvedelem ON nyelv_belatasvedelem.id = foliak.belatasvedelem LEFT JOIN nyelv_biztonsag ON nyelv_biztonsag.id = foliak.biztonsag order by foliak_kivalasztott.id;"
-                    Dim readerna3w As MySqlDataReader = .ExecuteReader
+                    Dim foliareader As MySqlDataReader = .ExecuteReader
 
-                    While readerna3w.Read = True
+                    While foliareader.Read = True
 
                         y_poszicio = y_poszicio + 17
 
@@ -945,12 +945,12 @@ Partial Public Class tanacsadas
                         szin = szin + 1
 
                         'folia neve
-                        ev.Graphics.DrawString((readerna3w("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
+                        ev.Graphics.DrawString((foliareader("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
 
                         'folia keszletrol a szuresi ertek (besugarzott energia)
-                        If (((readerna3w("energiaszures")).ToString <> "-")) And cop_h3 IsNot Nothing Then
-                            kiszurt3 = Math.Round(besugarzotto.Text * (1 - ((readerna3w("energiaszures")).ToString / 100)))
-                            kivul3 = Math.Round(besugarzotto.Text * (readerna3w("energiaszures")).ToString / 100)
+                        If (((foliareader("energiaszures")).ToString <> "-")) And cop_h3 IsNot Nothing Then
+                            kiszurt3 = Math.Round(besugarzotto.Text * (1 - ((foliareader("energiaszures")).ToString / 100)))
+                            kivul3 = Math.Round(besugarzotto.Text * (foliareader("energiaszures")).ToString / 100)
                             ' This divides the energy kept out by the ratio: kivul3 3000 with
                             ' cop_h3 3 gives 1000. That figure drives both the cost (times the
                             ' price) and the kg column (times 1340 / 1000). So 1000 at a price of
@@ -1008,16 +1008,16 @@ Partial Public Class tanacsadas
                     Dim Uvegrendszer = CStr(UvegrendszerC.SelectedIndex + 1)
                     LocalhostMysql.Close()
                     LocalhostMysql.Open()
-                    Dim MysqlCommandplp As New MySqlCommand
-                    With MysqlCommandplp
+                    Dim uvegrendszercommand As New MySqlCommand
+                    With uvegrendszercommand
                         .Connection = LocalhostMysql
                         .CommandText = "Select * from uvegrendszerek where uvegrendszerid = @uvegrendszerid;"
                         .Parameters.AddWithValue("@uvegrendszerid", Uvegrendszer.ToString)
-                        Dim readerplp As MySqlDataReader = .ExecuteReader
-                        While readerplp.Read = True
+                        Dim uvegrendszerreader As MySqlDataReader = .ExecuteReader
+                        While uvegrendszerreader.Read = True
                             ' Besugarzas is read again for the same glazing system, overwriting
                             ' the value used in the tables above.
-                            Besugarzas = ((readerplp("besugarzas")).ToString)
+                            Besugarzas = ((uvegrendszerreader("besugarzas")).ToString)
                         End While
                         LocalhostMysql.Close()
                     End With
@@ -1044,17 +1044,17 @@ Partial Public Class tanacsadas
                     Dim Uvegrendszer = CStr(UvegrendszerC.SelectedIndex + 1)
                     LocalhostMysql.Close()
                     LocalhostMysql.Open()
-                    Dim MysqlCommandno As New MySqlCommand
-                    With MysqlCommandno
+                    Dim telicommand As New MySqlCommand
+                    With telicommand
                         .Connection = LocalhostMysql
                         .CommandText = "Select * from uvegrendszerek_teli where id = @id;"
                         .Parameters.AddWithValue("@id", Uvegrendszer.ToString)
-                        Dim readerplp As MySqlDataReader = .ExecuteReader
-                        While readerplp.Read = True
+                        Dim telireader As MySqlDataReader = .ExecuteReader
+                        While telireader.Read = True
                             ' bentvan is an Integer, so a fractional teli_benntartott is rounded.
                             ' It stays 0 if the query fails or finds no row. The id uses the same
                             ' SelectedIndex + 1 mapping.
-                            bentvan = ((readerplp("teli_benntartott").ToString))
+                            bentvan = ((telireader("teli_benntartott").ToString))
 
                         End While
                         LocalhostMysql.Close()
@@ -1071,12 +1071,12 @@ Partial Public Class tanacsadas
                     LocalhostMysql.Close()
                     LocalhostMysql.Open()
 
-                    Dim MysqlCommandypy As New MySqlCommand
-                    With MysqlCommandypy
+                    Dim telifoliacommand As New MySqlCommand
+                    With telifoliacommand
                         .Connection = LocalhostMysql
                         .CommandText = "Select foliak_kivalasztott.id, foliak.id, foliak.teli_bent_tartott, nyelv_uvegrendszerek.nev as uvegrendszer, foliak.folia_neve, nyelv_telepithetoseg.nev as telepithetoseg, nyelv_fenyszures.nev as fenyszures, nyelv_energiavedelem.nev as energiavedelem, nyelv_megjelenes.nev as megjelenes, nyelv_belatasvedelem.nev as belatasvedelem, nyelv_biztonsag.nev as biztonsag, foliak.energiaszures as energiaszures FROM foliak_kivalasztott LEFT JOIN foliak ON foliak.id = foliak_kivalasztott.foliaid LEFT JOIN nyelv_telepithetoseg ON nyelv_telepithetoseg.id = foliak.telepithetoseg LEFT JOIN nyelv_uvegrendszerek ON nyelv_uvegrendszerek.id = foliak.uvegrendszer LEFT JOIN nyelv_fenyszures ON foliak.fenyszures =  nyelv_fenyszures.id LEFT JOIN nyelv_energiavedelem ON nyelv_energiavedelem.id = foliak.energiavedelem LEFT JOIN nyelv_megjelenes ON  nyelv_megjelenes.id = foliak.megjelenes LEFT JOIN nyelv_belatasvedelem ON nyelv_belatasvedelem.id = foliak.belatasvedelem LEFT JOIN nyelv_biztonsag ON nyelv_biztonsag.id = foliak.biztonsag order by foliak_kivalasztott.id;"
-                        Dim readerypy As MySqlDataReader = .ExecuteReader
-                        While readerypy.Read = True
+                        Dim telifoliareader As MySqlDataReader = .ExecuteReader
+                        While telifoliareader.Read = True
 
 
                             y_poszicio = y_poszicio + 17
@@ -1088,25 +1088,25 @@ Partial Public Class tanacsadas
                             szin = szin + 1
 
                             'folia neve
-                            ev.Graphics.DrawString((readerypy("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
+                            ev.Graphics.DrawString((telifoliareader("folia_neve")).ToString, New Font("Calibri", 10, FontStyle.Bold), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(80, y_poszicio, 130, 16), right_aligned_style)
 
                             'folia keszletrol a szuresi ertek (besugarzott energia)
-                            If (((readerypy("energiaszures")).ToString <> "-")) Then
+                            If (((telifoliareader("energiaszures")).ToString <> "-")) Then
                                 ' This is the per-area difference between bare glass and this
                                 ' film, times the total area Foliasor from the surface table. For
                                 ' example, bentvan 50, teli_bent_tartott 30 and 20 m² give (50 -
                                 ' 30) × 20 = 400. The row is dashed according to the energiaszures
                                 ' marker, not teli_bent_tartott. If the surface query failed,
                                 ' Foliasor holds only what was summed before the failure.
-                                Dim tulaja As String = Math.Round((bentvan - (readerypy("teli_bent_tartott")).ToString) * Foliasor)
+                                Dim teli_kulonbseg As String = Math.Round((bentvan - (telifoliareader("teli_bent_tartott")).ToString) * Foliasor)
 
-                                Dim velestoele As String = Math.Round(besugarzottotel.Text * (readerypy("energiaszures")).ToString / 100)
+                                Dim teli_kiszurt As String = Math.Round(besugarzottotel.Text * (telifoliareader("energiaszures")).ToString / 100)
 
-                                ev.Graphics.DrawString((tulaja & " kW"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(270, y_poszicio, 145, 16), right_aligned_style)
+                                ev.Graphics.DrawString((teli_kulonbseg & " kW"), New Font("Calibri", 10, FontStyle.Regular), New SolidBrush(Color.FromArgb(0, 0, 0)), New Rectangle(270, y_poszicio, 145, 16), right_aligned_style)
 
-                                Dim bevanamost As Integer
+                                Dim teli_bent As Integer
 
-                                bevanamost = Math.Round(-(velestoele - kivul) + tulaja)
+                                teli_bent = Math.Round(-(teli_kiszurt - kivul) + teli_kulonbseg)
 
 
                             Else
