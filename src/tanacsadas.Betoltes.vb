@@ -1,7 +1,4 @@
 Imports MySql.Data.MySqlClient
-Imports System.Math
-Imports System.Drawing.Rectangle
-Imports System.Drawing.Printing
 
 Partial Public Class tanacsadas
     Inherits System.Windows.Forms.Form
@@ -9,7 +6,7 @@ Partial Public Class tanacsadas
     ''' <summary>
     ''' Stores the window state so the next load of this form can restore it.
     ''' </summary>
-    Private Sub tanacsadas_close(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
+    Private Sub tanacsadas_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         SaveSetting("tstate", WindowState)
     End Sub
 
@@ -111,10 +108,10 @@ Partial Public Class tanacsadas
     Private Sub tetelADD()
         szerkeszteni = FoliakD.CurrentRow.Cells(0).Value.ToString()
         If Not szerkeszteni = "nincs" Then
-            Dim ervan As Integer = 0
+            Dim marvan As Integer = 0
 
             Try
-                ervan = 0
+                marvan = 0
                 ' Closing first keeps Open from failing when an earlier call left the connection
                 ' open.
                 LocalhostMysql.Close()
@@ -127,11 +124,11 @@ Partial Public Class tanacsadas
                     olvas = .ExecuteReader
                 End With
 
-                ' Scans all selected films. ervan becomes 1 if any foliaid equals the current
+                ' Scans all selected films. marvan becomes 1 if any foliaid equals the current
                 ' row's id.
                 While olvas.Read()
                     If olvas("foliaid") = FoliakD.CurrentRow.Cells(0).Value.ToString() Then
-                        ervan = 1
+                        marvan = 1
                     End If
                 End While
                 LocalhostMysql.Close()
@@ -142,7 +139,7 @@ Partial Public Class tanacsadas
                 LocalhostMysql.Close()
             End Try
 
-            If ervan = 0 Then
+            If marvan = 0 Then
                 ' The id is escaped because it is placed inside a quoted SQL literal.
                 sqlu = "Insert into foliak_kivalasztott(foliaid) values('" & MySqlHelper.EscapeString(FoliakD.CurrentRow.Cells(0).Value.ToString()) & "');"
                 MysqlUtasit(sqlu)
@@ -192,10 +189,10 @@ Partial Public Class tanacsadas
     ''' Reads a key of the private settings file that the settings window and the other forms share.
     ''' </summary>
     Private Function GetSetting(ByVal key As String) As String
-        Return a.GetSetting(key)
+        Return beallitasok.GetSetting(key)
     End Function
 
     Private Sub SaveSetting(ByVal key As String, ByVal value As String)
-        a.SaveSetting(key, value)
+        beallitasok.SaveSetting(key, value)
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports MySql.Data.MySqlClient
-Imports MySql.Data
 Partial Public Class tanacsadas
     Inherits System.Windows.Forms.Form
 
@@ -11,12 +9,10 @@ Partial Public Class tanacsadas
         Dim mag As Int32 = 0
         Dim mag2 As Int32 = 160
         Dim i As Int32
-        Dim c, d, e As Font
         Dim bar_height As Int32
         Dim bitMap As New Bitmap(vsz, mag2)
         bitMap.MakeTransparent(bitMap.GetPixel(1, 1))
         Dim graphic As Graphics = Graphics.FromImage(bitMap)
-        Dim b As SolidBrush
         Dim brush As Drawing2D.LinearGradientBrush
         i = 0
         Dim y As Int32 = 0
@@ -37,15 +33,11 @@ Partial Public Class tanacsadas
 
         Dim posX As Int32 = 25
         Dim rect As Rectangle
-        b = New SolidBrush(Color.FromArgb((68), (200), (245)))
-        c = New Font("Calibri", 12)
-        e = New Font("Calibri", 12)
-        d = New Font("Calibri", 24)
 
         For i = 0 To aX.Count - 1
             ' Heights scale to the largest value, which gets 55 px; 20 of a 50 maximum gives 22
             ' px.
-            bar_height = Convert.ToDouble(aY(i)) / Convert.ToDouble(RemoveZeros(mag)) * Convert.ToDouble(55)
+            bar_height = Convert.ToDouble(aY(i)) / Convert.ToDouble(RemoveZeros(mag)) * 55
             rect = New Rectangle(posX, 80 - bar_height, 60, bar_height)
 
             ' A bar of no height has nothing to fill, and the brush takes no empty rectangle.
@@ -67,10 +59,8 @@ Partial Public Class tanacsadas
     End Function
 
     Private Sub NyomtatasB_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NyomtatasB.Click
-        ' Page and line counters are reset here so each print run starts from the beginning.
+        ' The page counter is reset here so each print run starts from the beginning.
         oldalszam = 4
-        count4 = 0
-        count3 = 0
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1
         pdg.Document = pd

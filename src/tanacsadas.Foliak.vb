@@ -114,7 +114,7 @@ Partial Public Class tanacsadas
 
     End Sub
 
-    Private Sub customerDataGridView_CellFormatting(sender As System.Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles FoliakD.CellFormatting
+    Private Sub FoliakD_CellFormatting(sender As System.Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles FoliakD.CellFormatting
         If FoliakD.Columns(e.ColumnIndex).Name = "nev1" Then
             If Not e.Value Is Nothing Then
                 If e.Value.ToString = FenyszuresC.SelectedItem Then
@@ -216,9 +216,9 @@ Partial Public Class tanacsadas
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles UgyfelmentesG.Click
+    Private Sub UgyfelmentesG_Click(sender As System.Object, e As System.EventArgs) Handles UgyfelmentesG.Click
         If UgyfelidC.SelectedIndex <= 0 Then
-            sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "');"
+            sqlu = "insert into ugyfelek(nev, cim, adoszam, cegjegyzek, kapcsolat, email, telefon, fax) values('" & MySqlHelper.EscapeString(UgyfelC.Text) & "', '" & MySqlHelper.EscapeString(CimT.Text) & "', '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', '" & MySqlHelper.EscapeString(EmailT.Text) & "', '" & MySqlHelper.EscapeString(TelefonT.Text) & "', '" & MySqlHelper.EscapeString(FaxT.Text) & "');"
             MysqlUtasit(sqlu)
 
             UgyfelidC.Items.Clear()
@@ -232,7 +232,7 @@ Partial Public Class tanacsadas
 
             UgyfelC.SelectedIndex = UgyfelC.Items.Count - 1
         Else
-            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text.ToString) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text.ToString) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text.ToString) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text.ToString) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text.ToString) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text.ToString) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text.ToString) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text.ToString) & "' where id = '" & UgyfelidC.SelectedItem.ToString & "';"
+            sqlu = "update ugyfelek set nev = '" & MySqlHelper.EscapeString(UgyfelC.Text) & "', cim = '" & MySqlHelper.EscapeString(CimT.Text) & "', adoszam = '" & MySqlHelper.EscapeString(AdoszamT.Text) & "', cegjegyzek = '" & MySqlHelper.EscapeString(CegjegyzekT.Text) & "', kapcsolat = '" & MySqlHelper.EscapeString(KapcsolatT.Text) & "', email = '" & MySqlHelper.EscapeString(EmailT.Text) & "', telefon = '" & MySqlHelper.EscapeString(TelefonT.Text) & "', fax = '" & MySqlHelper.EscapeString(FaxT.Text) & "' where id = '" & UgyfelidC.SelectedItem.ToString & "';"
             MysqlUtasit(sqlu)
             UgyfelC.Items(UgyfelidC.SelectedIndex) = UgyfelC.Text
         End If
@@ -315,7 +315,7 @@ Partial Public Class tanacsadas
 
     Private Sub HozzaadEnergiaG_Click(sender As System.Object, e As System.EventArgs) Handles HozzaadEnergiaG.Click
 
-        Dim readerenergiamennyiseg, readerenergiamennyiseg_k, besugarzottV As Integer
+        Dim energiamennyiseg, energiamennyiseg_k, besugarzottV As Integer
         Dim command_1, command_2, command_3 As MySqlCommand
         Dim readerenergiamennyiseg_t, readerenergiamennyiseg_tk, readerbesugarzottfelulet As MySqlDataReader
 
@@ -337,7 +337,7 @@ Partial Public Class tanacsadas
                 End With
 
                 Do While readerenergiamennyiseg_t.Read
-                    readerenergiamennyiseg = readerenergiamennyiseg_t.Item(TajolasC.SelectedItem).ToString
+                    energiamennyiseg = readerenergiamennyiseg_t.Item(TajolasC.SelectedItem).ToString
                 Loop
                 LocalhostMysql.Close()
 
@@ -359,7 +359,7 @@ Partial Public Class tanacsadas
                 End With
 
                 Do While readerenergiamennyiseg_tk.Read
-                    readerenergiamennyiseg_k = readerenergiamennyiseg_tk.Item(TajolasC.SelectedItem).ToString
+                    energiamennyiseg_k = readerenergiamennyiseg_tk.Item(TajolasC.SelectedItem).ToString
                 Loop
                 LocalhostMysql.Close()
 
@@ -400,18 +400,17 @@ Partial Public Class tanacsadas
             If besugarzottV = 0 Then
                 Dim energia As Integer
                 Dim felulet As String
-                energia = readerenergiamennyiseg * FeluletT.Text
+                energia = energiamennyiseg * FeluletT.Text
                 felulet = FeluletT.Text.Replace(",", ".")
                 sqlu = "Insert into besugarzott_feluletek(tajolas, dolesszog, felulet, energia) values(@p0, @p1, @p2, @p3);"
                 parameteresUtasit(sqlu, TajolasC.SelectedItem.ToString, DolesszogC.SelectedItem.ToString, felulet, energia.ToString)
 
-                besugarzott = readerenergiamennyiseg_k * FeluletT.Text
+                besugarzott = energiamennyiseg_k * FeluletT.Text
                 besugarzottotel.Text = CDbl(besugarzottotel.Text) + besugarzott
                 sqlu = "Insert into besugarzott_feluletek_teli(tajolas, dolesszog, felulet, energia) values(@p0, @p1, @p2, @p3);"
                 parameteresUtasit(sqlu, TajolasC.SelectedItem.ToString, DolesszogC.SelectedItem.ToString, felulet, besugarzott.ToString)
 
                 feltolt_energia()
-                energiaszam = energiaszam + 1
             Else
 
                 MsgBox("Az adott irányban már szerepel adat!", MsgBoxStyle.Information, "Üzenet")

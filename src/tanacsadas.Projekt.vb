@@ -84,13 +84,13 @@ Partial Public Class tanacsadas
 
                     '========Fóliák visszatöltése
 
-                    Dim oldalrend As Integer
+                    Dim sorszam As Integer
                     ' Arrays are used from index 1; ReDim Preserve grows them by one per row, so 3
                     ' rows give length 4 with index 0 unused.
                     Dim kivalasztott() As Integer
-                    Dim kivaasztottid() As Integer
+                    Dim kivalasztott_foliaid() As Integer
 
-                    oldalrend = 0
+                    sorszam = 0
                     Try
                         osztalyok.LocalhostMysql.Close()
                         osztalyok.LocalhostMysql.Open()
@@ -105,11 +105,11 @@ Partial Public Class tanacsadas
 
                         ' order by id keeps the rows in the order they were saved.
                         While Reader.Read
-                            oldalrend = oldalrend + 1
-                            ReDim Preserve kivalasztott(oldalrend)
-                            ReDim Preserve kivaasztottid(oldalrend)
-                            kivalasztott(oldalrend) = Reader("id")
-                            kivaasztottid(oldalrend) = Reader("foliaid")
+                            sorszam = sorszam + 1
+                            ReDim Preserve kivalasztott(sorszam)
+                            ReDim Preserve kivalasztott_foliaid(sorszam)
+                            kivalasztott(sorszam) = Reader("id")
+                            kivalasztott_foliaid(sorszam) = Reader("foliaid")
                         End While
                         osztalyok.LocalhostMysql.Close()
                     Catch ex As Exception
@@ -120,7 +120,7 @@ Partial Public Class tanacsadas
 
                     ' foliaszam is the number of films now chosen; it drives the six-film limit on
                     ' the grid.
-                    foliaszam = oldalrend
+                    foliaszam = sorszam
                     If foliaszam > 0 Then
                         ' The glazing system is locked once any film is chosen, as when a film is
                         ' added from the grid.
@@ -130,8 +130,8 @@ Partial Public Class tanacsadas
                         foliaszam = 0
                     End If
 
-                    For sor As Integer = 1 To oldalrend
-                        sql = "insert into foliak_kivalasztott(foliaid) values('" & kivaasztottid(sor).ToString & "');"
+                    For sor As Integer = 1 To sorszam
+                        sql = "insert into foliak_kivalasztott(foliaid) values('" & kivalasztott_foliaid(sor).ToString & "');"
                         osztalyok.MysqlUtasit(sql)
                         ' The list is refilled after every insert, so with n films it is refilled
                         ' n times.
@@ -139,7 +139,7 @@ Partial Public Class tanacsadas
                     Next
 
                     '=============Opcionális terület betöltése
-                    oldalrend = 0
+                    sorszam = 0
                     Dim tajolas() As String
                     Dim dolesszog() As Integer
                     Dim felulet() As Double
@@ -158,15 +158,15 @@ Partial Public Class tanacsadas
                         End With
 
                         While Reader.Read
-                            oldalrend = oldalrend + 1
-                            ReDim Preserve tajolas(oldalrend)
-                            ReDim Preserve dolesszog(oldalrend)
-                            ReDim Preserve felulet(oldalrend)
-                            ReDim Preserve energia(oldalrend)
-                            tajolas(oldalrend) = Reader("tajolas")
-                            dolesszog(oldalrend) = Reader("dolesszog")
-                            felulet(oldalrend) = Reader("felulet")
-                            energia(oldalrend) = Reader("energia")
+                            sorszam = sorszam + 1
+                            ReDim Preserve tajolas(sorszam)
+                            ReDim Preserve dolesszog(sorszam)
+                            ReDim Preserve felulet(sorszam)
+                            ReDim Preserve energia(sorszam)
+                            tajolas(sorszam) = Reader("tajolas")
+                            dolesszog(sorszam) = Reader("dolesszog")
+                            felulet(sorszam) = Reader("felulet")
+                            energia(sorszam) = Reader("energia")
                         End While
                         osztalyok.LocalhostMysql.Close()
                     Catch ex As Exception
@@ -176,7 +176,7 @@ Partial Public Class tanacsadas
                     End Try
 
 
-                    For sor As Integer = 1 To oldalrend
+                    For sor As Integer = 1 To sorszam
                         ' Only tajolas is text and needs escaping; the other three values are
                         ' numbers and cannot carry quotes.
                         sql = "insert into besugarzott_feluletek(tajolas,dolesszog,felulet,energia) values('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(tajolas(sor).ToString) & "', '" & dolesszog(sor).ToString & "', '" & felulet(sor).ToString & "', '" & energia(sor).ToString & "');"
@@ -184,7 +184,7 @@ Partial Public Class tanacsadas
                         feltolt_energia()
                     Next
 
-                    oldalrend = 0
+                    sorszam = 0
                     Try
                         osztalyok.LocalhostMysql.Close()
                         osztalyok.LocalhostMysql.Open()
@@ -198,18 +198,18 @@ Partial Public Class tanacsadas
                         End With
 
                         While Reader.Read
-                            oldalrend = oldalrend + 1
+                            sorszam = sorszam + 1
                             ' The summer arrays are reused; ReDim Preserve overwrites entries from
                             ' index 1 up. Older entries beyond the winter count are ignored,
-                            ' because the loop below stops at oldalrend.
-                            ReDim Preserve tajolas(oldalrend)
-                            ReDim Preserve dolesszog(oldalrend)
-                            ReDim Preserve felulet(oldalrend)
-                            ReDim Preserve energia(oldalrend)
-                            tajolas(oldalrend) = Reader("tajolas")
-                            dolesszog(oldalrend) = Reader("dolesszog")
-                            felulet(oldalrend) = Reader("felulet")
-                            energia(oldalrend) = Reader("energia")
+                            ' because the loop below stops at sorszam.
+                            ReDim Preserve tajolas(sorszam)
+                            ReDim Preserve dolesszog(sorszam)
+                            ReDim Preserve felulet(sorszam)
+                            ReDim Preserve energia(sorszam)
+                            tajolas(sorszam) = Reader("tajolas")
+                            dolesszog(sorszam) = Reader("dolesszog")
+                            felulet(sorszam) = Reader("felulet")
+                            energia(sorszam) = Reader("energia")
                         End While
                         osztalyok.LocalhostMysql.Close()
                     Catch ex As Exception
@@ -219,7 +219,7 @@ Partial Public Class tanacsadas
                     End Try
 
 
-                    For sor As Integer = 1 To oldalrend
+                    For sor As Integer = 1 To sorszam
                         sql = "insert into besugarzott_feluletek_teli(tajolas,dolesszog,felulet,energia) values('" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(tajolas(sor).ToString) & "', '" & dolesszog(sor).ToString & "', '" & felulet(sor).ToString & "', '" & energia(sor).ToString & "');"
                         osztalyok.MysqlUtasit(sql)
                         feltolt_energia()
@@ -321,7 +321,7 @@ Partial Public Class tanacsadas
     End Sub
 
     'Csak számot lehet beírni
-    Private Sub hva(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HutoenergiaT.KeyPress
+    Private Sub HutoenergiaT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HutoenergiaT.KeyPress
 
         ' Control characters such as Backspace pass through so editing still works; only digits 0
         ' to 9 are accepted, so a minus sign or decimal separator is rejected.
@@ -338,7 +338,7 @@ Partial Public Class tanacsadas
 
     End Sub
     'Csak számot lehet beírni
-    Private Sub fva(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FelvettenergiaT.KeyPress
+    Private Sub FelvettenergiaT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FelvettenergiaT.KeyPress
 
         If Not Char.IsControl(e.KeyChar) Then
             ' Ha nem control key akkor szamjegy -e
@@ -352,7 +352,7 @@ Partial Public Class tanacsadas
 
     End Sub
     'Csak számot lehet beírni
-    Private Sub ava(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AramaraT.KeyPress
+    Private Sub AramaraT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AramaraT.KeyPress
 
         If Not Char.IsControl(e.KeyChar) Then
             ' Ha nem control key akkor szamjegy -e
@@ -367,11 +367,9 @@ Partial Public Class tanacsadas
     End Sub
 
     Private Sub ExportalasB_Click(sender As System.Object, e As System.EventArgs) Handles ExportalasB.Click
-        ' The page count and counters are reset on every export, so values left from an earlier
-        ' print do not carry over.
+        ' The page counter is reset on every export, so a value left from an earlier print does
+        ' not carry over.
         oldalszam = 4
-        count4 = 0
-        count3 = 0
         pd.DefaultPageSettings.Landscape = False
         pd.PrinterSettings.Copies = 1
         ' Output goes to this named printer; if it is not installed, Print throws
@@ -383,7 +381,7 @@ Partial Public Class tanacsadas
     ''' <summary>
     ''' Wired to CellDoubleClick, so a single click on a cell adds nothing.
     ''' </summary>
-    Private Sub FoliakD_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FoliakD.CellDoubleClick
+    Private Sub FoliakD_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FoliakD.CellDoubleClick
         ' At most six films: adding is allowed while fewer than six are chosen.
         If foliaszam < 6 Then
             UvegrendszerC.Enabled = False

@@ -1,10 +1,3 @@
-Imports System.Data.OleDb
-Imports SolvaLor.ClassBeallitasok
-Imports SolvaLor.Kodolas
-Imports SolvaLor.HibaAblakok
-Imports VB = Microsoft.VisualBasic
-Imports System.Runtime.InteropServices
-Imports Microsoft.Office.Interop
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class tanacsadas
     Inherits System.Windows.Forms.Form
@@ -162,18 +155,15 @@ Partial Public Class tanacsadas
     ''' form.
     ''' </summary>
     Dim update As Boolean = False
-    Dim energiaszam As Integer = 0
     Dim foliaszam As Integer = 0
     Dim feltolt As Boolean = True
     Dim oldalszam As Integer = 3
-    Dim count3 As Integer = 0
-    Dim count4 As Integer = 0
     Dim szerkeszteni As String = "nincs"
     ''' <summary>
     ''' This initializer runs before the constructor body, so the ClassBeallitasok constructor runs
     ''' before InitializeComponent. If that constructor throws, no form instance is created.
     ''' </summary>
-    Dim a As New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
+    Dim beallitasok As New ClassBeallitasok(ClassBeallitasok.Config.PrivateFile)
     Dim sqlu As String
 
     ''' <summary>

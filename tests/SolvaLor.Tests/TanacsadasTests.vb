@@ -1,7 +1,7 @@
 Imports SolvaLor
 
 ''' <summary>
-''' Jobs 4-11: the consulting screen.
+''' The consulting screen.
 ''' </summary>
 Public Class TanacsadasTests
 
