@@ -5,7 +5,7 @@ Public Class Foliavago
     Dim feltolt As Boolean = True
     Dim letolt As Boolean = True
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Foliavago_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tt.Select(0, 0)
         If Type.GetType("Mono.Runtime") IsNot Nothing Then KepesNyomtatas.NyomtathatoTerulet(PrintDialog1.PrinterSettings)
         ' Index 0 is a blank entry that means "new project" when saving.
@@ -20,9 +20,8 @@ Public Class Foliavago
     End Sub
 #Region "Default"
     Private Sub btnFillByStripes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFillByStripes.Click
-        Dim i1, w1, h1, darab, i2, hossz As Integer
+        Dim sordarab, w1, h1, darab, hossz As Integer
         darab = 0
-        i2 = 1
         ' txtBinW is hidden, and RunAlgorithm reads the roll width from it, so this copy must
         ' happen before RunAlgorithm.
         txtBinW.Text = Tekercsszelesseg.Text
@@ -32,9 +31,9 @@ Public Class Foliavago
         ' Rows.Count includes the blank new-row line at the end, so the last index is Count - 2.
         ' For example, 3 entered panes give Count 4 and i runs 0..2.
         For i = 0 To hossz - 2
-            i1 = uvegmeretekD.Rows(i).Cells(2).Value()
+            sordarab = uvegmeretekD.Rows(i).Cells(2).Value()
 
-            For ii = 1 To i1
+            For ii = 1 To sordarab
                 ' The allowance is added to both sides of every pane: 50x80 with rahagy 2 becomes
                 ' 52x82. CInt throws if rahagy is not numeric.
                 w1 = uvegmeretekD.Rows(i).Cells(0).Value + CInt(rahagy.Text)
@@ -122,7 +121,7 @@ Public Class Foliavago
         As Boolean = True, Optional ByVal show_textually As Boolean = False)
         ' Find the bounding box.
         Dim bin_hgt As Integer = 0
-        Dim hgt, graph_hgt, graph_wid, i As Integer
+        Dim area, graph_hgt, graph_wid, i As Integer
         Dim bm As Bitmap
         Dim gr As Graphics
         Dim scale As Single
@@ -136,26 +135,20 @@ Public Class Foliavago
 
 
         ' Get the efficiency.
-        Dim bin_wid0 As Integer = 0
+        Dim total_area As Integer = 0
         Dim min_area As Integer
         ' rects(0) throws on an empty array, so at least one pane must be present.
         min_area = rects(0).Width * rects(0).Height
         For i = 0 To rects.Length - 1
-            hgt = rects(i).Width * rects(i).Height
-            If min_area > hgt Then
-                min_area = hgt
+            area = rects(i).Width * rects(i).Height
+            If min_area > area Then
+                min_area = area
             End If
             ' This is the summed pane area shown as total film area. For example, 52x82 plus 30x40
             ' gives 4264 + 1200 = 5464.
-            bin_wid0 = bin_wid0 + hgt
+            total_area = total_area + area
         Next i
-        Dim dsadsa As Integer
-        dsadsa = bin_wid * bin_hgt
-
-        osszesfoliaterulet.Text = bin_wid0
-
-        Dim pct_unused As Integer
-        pct_unused = bin_wid * bin_hgt - bin_wid0
+        osszesfoliaterulet.Text = total_area
 
         ' Display the results graphically.
         If show_graphically Then
@@ -231,7 +224,6 @@ Public Class Foliavago
         Else
             scale = scaleWidth
         End If
-        Dim r As Rectangle
         Dim s As Size
         s.Height = picResult.Size.Height * scale
         ' Apply the scale to the bitmap
@@ -240,27 +232,7 @@ Public Class Foliavago
         e.Graphics.DrawImage(picResult.Image, 0, 0, s.Width, s.Height)
     End Sub
 
-    Private Sub ProjektC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub ProjekttorleseB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub MentesG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub NyomtatasB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub ExportalasB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-    End Sub
-
-    Private Sub NyomtatasB_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NyomtatasB.Click
+    Private Sub NyomtatasB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NyomtatasB.Click
         Dim dr As DialogResult = PrintDialog1.ShowDialog()
         If dr = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
@@ -268,18 +240,11 @@ Public Class Foliavago
         End If
     End Sub
 
-    Private Sub ExportalasB_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportalasB.Click
+    Private Sub ExportalasB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportalasB.Click
         ' Export prints straight to the printer with this name, without a dialog. The printer must
         ' be installed.
         PrintDocument1.PrinterSettings.PrinterName = "CutePDF Writer"
         PrintDocument1.Print()
-    End Sub
-
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
-    Private Sub tekercsek_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-    End Sub
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
     Private Function SqlSzoveg(ByVal ertek As String) As String
@@ -288,7 +253,7 @@ Public Class Foliavago
         Return Replace(Replace(ertek, "\", "\\"), "'", "''")
     End Function
 
-    Private Sub ProjekttorleseB_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjekttorleseB.Click
+    Private Sub ProjekttorleseB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjekttorleseB.Click
         If MessageBox.Show("Biztosan törölni akarod a projektet?", "Üzenet", MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button1) = DialogResult.OK Then
             Try
                 ' If no id is selected, SelectedItem is Nothing. The resulting exception is caught
@@ -314,7 +279,7 @@ Public Class Foliavago
         End If
     End Sub
 
-    Private Sub MentesG_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MentesG.Click
+    Private Sub MentesG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MentesG.Click
 
         If ProjektC.Text <> String.Empty Then
             Dim utolsoidMentes, ujidMentes, i As Integer
@@ -359,7 +324,7 @@ Public Class Foliavago
             ' The blank entry or an empty table means a new mentes row is inserted.
             If (ProjektidC.SelectedIndex = 0) Or (utolsoidMentes = 0) Then
                 'kijelölt projekt új
-                sqlu = "insert into mentes(nev) values('" & SqlSzoveg(ProjektC.Text.ToString) & "');"
+                sqlu = "insert into mentes(nev) values('" & SqlSzoveg(ProjektC.Text) & "');"
                 MysqlUtasit(sqlu)
                 ProjektidC.Items.Clear()
                 ProjektC.Items.Clear()
@@ -406,7 +371,7 @@ Public Class Foliavago
                 ' This keeps the SelectedIndexChanged handler from reloading the grid during the
                 ' update.
                 update = True
-                sqlu = "update mentes set nev = '" & SqlSzoveg(ProjektC.Text.ToString) & "' where id = '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "';"
+                sqlu = "update mentes set nev = '" & SqlSzoveg(ProjektC.Text) & "' where id = '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "';"
                 MysqlUtasit(sqlu)
                 ' Existing rows are deleted and all grid rows reinserted, so the saved set always
                 ' matches the grid.
@@ -421,7 +386,7 @@ Public Class Foliavago
                         hosszusag = sor.Cells(1).Value
                         darabszam = sor.Cells(2).Value
                         info = Convert.ToString(sor.Cells(3).Value)
-                        sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & szelesseg.ToString & "', '" & hosszusag.ToString & "', '" & darabszam.ToString & "', '" & SqlSzoveg(info.ToString) & "', '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "');"
+                        sqlu = "insert into mentes_optimizalas(szelesseg, hosszusag, darabszam, info, mentesid) values('" & szelesseg.ToString & "', '" & hosszusag.ToString & "', '" & darabszam.ToString & "', '" & SqlSzoveg(info) & "', '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "');"
                         MysqlUtasit(sqlu)
                     End If
                 Next
@@ -435,7 +400,7 @@ Public Class Foliavago
         End If
     End Sub
 
-    Private Sub ProjektC_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
+    Private Sub ProjektC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
         If update = False Then
             If Not feltolt Then
                 ' The hidden id combo follows the visible name combo by index.

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports SolvaLor
 
 ''' <summary>
-''' Jobs 17-19: the cutting screen.
+''' The cutting screen.
 ''' </summary>
 Public Class FoliavagoTests
 
