@@ -6,7 +6,6 @@ Imports System.Drawing.Drawing2D
 ''' </summary>
 Public Class Fokepernyo
 
-    Dim tavoliszerver As Boolean
     ''' <summary>
     ''' Reads and writes the private settings file: window size and state, plus local and remote
     ''' database logins.
@@ -21,7 +20,7 @@ Public Class Fokepernyo
     Dim SecondGradientColor As Color = Color.LightSteelBlue
 
     'Főképernyő bezárása
-    Private Sub Fokepernyo_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
+    Private Sub Fokepernyo_FormClosing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
 
         'Ablakméret mentése bezáráskor
         ' A minimized window saves its normal size and state.

@@ -130,9 +130,7 @@ Module osztalyok
     End Function
 
     Public Function mysqldate(tol As DateTime) As String
-        Dim mdate As String
-        mdate = tol.Year.ToString & "-" & tol.Month.ToString & "-" & tol.Day.ToString & " " & tol.Hour.ToString & ":" & tol.Minute.ToString
-        Return mdate
+        Return tol.Year.ToString & "-" & tol.Month.ToString & "-" & tol.Day.ToString & " " & tol.Hour.ToString & ":" & tol.Minute.ToString
 
     End Function
 
@@ -140,11 +138,11 @@ Module osztalyok
         If number = 0 Then _
             Return "nulla"
 
-        Dim nulNeg As Boolean = False
+        Dim negativ As Boolean = False
         If number < 0 Then
             ' Integer.MinValue cannot be negated and throws OverflowException here.
             number *= -1
-            nulNeg = True
+            negativ = True
         End If
 
         ' egyesek
@@ -158,13 +156,13 @@ Module osztalyok
         Dim szotovekC As String() = {"", "ezer", "millió", "milliárd"}
         Dim szazas As String = "száz"
 
-        Dim tovalueMinus20 As Boolean = False
+        Dim vege As Boolean = False
         Dim counter As Integer = 0
         Dim kimenet As String = ""
-        Dim resultatum As String = ""
+        Dim eredmeny As String = ""
 
-        Do While Not (tovalueMinus20)
-            Dim findegytized As Boolean = False
+        Do While Not (vege)
+            Dim vanertek As Boolean = False
 
             kimenet = ""
             Dim n As Integer = number Mod 1000
@@ -174,14 +172,14 @@ Module osztalyok
             ' Ends only when a zero group has nothing above it. A zero middle group adds no words,
             ' so 1000000 gives "egymillió" with no empty "ezer".
             If (n < 1 AndAlso n > 0) OrElse (n = 0 AndAlso number < 1) Then
-                tovalueMinus20 = True
+                vege = True
             Else
 
                 If n >= 100 Then
                     ' Index is the hundreds digit minus one, so 100 gives "egyszáz".
                     kimenet &= szotovek1(Math.Truncate(n / 100) - 1) & szazas
                     n = n Mod 100
-                    findegytized = True
+                    vanertek = True
                 End If
 
                 ' 1 to 29 come straight from the first table because of the tízen- and huszon-
@@ -193,36 +191,36 @@ Module osztalyok
                     Else
                         kimenet &= szotovek10(Math.Truncate(n / 10) - 3)
                     End If
-                    findegytized = True
+                    vanertek = True
                 Else
                     If n > 0 Then
                         kimenet &= szotovek1(n - 1)
-                        findegytized = True
+                        vanertek = True
                     End If
                 End If
 
                 ' The scale word is added only for a non-zero group; counter 3 ("milliárd") covers
                 ' Integer.MaxValue.
-                If findegytized Then _
+                If vanertek Then _
                     kimenet &= szotovekC(counter)
 
             End If
 
             If counter >= 0 AndAlso kimenet <> "" Then _
-                resultatum = kimenet & "-" & resultatum
+                eredmeny = kimenet & "-" & eredmeny
 
             counter += 1
         Loop
 
-        If nulNeg Then _
-            resultatum = "mínusz " & resultatum
+        If negativ Then _
+            eredmeny = "mínusz " & eredmeny
 
         ' Groups are joined lowest first with a trailing "-": 2021 gives "kettőezer-huszonegy-"
         ' before this trim.
-        If resultatum.EndsWith("-") Then _
-            resultatum = resultatum.Remove(resultatum.Length - 1, 1)
+        If eredmeny.EndsWith("-") Then _
+            eredmeny = eredmeny.Remove(eredmeny.Length - 1, 1)
 
-        Return resultatum
+        Return eredmeny
     End Function
 
 End Module

@@ -3,7 +3,7 @@ Imports SolvaLor
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Jobs 1-3: the start, the logins and the settings window.
+''' The start, the logins and the settings window.
 ''' </summary>
 Public Class FokepernyoTests
 
