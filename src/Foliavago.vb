@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 Public Class Foliavago
     Private sqlu As String
-    Dim update As Boolean = False
+    Dim frissites As Boolean = False
     Dim feltolt As Boolean = True
     Dim letolt As Boolean = True
 
@@ -370,7 +370,7 @@ Public Class Foliavago
             Else
                 ' This keeps the SelectedIndexChanged handler from reloading the grid during the
                 ' update.
-                update = True
+                frissites = True
                 sqlu = "update mentes set nev = '" & SqlSzoveg(ProjektC.Text) & "' where id = '" & SqlSzoveg(ProjektidC.SelectedItem.ToString) & "';"
                 MysqlUtasit(sqlu)
                 ' Existing rows are deleted and all grid rows reinserted, so the saved set always
@@ -392,7 +392,7 @@ Public Class Foliavago
                 Next
             End If
             feltolt = False
-            update = False
+            frissites = False
             MsgBox("Mentés sikeres!", MsgBoxStyle.Information, "Üzenet")
         Else
             MsgBox("Projektnév nem lehet üres!", MsgBoxStyle.Information, "Hiba")
@@ -401,7 +401,7 @@ Public Class Foliavago
     End Sub
 
     Private Sub ProjektC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
-        If update = False Then
+        If frissites = False Then
             If Not feltolt Then
                 ' The hidden id combo follows the visible name combo by index.
                 ProjektidC.SelectedIndex = ProjektC.SelectedIndex

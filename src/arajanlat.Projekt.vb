@@ -5,12 +5,12 @@ Partial Public Class arajanlat
 
 #Region "comboboxok"
     ''' <summary>
-    ''' This handler runs only when neither update nor feltolt is set, so saving can clear, refill
-    ''' and reselect the lists without triggering a reload.
+    ''' This handler runs only when neither frissites nor feltolt is set, so saving can clear,
+    ''' refill and reselect the lists without triggering a reload.
     ''' </summary>
     Private Sub ProjektC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
 
-        If update = False Then
+        If frissites = False Then
             If feltolt = False Then 'feltöltés lekérdezés közben ne legyen automata SelectedIndexChanged rész
                 letolt = True
                 ' ProjektC and ProjektidC are filled from the same query ordered by id, each with
@@ -270,7 +270,7 @@ Partial Public Class arajanlat
 
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                    update = False
+                    frissites = False
                     feltolt = False
                     Exit Sub
                 Finally
@@ -296,7 +296,7 @@ Partial Public Class arajanlat
                 Next
             Else
                 'mentés tábla update
-                update = True
+                frissites = True
                 'mentés tábla update
                 sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text) & "', ugyfel = '" & Val(UgyfelidC.SelectedItem).ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text) & "', osszes_felulet = '" & MySqlHelper.EscapeString(OsszesfeluletT.Text) & "', afa =  '" & MySqlHelper.EscapeString(AfaT.Text) & "', folia_eltavolitasa = '" & MySqlHelper.EscapeString(EltavolitasT.Text) & "', folia_ragasztasa = '" & MySqlHelper.EscapeString(RagasztasT.Text) & "', elzaras =  '" & MySqlHelper.EscapeString(ElzarasT.Text) & "', ejszakai_munkavegzes = '" & MySqlHelper.EscapeString(EjszakaT.Text) & "', felulet_tisztitas =  '" & MySqlHelper.EscapeString(FeluletT.Text) & "', alpintechnika = '" & MySqlHelper.EscapeString(AlpinT.Text) & "', hetvegi_munkavegzes = '" & MySqlHelper.EscapeString(HetvegeT.Text) & "', egyeb_koltsegek = '" & MySqlHelper.EscapeString(EgyebT.Text) & "', eszkozok = '" & MySqlHelper.EscapeString(EszkozT.Text) & "', allvanyozas = '" & MySqlHelper.EscapeString(AllvanyT.Text) & "', kiszallasi_dij = '" & MySqlHelper.EscapeString(KiszallasT.Text) & "', elzaro_anyag = '" & MySqlHelper.EscapeString(ElzaroanyagT.Text) & "'  where id = '" & ProjektidC.SelectedItem.ToString & "';"
                 MysqlUtasit(sqlu)
@@ -326,7 +326,7 @@ Partial Public Class arajanlat
 
                 Catch ex As Exception
                     MsgBox("M3 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                    update = False
+                    frissites = False
                     feltolt = False
                     Exit Sub
                 Finally
@@ -345,16 +345,16 @@ Partial Public Class arajanlat
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M4 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                        update = False
+                        frissites = False
                         feltolt = False
                         Exit Sub
                     End Try
                     LocalhostMysql.Close()
                     LocalhostMysql.Open()
                 Next
-                ' This clears the update flag that kept the selection handler inactive while the
+                ' This clears the frissites flag that kept the selection handler inactive while the
                 ' project row and its films were rewritten.
-                update = False
+                frissites = False
             End If
             feltolt = False
             MsgBox("Mentés sikeres!", MsgBoxStyle.Information, "Üzenet")

@@ -132,7 +132,7 @@ Partial Public Class arajanlat
     ''' <summary>
     ''' At class level Dim declares a Private field, the same as the fields below.
     ''' </summary>
-    Dim update As Boolean = False
+    Dim frissites As Boolean = False
     ''' <summary>
     ''' These cost totals are Integer, so they hold whole amounts only; a fractional value converted
     ''' into them loses its fraction.

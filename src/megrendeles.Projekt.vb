@@ -9,7 +9,7 @@ Partial Public Class megrendeles
     ''' and clears the form instead of loading.
     ''' </summary>
     Private Sub ProjektC_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ProjektC.SelectedIndexChanged
-        If update = False Then
+        If frissites = False Then
             If feltolt = False Then
                 letolt = True
                 ProjektidC.SelectedIndex = ProjektC.SelectedIndex
@@ -286,7 +286,7 @@ Partial Public Class megrendeles
 
             Else
                 ' Sets the flag that makes ProjektC_SelectedIndexChanged skip its work.
-                update = True
+                frissites = True
 
                 sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text) & "', ugyfel = '" & Val(UgyfelidC.SelectedItem).ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text) & "'   where id = '" & MySqlHelper.EscapeString(ProjektidC.SelectedItem.ToString) & "';"
                 MysqlUtasit(sqlu)
@@ -295,7 +295,7 @@ Partial Public Class megrendeles
                 ' selected ProjektidC item.
                 sqlu = "update megrendeles set `hivatkozas` = '" & HivatkozasC.SelectedIndex.ToString & "', `foliaid` = '" & FoliaC.SelectedIndex.ToString & "', `kezdes` = '" & KezdesD.Value.ToString & "', `befejezes`  = '" & BefejezesD.Value.ToString & "', `netto`  = '" & MySqlHelper.EscapeString(NettoT.Text) & "', `afa`  = '" & MySqlHelper.EscapeString(AfaT.Text) & "', `kifizetes` = '" & KifizetesC.SelectedIndex.ToString & "', `mod`  = '" & ModC.SelectedIndex.ToString & "', `reszlet1` = '" & MySqlHelper.EscapeString(Reszlet1T.Text) & "', `reszlet1d` = '" & Reszlet1D.Value.ToString & "', `reszlet2`  = '" & MySqlHelper.EscapeString(Reszlet2T.Text) & "', `reszlet2d` = '" & Reszlet2D.Value.ToString & "', `reszlet3` = '" & MySqlHelper.EscapeString(Reszlet3T.Text) & "', `reszlet3d` = '" & Reszlet3D.Value.ToString & "', `megrendelo` = '" & MySqlHelper.EscapeString(MegrendeloT.Text) & "', `vallakozo` = '" & MySqlHelper.EscapeString(VallalkozoT.Text) & "', `atvetel` = '" & AtvetelC.SelectedIndex.ToString & "', `szavatossag` = '" & MySqlHelper.EscapeString(SzavatosságT.Text) & "', `helyszin` = '" & MySqlHelper.EscapeString(HelyszinT.Text) & "', `datum`  = '" & DatumD.Value.ToString & "' where megrendelesid = '" & megrendelesid.ToString & "'"
                 MysqlUtasit(sqlu)
-                update = False
+                frissites = False
 
             End If
             feltolt = False
@@ -327,7 +327,7 @@ Partial Public Class megrendeles
                 ComboboxToltC("select * from mentes order by id;", ProjektC, "nev")
                 ComboboxToltC("select * from mentes order by id;", ProjektidC, "id")
                 ' Selecting the blank entry runs ProjektC_SelectedIndexChanged, which resets the
-                ' remaining fields unless update is set.
+                ' remaining fields unless frissites is set.
                 ProjektC.SelectedIndex = 0
                 UgyfelidC.SelectedIndex = 0
                 EpuletT.Text = ""

@@ -89,7 +89,7 @@ Partial Public Class megrendeles
     ''' <summary>
     ''' Fields declared with Dim at class level are Private to this form.
     ''' </summary>
-    Dim update As Boolean = False
+    Dim frissites As Boolean = False
     ''' <summary>
     ''' Integer fields without an initializer start at 0 and hold whole numbers only.
     ''' </summary>

@@ -271,7 +271,7 @@ Partial Public Class tanacsadas
 
             Else 'Update-es folyamat (Tehát van ID szám a cím mellett, azaz a projekt létezik)
                 ' The flag is cleared again at the end of this branch or at an early Exit Sub.
-                update = True
+                frissites = True
 
                 ' The row is matched by the id shown in ProjektidC. This branch is reached only
                 ' when that list has a real id selected, not the blank entry at index 0.
@@ -308,7 +308,7 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                    update = False
+                    frissites = False
                     feltolt = False
                     Exit Sub
                 Finally
@@ -327,7 +327,7 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M7 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                        update = False
+                        frissites = False
                         feltolt = False
                         Exit Sub
                     End Try
@@ -376,7 +376,7 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M8 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                    update = False
+                    frissites = False
                     feltolt = False
                     Exit Sub
                 Finally
@@ -391,7 +391,7 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M9 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                        update = False
+                        frissites = False
                         feltolt = False
                         Exit Sub
                     End Try
@@ -432,7 +432,7 @@ Partial Public Class tanacsadas
 
                 Catch ex As Exception
                     MsgBox("M5 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                    update = False
+                    frissites = False
                     feltolt = False
                     Exit Sub
                 Finally
@@ -448,7 +448,7 @@ Partial Public Class tanacsadas
                         MysqlUtasit(sqlu)
                     Catch ex As Exception
                         MsgBox("M6 HIBA: Hiba az adatbáziskezelőben. " & ex.Message)
-                        update = False
+                        frissites = False
                         feltolt = False
                         Exit Sub
                     End Try
@@ -457,7 +457,7 @@ Partial Public Class tanacsadas
                 Next
 
 
-                update = False
+                frissites = False
             End If
             ' Reached only when every read and insert succeeded.
             feltolt = False

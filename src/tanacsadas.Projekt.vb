@@ -2,9 +2,9 @@ Partial Public Class tanacsadas
     Inherits System.Windows.Forms.Form
 
     Private Sub ProjektC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ProjektC.SelectedIndexChanged
-        ' Nothing happens while update or feltolt is True, so the selection can change without
+        ' Nothing happens while frissites or feltolt is True, so the selection can change without
         ' touching the database.
-        If update = False Then
+        If frissites = False Then
             If feltolt = False Then
 
                 ' ProjektidC holds the id at the same index as the name in ProjektC; both are
@@ -293,7 +293,7 @@ Partial Public Class tanacsadas
 
                 ' Setting index 0 here raises ProjektC_SelectedIndexChanged, which runs its
                 ' blank-entry branch and empties the surface and selected film tables too,
-                ' unless update or feltolt is True.
+                ' unless frissites or feltolt is True.
                 ProjektC.SelectedIndex = 0
                 UvegrendszerC.SelectedIndex = 0
                 BelatasvedelemC.SelectedIndex = 0

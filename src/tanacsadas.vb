@@ -154,7 +154,7 @@ Partial Public Class tanacsadas
     ''' keep their values between event handlers and are not shared with other instances of the
     ''' form.
     ''' </summary>
-    Dim update As Boolean = False
+    Dim frissites As Boolean = False
     Dim foliaszam As Integer = 0
     Dim feltolt As Boolean = True
     Dim oldalszam As Integer = 3
