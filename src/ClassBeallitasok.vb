@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text
-Imports system.Xml
-Imports System.Xml.XPath
+Imports System.Xml
 Public Class ClassBeallitasok
     Public Enum Config
         SharedFile
