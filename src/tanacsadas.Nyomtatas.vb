@@ -129,22 +129,22 @@ Partial Public Class tanacsadas
             ev.Graphics.DrawString(CimT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 225, 200, 60), left_aligned_style)
 
             ev.Graphics.DrawString("Adószám:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 285, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(AdoszamT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 285, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(AdoszamT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 285, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("Cégjegyzék:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 305, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(CegjegyzekT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 305, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(CegjegyzekT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 305, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("Kapcsolat:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 345, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(KapcsolatT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 345, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(KapcsolatT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 345, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("e-mail:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 365, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(EmailT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 365, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(EmailT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 365, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("telefon:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 385, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(TelefonT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 385, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(TelefonT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 385, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("fax:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 405, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(FaxT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 405, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(FaxT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 405, 200, 20), left_aligned_style)
 
             '######################################################################################################################
             '######################################################################################################################
@@ -153,28 +153,28 @@ Partial Public Class tanacsadas
             ev.Graphics.DrawString("Cyleria:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 185, 110, 40), right_aligned_style)
             ' The right column mirrors the left, with labels at 415 and values at 530, on the same
             ' y values so the rows line up.
-            ev.Graphics.DrawString(CegnevL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 185, 200, 40), left_aligned_style)
+            ev.Graphics.DrawString(CegnevL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 185, 200, 40), left_aligned_style)
 
             ev.Graphics.DrawString("Cím:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 225, 110, 60), right_aligned_style)
-            ev.Graphics.DrawString(CimL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 225, 200, 60), left_aligned_style)
+            ev.Graphics.DrawString(CimL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 225, 200, 60), left_aligned_style)
 
             ev.Graphics.DrawString("Adószám:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 285, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(AdoszamL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 285, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(AdoszamL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 285, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("Cégjegyzék:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 305, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(CégjegyzékL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 305, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(CégjegyzékL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 305, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("Kapcsolat:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 345, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(KapcsolatL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 345, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(KapcsolatL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 345, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("e-mail:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 365, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(EmailL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 365, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(EmailL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 365, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("telefon:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 385, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(TelefonL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 385, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(TelefonL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 385, 200, 20), left_aligned_style)
 
             ev.Graphics.DrawString("fax:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(415, 405, 110, 20), right_aligned_style)
-            ev.Graphics.DrawString(FaxL.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 405, 200, 20), left_aligned_style)
+            ev.Graphics.DrawString(FaxL.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(530, 405, 200, 20), left_aligned_style)
 
             '##########################################################################################################################
 
@@ -192,10 +192,10 @@ Partial Public Class tanacsadas
 
             ev.Graphics.DrawString("Épület:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 500, 110, 40), right_aligned_style)
             ' The building block ends at 600 (540 + 60), and the next heading sits at 610.
-            ev.Graphics.DrawString(EpuletT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 500, 200, 40), left_aligned_style)
+            ev.Graphics.DrawString(EpuletT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 500, 200, 40), left_aligned_style)
 
             ev.Graphics.DrawString("Cím:", New Font("Calibri", 12, FontStyle.Regular), New SolidBrush(System.Drawing.Color.Black), New Rectangle(80, 540, 110, 60), right_aligned_style)
-            ev.Graphics.DrawString(EpuletCimT.Text(), New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 540, 200, 60), left_aligned_style)
+            ev.Graphics.DrawString(EpuletCimT.Text, New Font("Calibri", 12, FontStyle.Bold), New SolidBrush(System.Drawing.Color.Black), New Rectangle(200, 540, 200, 60), left_aligned_style)
 
             '### ÜVEGEK LEÍRÁSA ###
 
