@@ -291,6 +291,21 @@ Partial Public Class megrendeles
                 sqlu = "update mentes set nev = '" & MySqlHelper.EscapeString(ProjektC.Text) & "', ugyfel = '" & Val(UgyfelidC.SelectedItem).ToString & "', epulet = '" & MySqlHelper.EscapeString(EpuletT.Text) & "', cim = '" & MySqlHelper.EscapeString(EpuletCimT.Text) & "', leiras = '" & MySqlHelper.EscapeString(LeirasT.Text) & "', projektcelja = '" & MySqlHelper.EscapeString(ProjektceljaT.Text) & "', megjegyzes = '" & MySqlHelper.EscapeString(MegjegyzesT.Text) & "'   where id = '" & MySqlHelper.EscapeString(ProjektidC.SelectedItem.ToString) & "';"
                 MysqlUtasit(sqlu)
 
+                ' A project first saved on another screen has no order yet (megrendelesid 0). An
+                ' empty one is written for the update below to fill, and the project links to it.
+                If megrendelesid = 0 Then
+                    MysqlUtasit("insert into megrendeles() values();")
+                    LocalhostMysql.Open()
+                    With New MySqlCommand("Select megrendelesid from megrendeles order by megrendelesid desc limit 1;", LocalhostMysql)
+                        megrendelesid = .ExecuteScalar()
+                        .CommandText = "update mentes set megrendelesid = @megrendelesid where id = @id;"
+                        .Parameters.AddWithValue("@megrendelesid", megrendelesid)
+                        .Parameters.AddWithValue("@id", ProjektidC.SelectedItem.ToString)
+                        .ExecuteNonQuery()
+                    End With
+                    LocalhostMysql.Close()
+                End If
+
                 ' Updates the order linked by megrendelesid from the last load, not by the
                 ' selected ProjektidC item.
                 sqlu = "update megrendeles set `hivatkozas` = '" & HivatkozasC.SelectedIndex.ToString & "', `foliaid` = '" & FoliaC.SelectedIndex.ToString & "', `kezdes` = '" & KezdesD.Value.ToString & "', `befejezes`  = '" & BefejezesD.Value.ToString & "', `netto`  = '" & MySqlHelper.EscapeString(NettoT.Text) & "', `afa`  = '" & MySqlHelper.EscapeString(AfaT.Text) & "', `kifizetes` = '" & KifizetesC.SelectedIndex.ToString & "', `mod`  = '" & ModC.SelectedIndex.ToString & "', `reszlet1` = '" & MySqlHelper.EscapeString(Reszlet1T.Text) & "', `reszlet1d` = '" & Reszlet1D.Value.ToString & "', `reszlet2`  = '" & MySqlHelper.EscapeString(Reszlet2T.Text) & "', `reszlet2d` = '" & Reszlet2D.Value.ToString & "', `reszlet3` = '" & MySqlHelper.EscapeString(Reszlet3T.Text) & "', `reszlet3d` = '" & Reszlet3D.Value.ToString & "', `megrendelo` = '" & MySqlHelper.EscapeString(MegrendeloT.Text) & "', `vallakozo` = '" & MySqlHelper.EscapeString(VallalkozoT.Text) & "', `atvetel` = '" & AtvetelC.SelectedIndex.ToString & "', `szavatossag` = '" & MySqlHelper.EscapeString(SzavatosságT.Text) & "', `helyszin` = '" & MySqlHelper.EscapeString(HelyszinT.Text) & "', `datum`  = '" & DatumD.Value.ToString & "' where megrendelesid = '" & megrendelesid.ToString & "'"

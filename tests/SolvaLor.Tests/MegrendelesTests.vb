@@ -115,9 +115,22 @@ Public Class MegrendelesTests
                    Alaphelyzet()
                    Vegrehajt("insert into megrendeles(netto) values('1');")
                    Vegrehajt("delete from megrendeles;")
+                   Vegrehajt("insert into mentes(nev, epulet) values('Tisza', 'Irodaház');")
                    Dim ablak = Megnyit()
                    ablak.TabControl1.SelectedTab = ablak.TabPage1
                    Using figyelo As New Uzenetfigyelo()
+                       ' A project first saved on another screen gets its order here, which loads
+                       ' back and is deleted with it.
+                       ablak.ProjektC.SelectedIndex = 1
+                       ablak.NettoT.Text = "40000"
+                       ablak.MentesG.PerformClick()
+                       Assert.Equal({"Tisza 40000"}, Lekerdez("select concat(mentes.nev, ' ', megrendeles.netto) from megrendeles left join mentes on mentes.megrendelesid = megrendeles.megrendelesid;"))
+                       ablak.ProjektC.SelectedIndex = 0
+                       ablak.ProjektC.SelectedIndex = 1
+                       Assert.Equal({"Irodaház", "40000"}, {ablak.EpuletT.Text, ablak.NettoT.Text})
+                       ablak.ProjekttorleseB.PerformClick()
+                       Assert.Empty(Lekerdez("select netto from megrendeles;"))
+                       figyelo.Szovegek.Clear()
                        Dim elso = Sub(nev As String, netto As String)
                                       ablak.ProjektC.SelectedIndex = 0
                                       ablak.ProjektC.Text = nev
